@@ -1,0 +1,114 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmBasicosManutencao
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmBasicosManutencao))
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.txtBasico = New System.Windows.Forms.TextBox
+        Me.cmdSair = New System.Windows.Forms.Button
+        Me.cmdSalvar = New System.Windows.Forms.Button
+        Me.cmdAjuda = New System.Windows.Forms.Button
+        Me.SuspendLayout()
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(5, 11)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(56, 14)
+        Me.Label4.TabIndex = 33
+        Me.Label4.Text = "Descrição"
+        '
+        'txtBasico
+        '
+        Me.txtBasico.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtBasico.Location = New System.Drawing.Point(8, 28)
+        Me.txtBasico.MaxLength = 50
+        Me.txtBasico.Name = "txtBasico"
+        Me.txtBasico.Size = New System.Drawing.Size(319, 20)
+        Me.txtBasico.TabIndex = 1
+        '
+        'cmdSair
+        '
+        Me.cmdSair.Image = CType(resources.GetObject("cmdSair.Image"), System.Drawing.Image)
+        Me.cmdSair.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.cmdSair.Location = New System.Drawing.Point(273, 54)
+        Me.cmdSair.Name = "cmdSair"
+        Me.cmdSair.Size = New System.Drawing.Size(54, 56)
+        Me.cmdSair.TabIndex = 6
+        Me.cmdSair.Text = "Voltar"
+        Me.cmdSair.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.cmdSair.UseVisualStyleBackColor = True
+        '
+        'cmdSalvar
+        '
+        Me.cmdSalvar.Image = CType(resources.GetObject("cmdSalvar.Image"), System.Drawing.Image)
+        Me.cmdSalvar.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.cmdSalvar.Location = New System.Drawing.Point(8, 54)
+        Me.cmdSalvar.Name = "cmdSalvar"
+        Me.cmdSalvar.Size = New System.Drawing.Size(54, 56)
+        Me.cmdSalvar.TabIndex = 5
+        Me.cmdSalvar.Text = "Salvar"
+        Me.cmdSalvar.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.cmdSalvar.UseVisualStyleBackColor = True
+        '
+        'cmdAjuda
+        '
+        Me.cmdAjuda.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.cmdAjuda.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdAjuda.Image = CType(resources.GetObject("cmdAjuda.Image"), System.Drawing.Image)
+        Me.cmdAjuda.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.cmdAjuda.Location = New System.Drawing.Point(68, 54)
+        Me.cmdAjuda.Name = "cmdAjuda"
+        Me.cmdAjuda.Size = New System.Drawing.Size(53, 56)
+        Me.cmdAjuda.TabIndex = 34
+        Me.cmdAjuda.Text = "Ajuda"
+        Me.cmdAjuda.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.cmdAjuda.UseVisualStyleBackColor = True
+        '
+        'frmBasicosManutencao
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 14.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(338, 118)
+        Me.Controls.Add(Me.cmdAjuda)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.txtBasico)
+        Me.Controls.Add(Me.cmdSair)
+        Me.Controls.Add(Me.cmdSalvar)
+        Me.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmBasicosManutencao"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "titulo"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtBasico As System.Windows.Forms.TextBox
+    Friend WithEvents cmdSair As System.Windows.Forms.Button
+    Friend WithEvents cmdSalvar As System.Windows.Forms.Button
+    Friend WithEvents cmdAjuda As System.Windows.Forms.Button
+End Class

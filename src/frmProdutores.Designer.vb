@@ -1,0 +1,251 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmProdutores
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmProdutores))
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+        Me.fraOrdem = New System.Windows.Forms.GroupBox
+        Me.cmdCima = New System.Windows.Forms.Button
+        Me.cmdBaixo = New System.Windows.Forms.Button
+        Me.dbg = New System.Windows.Forms.DataGridView
+        Me.NOME = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.CODIGO = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.ORDEM = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.cmdVoltar = New System.Windows.Forms.Button
+        Me.cmdExcluir = New System.Windows.Forms.Button
+        Me.cmdAlterar = New System.Windows.Forms.Button
+        Me.cmdIncluir = New System.Windows.Forms.Button
+        Me.cmdSenha = New System.Windows.Forms.Button
+        Me.cmdAjuda = New System.Windows.Forms.Button
+        Me.cmdAssinatura = New System.Windows.Forms.Button
+        Me.fraOrdem.SuspendLayout()
+        CType(Me.dbg, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'fraOrdem
+        '
+        Me.fraOrdem.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.fraOrdem.Controls.Add(Me.cmdCima)
+        Me.fraOrdem.Controls.Add(Me.cmdBaixo)
+        Me.fraOrdem.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fraOrdem.Location = New System.Drawing.Point(258, 369)
+        Me.fraOrdem.Name = "fraOrdem"
+        Me.fraOrdem.Size = New System.Drawing.Size(85, 62)
+        Me.fraOrdem.TabIndex = 14
+        Me.fraOrdem.TabStop = False
+        Me.fraOrdem.Text = "ORDENAR"
+        '
+        'cmdCima
+        '
+        Me.cmdCima.Image = CType(resources.GetObject("cmdCima.Image"), System.Drawing.Image)
+        Me.cmdCima.Location = New System.Drawing.Point(6, 17)
+        Me.cmdCima.Name = "cmdCima"
+        Me.cmdCima.Size = New System.Drawing.Size(37, 39)
+        Me.cmdCima.TabIndex = 6
+        Me.cmdCima.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.cmdCima.UseVisualStyleBackColor = True
+        '
+        'cmdBaixo
+        '
+        Me.cmdBaixo.Image = CType(resources.GetObject("cmdBaixo.Image"), System.Drawing.Image)
+        Me.cmdBaixo.Location = New System.Drawing.Point(42, 17)
+        Me.cmdBaixo.Name = "cmdBaixo"
+        Me.cmdBaixo.Size = New System.Drawing.Size(37, 39)
+        Me.cmdBaixo.TabIndex = 7
+        Me.cmdBaixo.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.cmdBaixo.UseVisualStyleBackColor = True
+        '
+        'dbg
+        '
+        Me.dbg.AllowUserToAddRows = False
+        Me.dbg.AllowUserToDeleteRows = False
+        Me.dbg.AllowUserToOrderColumns = True
+        Me.dbg.AllowUserToResizeColumns = False
+        Me.dbg.AllowUserToResizeRows = False
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.Beige
+        Me.dbg.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.dbg.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.dbg.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.dbg.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dbg.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.NOME, Me.CODIGO, Me.ORDEM})
+        Me.dbg.Location = New System.Drawing.Point(14, 19)
+        Me.dbg.Name = "dbg"
+        Me.dbg.ReadOnly = True
+        Me.dbg.RowHeadersVisible = False
+        Me.dbg.RowTemplate.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dbg.Size = New System.Drawing.Size(528, 344)
+        Me.dbg.TabIndex = 9
+        '
+        'NOME
+        '
+        Me.NOME.HeaderText = "Nome do Produtor"
+        Me.NOME.Name = "NOME"
+        Me.NOME.ReadOnly = True
+        Me.NOME.Width = 380
+        '
+        'CODIGO
+        '
+        Me.CODIGO.HeaderText = "CODIGO"
+        Me.CODIGO.Name = "CODIGO"
+        Me.CODIGO.ReadOnly = True
+        Me.CODIGO.Visible = False
+        '
+        'ORDEM
+        '
+        Me.ORDEM.HeaderText = "ORDEM"
+        Me.ORDEM.Name = "ORDEM"
+        Me.ORDEM.ReadOnly = True
+        Me.ORDEM.Visible = False
+        '
+        'cmdVoltar
+        '
+        Me.cmdVoltar.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.cmdVoltar.Image = CType(resources.GetObject("cmdVoltar.Image"), System.Drawing.Image)
+        Me.cmdVoltar.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.cmdVoltar.Location = New System.Drawing.Point(487, 369)
+        Me.cmdVoltar.Name = "cmdVoltar"
+        Me.cmdVoltar.Size = New System.Drawing.Size(55, 63)
+        Me.cmdVoltar.TabIndex = 13
+        Me.cmdVoltar.Text = "Voltar"
+        Me.cmdVoltar.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.cmdVoltar.UseVisualStyleBackColor = True
+        '
+        'cmdExcluir
+        '
+        Me.cmdExcluir.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.cmdExcluir.Image = CType(resources.GetObject("cmdExcluir.Image"), System.Drawing.Image)
+        Me.cmdExcluir.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.cmdExcluir.Location = New System.Drawing.Point(136, 369)
+        Me.cmdExcluir.Name = "cmdExcluir"
+        Me.cmdExcluir.Size = New System.Drawing.Size(55, 63)
+        Me.cmdExcluir.TabIndex = 12
+        Me.cmdExcluir.Text = "Excluir"
+        Me.cmdExcluir.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.cmdExcluir.UseVisualStyleBackColor = True
+        '
+        'cmdAlterar
+        '
+        Me.cmdAlterar.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.cmdAlterar.Image = CType(resources.GetObject("cmdAlterar.Image"), System.Drawing.Image)
+        Me.cmdAlterar.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.cmdAlterar.Location = New System.Drawing.Point(75, 369)
+        Me.cmdAlterar.Name = "cmdAlterar"
+        Me.cmdAlterar.Size = New System.Drawing.Size(55, 63)
+        Me.cmdAlterar.TabIndex = 11
+        Me.cmdAlterar.Text = "Alterar"
+        Me.cmdAlterar.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.cmdAlterar.UseVisualStyleBackColor = True
+        '
+        'cmdIncluir
+        '
+        Me.cmdIncluir.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.cmdIncluir.Image = CType(resources.GetObject("cmdIncluir.Image"), System.Drawing.Image)
+        Me.cmdIncluir.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.cmdIncluir.Location = New System.Drawing.Point(14, 369)
+        Me.cmdIncluir.Name = "cmdIncluir"
+        Me.cmdIncluir.Size = New System.Drawing.Size(55, 63)
+        Me.cmdIncluir.TabIndex = 10
+        Me.cmdIncluir.Text = "Incluir"
+        Me.cmdIncluir.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.cmdIncluir.UseVisualStyleBackColor = True
+        '
+        'cmdSenha
+        '
+        Me.cmdSenha.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.cmdSenha.Image = CType(resources.GetObject("cmdSenha.Image"), System.Drawing.Image)
+        Me.cmdSenha.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.cmdSenha.Location = New System.Drawing.Point(197, 369)
+        Me.cmdSenha.Name = "cmdSenha"
+        Me.cmdSenha.Size = New System.Drawing.Size(55, 63)
+        Me.cmdSenha.TabIndex = 15
+        Me.cmdSenha.Text = "Senha"
+        Me.cmdSenha.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.cmdSenha.UseVisualStyleBackColor = True
+        '
+        'cmdAjuda
+        '
+        Me.cmdAjuda.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.cmdAjuda.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdAjuda.Image = CType(resources.GetObject("cmdAjuda.Image"), System.Drawing.Image)
+        Me.cmdAjuda.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.cmdAjuda.Location = New System.Drawing.Point(426, 369)
+        Me.cmdAjuda.Name = "cmdAjuda"
+        Me.cmdAjuda.Size = New System.Drawing.Size(55, 63)
+        Me.cmdAjuda.TabIndex = 103
+        Me.cmdAjuda.Text = "Ajuda"
+        Me.cmdAjuda.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.cmdAjuda.UseVisualStyleBackColor = True
+        '
+        'cmdAssinatura
+        '
+        Me.cmdAssinatura.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.cmdAssinatura.Image = CType(resources.GetObject("cmdAssinatura.Image"), System.Drawing.Image)
+        Me.cmdAssinatura.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.cmdAssinatura.Location = New System.Drawing.Point(349, 369)
+        Me.cmdAssinatura.Name = "cmdAssinatura"
+        Me.cmdAssinatura.Size = New System.Drawing.Size(71, 63)
+        Me.cmdAssinatura.TabIndex = 104
+        Me.cmdAssinatura.Text = "Assinatura"
+        Me.cmdAssinatura.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.cmdAssinatura.UseVisualStyleBackColor = True
+        '
+        'frmProdutores
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 14.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(553, 444)
+        Me.Controls.Add(Me.cmdAssinatura)
+        Me.Controls.Add(Me.cmdAjuda)
+        Me.Controls.Add(Me.cmdSenha)
+        Me.Controls.Add(Me.fraOrdem)
+        Me.Controls.Add(Me.cmdVoltar)
+        Me.Controls.Add(Me.cmdExcluir)
+        Me.Controls.Add(Me.cmdAlterar)
+        Me.Controls.Add(Me.cmdIncluir)
+        Me.Controls.Add(Me.dbg)
+        Me.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.HelpButton = True
+        Me.MinimumSize = New System.Drawing.Size(569, 480)
+        Me.Name = "frmProdutores"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Produtores"
+        Me.fraOrdem.ResumeLayout(False)
+        CType(Me.dbg, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents fraOrdem As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdCima As System.Windows.Forms.Button
+    Friend WithEvents cmdBaixo As System.Windows.Forms.Button
+    Friend WithEvents cmdVoltar As System.Windows.Forms.Button
+    Friend WithEvents cmdExcluir As System.Windows.Forms.Button
+    Friend WithEvents cmdAlterar As System.Windows.Forms.Button
+    Friend WithEvents cmdIncluir As System.Windows.Forms.Button
+    Friend WithEvents dbg As System.Windows.Forms.DataGridView
+    Friend WithEvents NOME As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cmdSenha As System.Windows.Forms.Button
+    Friend WithEvents CODIGO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ORDEM As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cmdAjuda As System.Windows.Forms.Button
+    Friend WithEvents cmdAssinatura As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,4 @@
+Partial Class rptAuto
+    Inherits DevExpress.XtraReports.UI.XtraReport
+
+End Class
