@@ -9,11 +9,7 @@ Imports System.Data.SqlClient
 ''' and corborda is the border colour for both. If that table has no rows, Rows(0) throws, and a
 ''' DBNull colour column makes CStr throw.
 ''' </summary>
-Module dsCorretoraCentral
-
-    Dim larg_tit As String
-    Dim larg_cel As String
-    Dim larg_celcobi As String
+Partial Module dsCorretoraCentral
 
     ''' <summary>
     ''' Styles a title row: the description cell plus up to six value cells. Cells past

@@ -10,7 +10,7 @@ Imports System.Web.HttpUtility
 ''' A module keeps one copy of each field for the whole application, so every report built reads and
 ''' overwrites the same values.
 ''' </summary>
-Module dsCorretoraCentral
+Partial Module dsCorretoraCentral
     Dim cor_letratit As String
     Dim cor_letrades As String
     Dim cor_celtit As String
