@@ -1,0 +1,119 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmTrocaUsuario
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.lblUsuario = New System.Windows.Forms.Label
+        Me.cmbUsuario = New System.Windows.Forms.ComboBox
+        Me.lblSenha = New System.Windows.Forms.Label
+        Me.txtSenha = New System.Windows.Forms.TextBox
+        Me.cmdConfirma = New System.Windows.Forms.Button
+        Me.cmdCancela = New System.Windows.Forms.Button
+        Me.SuspendLayout()
+        '
+        'lblUsuario
+        '
+        Me.lblUsuario.AutoSize = True
+        Me.lblUsuario.Location = New System.Drawing.Point(14, 19)
+        Me.lblUsuario.Name = "lblUsuario"
+        Me.lblUsuario.Size = New System.Drawing.Size(43, 14)
+        Me.lblUsuario.TabIndex = 0
+        Me.lblUsuario.Text = "Usuário"
+        '
+        'cmbUsuario
+        '
+        Me.cmbUsuario.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbUsuario.FormattingEnabled = True
+        Me.cmbUsuario.Location = New System.Drawing.Point(14, 36)
+        Me.cmbUsuario.Name = "cmbUsuario"
+        Me.cmbUsuario.Size = New System.Drawing.Size(240, 22)
+        Me.cmbUsuario.TabIndex = 1
+        '
+        'lblSenha
+        '
+        Me.lblSenha.AutoSize = True
+        Me.lblSenha.Location = New System.Drawing.Point(14, 67)
+        Me.lblSenha.Name = "lblSenha"
+        Me.lblSenha.Size = New System.Drawing.Size(37, 14)
+        Me.lblSenha.TabIndex = 2
+        Me.lblSenha.Text = "Senha"
+        '
+        'txtSenha
+        '
+        Me.txtSenha.Location = New System.Drawing.Point(14, 84)
+        Me.txtSenha.MaxLength = 20
+        Me.txtSenha.Name = "txtSenha"
+        Me.txtSenha.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.txtSenha.Size = New System.Drawing.Size(240, 20)
+        Me.txtSenha.TabIndex = 3
+        '
+        'cmdConfirma
+        '
+        Me.cmdConfirma.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdConfirma.Location = New System.Drawing.Point(14, 118)
+        Me.cmdConfirma.Name = "cmdConfirma"
+        Me.cmdConfirma.Size = New System.Drawing.Size(61, 30)
+        Me.cmdConfirma.TabIndex = 4
+        Me.cmdConfirma.Text = "Confirma"
+        Me.cmdConfirma.UseVisualStyleBackColor = True
+        '
+        'cmdCancela
+        '
+        Me.cmdCancela.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmdCancela.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdCancela.Location = New System.Drawing.Point(193, 118)
+        Me.cmdCancela.Name = "cmdCancela"
+        Me.cmdCancela.Size = New System.Drawing.Size(61, 30)
+        Me.cmdCancela.TabIndex = 5
+        Me.cmdCancela.Text = "Cancela"
+        Me.cmdCancela.UseVisualStyleBackColor = True
+        '
+        'frmTrocaUsuario
+        '
+        Me.AcceptButton = Me.cmdConfirma
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 14.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.CancelButton = Me.cmdCancela
+        Me.ClientSize = New System.Drawing.Size(268, 162)
+        Me.Controls.Add(Me.cmdCancela)
+        Me.Controls.Add(Me.cmdConfirma)
+        Me.Controls.Add(Me.txtSenha)
+        Me.Controls.Add(Me.lblSenha)
+        Me.Controls.Add(Me.cmbUsuario)
+        Me.Controls.Add(Me.lblUsuario)
+        Me.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmTrocaUsuario"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Trocar de Usuário"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents lblUsuario As System.Windows.Forms.Label
+    Friend WithEvents cmbUsuario As System.Windows.Forms.ComboBox
+    Friend WithEvents lblSenha As System.Windows.Forms.Label
+    Friend WithEvents txtSenha As System.Windows.Forms.TextBox
+    Friend WithEvents cmdConfirma As System.Windows.Forms.Button
+    Friend WithEvents cmdCancela As System.Windows.Forms.Button
+End Class
