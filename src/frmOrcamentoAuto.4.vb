@@ -240,7 +240,7 @@ Partial Public Class frmOrcamentoAuto
       ' recomendar stores a 1-based dbgSel row and 0 means none. For example, 3 ticks the
       ' recomendar cell of row 2.
       If .Item("recomendar") <> 0 Then
-        dbgSel("recomendar", .Item("recomendar") - 1).Value = True
+        dbgSel("RECOMENDAR", .Item("recomendar") - 1).Value = True
       End If
 
       lblCodOrc.Text = "Orçamento: " & wn_codorc & " - " & formatdate(CDate(.Item("dataorc")))

@@ -97,7 +97,7 @@ Partial Public Class frmOrcamentoAuto
             cmdseg.CommandText = "select top 1 cliente,responsavel,depto,fone,fax,email,chktrato,codtrato,pessoa from orcamento where cliente like pcliente + '%'"
 
             cmdseg.Parameters.Add("pcliente", OleDbType.Char)
-            cmdseg.Parameters("pcliente").Value = dbgClientes("cliente", dbgClientes.CurrentRow.Index).Value
+            cmdseg.Parameters("pcliente").Value = dbgClientes("CLIENTE", dbgClientes.CurrentRow.Index).Value
 
             Dim adS As New OleDb.OleDbDataAdapter(cmdseg)
             adS.Fill(ds_cliente)

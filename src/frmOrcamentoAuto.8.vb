@@ -76,7 +76,7 @@ Partial Public Class frmOrcamentoAuto
         ' counter.
         Dim I2 As Byte = 0
         For i = 0 To dbgSel.RowCount - 1
-            If dbgSel("recomendar", i).Value = True Then
+            If dbgSel("RECOMENDAR", i).Value = True Then
                 I2 = i + 1
                 Exit For
             End If
@@ -326,21 +326,21 @@ Partial Public Class frmOrcamentoAuto
                 With dbgFranquias
                     ' A hidden deductible or premium column is stored as 0, whatever its cells
                     ' contain.
-                    cmditens.Parameters("pfranq1").Value = IIf(.Columns("col1FRANQ").Visible, valor(.Item("COL1FRANQ", i).Value), 0)
-                    cmditens.Parameters("pfranq2").Value = IIf(.Columns("col2FRANQ").Visible, valor(.Item("COL2FRANQ", i).Value), 0)
-                    cmditens.Parameters("pfranq3").Value = IIf(.Columns("col3FRANQ").Visible, valor(.Item("COL3FRANQ", i).Value), 0)
-                    cmditens.Parameters("pfranq4").Value = IIf(.Columns("col4FRANQ").Visible, valor(.Item("COL4FRANQ", i).Value), 0)
-                    cmditens.Parameters("pfranq5").Value = IIf(.Columns("col5FRANQ").Visible, valor(.Item("COL5FRANQ", i).Value), 0)
-                    cmditens.Parameters("pfranq6").Value = IIf(.Columns("col6FRANQ").Visible, valor(.Item("COL6FRANQ", i).Value), 0)
+                    cmditens.Parameters("pfranq1").Value = IIf(.Columns("COL1FRANQ").Visible, valor(.Item("COL1FRANQ", i).Value), 0)
+                    cmditens.Parameters("pfranq2").Value = IIf(.Columns("COL2FRANQ").Visible, valor(.Item("COL2FRANQ", i).Value), 0)
+                    cmditens.Parameters("pfranq3").Value = IIf(.Columns("COL3FRANQ").Visible, valor(.Item("COL3FRANQ", i).Value), 0)
+                    cmditens.Parameters("pfranq4").Value = IIf(.Columns("COL4FRANQ").Visible, valor(.Item("COL4FRANQ", i).Value), 0)
+                    cmditens.Parameters("pfranq5").Value = IIf(.Columns("COL5FRANQ").Visible, valor(.Item("COL5FRANQ", i).Value), 0)
+                    cmditens.Parameters("pfranq6").Value = IIf(.Columns("COL6FRANQ").Visible, valor(.Item("COL6FRANQ", i).Value), 0)
                 End With
 
                 With dbgPL
-                    cmditens.Parameters("ppl1").Value = IIf(.Columns("col1PL").Visible, valor(.Item("COL1PL", i).Value), 0)
-                    cmditens.Parameters("ppl2").Value = IIf(.Columns("col2PL").Visible, valor(.Item("COL2PL", i).Value), 0)
-                    cmditens.Parameters("ppl3").Value = IIf(.Columns("col3PL").Visible, valor(.Item("COL3PL", i).Value), 0)
-                    cmditens.Parameters("ppl4").Value = IIf(.Columns("col4PL").Visible, valor(.Item("COL4PL", i).Value), 0)
-                    cmditens.Parameters("ppl5").Value = IIf(.Columns("col5PL").Visible, valor(.Item("COL5PL", i).Value), 0)
-                    cmditens.Parameters("ppl6").Value = IIf(.Columns("col6PL").Visible, valor(.Item("COL6PL", i).Value), 0)
+                    cmditens.Parameters("ppl1").Value = IIf(.Columns("COL1PL").Visible, valor(.Item("COL1PL", i).Value), 0)
+                    cmditens.Parameters("ppl2").Value = IIf(.Columns("COL2PL").Visible, valor(.Item("COL2PL", i).Value), 0)
+                    cmditens.Parameters("ppl3").Value = IIf(.Columns("COL3PL").Visible, valor(.Item("COL3PL", i).Value), 0)
+                    cmditens.Parameters("ppl4").Value = IIf(.Columns("COL4PL").Visible, valor(.Item("COL4PL", i).Value), 0)
+                    cmditens.Parameters("ppl5").Value = IIf(.Columns("COL5PL").Visible, valor(.Item("COL5PL", i).Value), 0)
+                    cmditens.Parameters("ppl6").Value = IIf(.Columns("COL6PL").Visible, valor(.Item("COL6PL", i).Value), 0)
                 End With
 
                 cmditens.ExecuteNonQuery()

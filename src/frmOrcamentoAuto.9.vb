@@ -17,7 +17,7 @@ Partial Public Class frmOrcamentoAuto
         Dim arecomendar As Integer = 0
         For a As Integer = 0 To dbgSel.RowCount - 1
             ' Zero recommended insurers is allowed; only more than one is rejected.
-            If dbgSel("recomendar", a).Value = True Then
+            If dbgSel("RECOMENDAR", a).Value = True Then
                 arecomendar += 1
             End If
         Next

@@ -32,18 +32,17 @@ Partial Public Class frmOrcamentoAuto
     Friend WithEvents obsfranquia As System.Windows.Forms.DataGridViewTextBoxColumn
 
     ''' <summary>
-    ''' A Dim at class level is Private, so only this form can reach ds and dsClientes. Both stay
-    ''' Nothing until something assigns them, and any member access before that throws
-    ''' NullReferenceException.
+    ''' A Dim at class level is Private, so only this form can reach ds and dsClientes. Both are
+    ''' created with the form.
     ''' </summary>
-    Dim ds As DataSet
+    Dim ds As New DataSet
     ''' <summary>
     ''' dsaux and dsVeiculos are Public, so other classes can read or replace them. Like the private
-    ''' data sets, they are Nothing until assigned.
+    ''' data sets, they are created with the form.
     ''' </summary>
-    Public dsaux As DataSet
-    Dim dsClientes As DataSet
-    Public dsVeiculos As DataSet
+    Public dsaux As New DataSet
+    Dim dsClientes As New DataSet
+    Public dsVeiculos As New DataSet
     ''' <summary>
     ''' Both flags start as False when the form is created and keep that value until code sets them.
     ''' </summary>

@@ -178,7 +178,7 @@ Partial Public Class frmOrcamentoPessoas
         ' recomendar is a one-based dbgSel row number, and 0 means no recommendation. For example,
         ' recomendar = 2 ticks row index 1.
         If drorc("recomendar") <> 0 Then
-            dbgSel.Item("recomendar", drorc("recomendar") - 1).Value = True
+            dbgSel.Item("RECOMENDAR", drorc("recomendar") - 1).Value = True
         End If
         lblCodOrc.Text = "Orçamento: " & wn_codorc & " - " & formatdate(drorc("dataorc"))
         wd_dataorcamento = drorc("dataorc")

@@ -69,7 +69,7 @@ Partial Public Class frmOrcamentoPessoas
         cmd.CommandText = "select top 1 cliente,responsavel,depto,fone,fax,email,chktrato,codtrato,pessoa from orcamento where cliente like pcliente + '%'"
 
         cmd.Parameters.Add("pcliente", OleDb.OleDbType.Char)
-        cmd.Parameters("pcliente").Value = dbgClientes.Item("cliente", dbgClientes.CurrentRow.Index).Value
+        cmd.Parameters("pcliente").Value = dbgClientes.Item("CLIENTE", dbgClientes.CurrentRow.Index).Value
 
         Dim da As New OleDb.OleDbDataAdapter(cmd)
         da.Fill(ds)

@@ -92,7 +92,7 @@ Partial Public Class frmOrcamentoPessoas
         ' Only the first recommended plan counts. Its 1-based position is stored, so the third row
         ' gives 3, and 0 means none is recommended.
         For ii = 0 To dbgSel.RowCount - 1
-            If dbgSel.Item("recomendar", ii).Value = True Then
+            If dbgSel.Item("RECOMENDAR", ii).Value = True Then
                 wn_aux = ii + 1
                 Exit For
             End If
@@ -342,12 +342,12 @@ Partial Public Class frmOrcamentoPessoas
 
                 With dbgPL
                     ' Hidden plan columns are saved as 0 instead of their cell contents.
-                    pli.Parameters("ppl1").Value = IIf(.Columns("col1PL").Visible = True, valor(.Item("COL1PL", ii).Value), 0)
-                    pli.Parameters("ppl2").Value = IIf(.Columns("col2PL").Visible = True, valor(.Item("COL2PL", ii).Value), 0)
-                    pli.Parameters("ppl3").Value = IIf(.Columns("col3PL").Visible = True, valor(.Item("COL3PL", ii).Value), 0)
-                    pli.Parameters("ppl4").Value = IIf(.Columns("col4PL").Visible = True, valor(.Item("COL4PL", ii).Value), 0)
-                    pli.Parameters("ppl5").Value = IIf(.Columns("col5PL").Visible = True, valor(.Item("COL5PL", ii).Value), 0)
-                    pli.Parameters("ppl6").Value = IIf(.Columns("col6PL").Visible = True, valor(.Item("COL6PL", ii).Value), 0)
+                    pli.Parameters("ppl1").Value = IIf(.Columns("COL1PL").Visible = True, valor(.Item("COL1PL", ii).Value), 0)
+                    pli.Parameters("ppl2").Value = IIf(.Columns("COL2PL").Visible = True, valor(.Item("COL2PL", ii).Value), 0)
+                    pli.Parameters("ppl3").Value = IIf(.Columns("COL3PL").Visible = True, valor(.Item("COL3PL", ii).Value), 0)
+                    pli.Parameters("ppl4").Value = IIf(.Columns("COL4PL").Visible = True, valor(.Item("COL4PL", ii).Value), 0)
+                    pli.Parameters("ppl5").Value = IIf(.Columns("COL5PL").Visible = True, valor(.Item("COL5PL", ii).Value), 0)
+                    pli.Parameters("ppl6").Value = IIf(.Columns("COL6PL").Visible = True, valor(.Item("COL6PL", ii).Value), 0)
                 End With
 
 

@@ -18,7 +18,7 @@ Partial Public Class frmOrcamentoPessoas
         For i = 0 To dbgSel.RowCount - 1
             ' More than one recommended insurer fails the check. Having none recommended is
             ' allowed.
-            If dbgSel.Item("recomendar", i).Value = True Then
+            If dbgSel.Item("RECOMENDAR", i).Value = True Then
                 ctreco = ctreco + 1
             End If
         Next

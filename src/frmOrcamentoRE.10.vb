@@ -27,7 +27,7 @@ Partial Public Class frmOrcamentoRE
         'Consiste se apenas uma seguradora foi marcada para recomendação
         For i = 0 To dbgSel.RowCount - 1
             ' Recommending no insurer is allowed. Only more than one recommendation is rejected.
-            If dbgSel("recomendar", i).Value = True Then
+            If dbgSel("RECOMENDAR", i).Value = True Then
                 n_reg = n_reg + 1
             End If
         Next

@@ -177,7 +177,7 @@ Partial Public Class frmOrcamentoRE
             ' recomendar is stored one-based, and 0 means no product is recommended. For example,
             ' 2 ticks the second dbgSel row.
             If .Item("recomendar") <> 0 Then
-                dbgSel("recomendar", .Item("recomendar") - 1).Value = True
+                dbgSel("RECOMENDAR", .Item("recomendar") - 1).Value = True
             End If
             lblCodOrc.Text = "Orçamento: " & wn_codorc & " - " & formatdate(.Item("dataorc"))
             wd_dataorcamento = .Item("dataorc")

@@ -50,7 +50,7 @@ Partial Public Class frmOrcamentoRE
         dbgClientes.Rows.Clear()
         For l_x = 0 To dsClientes.Tables(0).Rows.Count - 1
             dbgClientes.Rows.Add()
-            dbgClientes("Cliente", l_x).Value = dsClientes.Tables(0).Rows(l_x).Item("Cliente")
+            dbgClientes("CLIENTE", l_x).Value = dsClientes.Tables(0).Rows(l_x).Item("Cliente")
         Next l_x
         carrega_clientes = True
     End Function
@@ -71,7 +71,7 @@ Partial Public Class frmOrcamentoRE
         cmd.CommandText = "select top 1 cliente,responsavel,depto,fone,fax,email,chktrato,codtrato,pessoa from orcamento where cliente like pcliente + '%'"
         cmd.Parameters.Add("pcliente", OleDbType.Char)
 
-        cmd.Parameters("pcliente").Value = dbgClientes("cliente", dbgClientes.CurrentRow.Index).Value
+        cmd.Parameters("pcliente").Value = dbgClientes("CLIENTE", dbgClientes.CurrentRow.Index).Value
         da = New OleDbDataAdapter(cmd)
         da.Fill(ds_cliente)
         cn.Close()
@@ -551,11 +551,11 @@ Partial Public Class frmOrcamentoRE
 
     End Sub
 
-    Private Sub txtItem_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtItem_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtItem.KeyPress
         e.Handled = so_numeros(e, txtItem)
         muda_enter(e, txtBem)
     End Sub
-    Private Sub txtItem_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtItem_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtItem.LostFocus
         txtItem.Text = strzero(txtItem.Text, 5)
     End Sub
 

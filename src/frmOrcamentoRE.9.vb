@@ -79,7 +79,7 @@ Partial Public Class frmOrcamentoRE
         ' none. For example, a mark on the third row saves 3. Because the variable is a Byte, the
         ' value cannot exceed 255.
         For wi_item = 0 To dbgSel.RowCount - 1
-            If dbgSel.Item("recomendar", wi_item).Value = True Then
+            If dbgSel.Item("RECOMENDAR", wi_item).Value = True Then
                 wc_produto = 1 + wi_item
                 Exit For
             End If
@@ -337,12 +337,12 @@ Partial Public Class frmOrcamentoRE
                 With dbgPL
                     ' Each item has six sum-insured columns. A hidden column is saved as 0 rather
                     ' than whatever the cell holds.
-                    cmd15.Parameters("ppl1").Value = IIf(.Columns("col1PL").Visible = True, valor(.Item("COL1PL", wi_item).Value), 0)
-                    cmd15.Parameters("ppl2").Value = IIf(.Columns("col2PL").Visible = True, valor(.Item("COL2PL", wi_item).Value), 0)
-                    cmd15.Parameters("ppl3").Value = IIf(.Columns("col3PL").Visible = True, valor(.Item("COL3PL", wi_item).Value), 0)
-                    cmd15.Parameters("ppl4").Value = IIf(.Columns("col4PL").Visible = True, valor(.Item("COL4PL", wi_item).Value), 0)
-                    cmd15.Parameters("ppl5").Value = IIf(.Columns("col5PL").Visible = True, valor(.Item("COL5PL", wi_item).Value), 0)
-                    cmd15.Parameters("ppl6").Value = IIf(.Columns("col6PL").Visible = True, valor(.Item("COL6PL", wi_item).Value), 0)
+                    cmd15.Parameters("ppl1").Value = IIf(.Columns("COL1PL").Visible = True, valor(.Item("COL1PL", wi_item).Value), 0)
+                    cmd15.Parameters("ppl2").Value = IIf(.Columns("COL2PL").Visible = True, valor(.Item("COL2PL", wi_item).Value), 0)
+                    cmd15.Parameters("ppl3").Value = IIf(.Columns("COL3PL").Visible = True, valor(.Item("COL3PL", wi_item).Value), 0)
+                    cmd15.Parameters("ppl4").Value = IIf(.Columns("COL4PL").Visible = True, valor(.Item("COL4PL", wi_item).Value), 0)
+                    cmd15.Parameters("ppl5").Value = IIf(.Columns("COL5PL").Visible = True, valor(.Item("COL5PL", wi_item).Value), 0)
+                    cmd15.Parameters("ppl6").Value = IIf(.Columns("COL6PL").Visible = True, valor(.Item("COL6PL", wi_item).Value), 0)
                 End With
 
                 cmd15.ExecuteNonQuery()

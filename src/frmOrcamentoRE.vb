@@ -137,16 +137,15 @@ Partial Public Class frmOrcamentoRE
 #End Region
 
     ''' <summary>
-    ''' A class-level Dim is Private. ds and dsClientes start as Nothing, so any member access on
-    ''' them before they are assigned throws a NullReferenceException.
+    ''' A class-level Dim is Private. ds and dsClientes are created with the form.
     ''' </summary>
-    Dim ds As DataSet
+    Dim ds As New DataSet
     ''' <summary>
     ''' dsaux is Public, unlike the other data sets here, so code outside this form can read it or
-    ''' assign a different DataSet to it. It also starts as Nothing until something assigns it.
+    ''' assign a different DataSet to it. It is also created with the form.
     ''' </summary>
-    Public dsaux As DataSet
-    Dim dsClientes As DataSet
+    Public dsaux As New DataSet
+    Dim dsClientes As New DataSet
     ''' <summary>
     ''' Both Boolean flags in this group start as False until code sets them.
     ''' </summary>

@@ -98,7 +98,7 @@ Partial Public Class frmOrcamentoSaude
         ' none; for example, 2 checks dbgSel row 1. It needs at least that many product rows
         ' loaded above.
         If RwOrc.Item("recomendar") <> 0 Then
-            dbgSel.Item("recomendar", RwOrc.Item("recomendar") - 1).Value = True
+            dbgSel.Item("RECOMENDAR", RwOrc.Item("recomendar") - 1).Value = True
         End If
 
         lblCodOrc.Text = "Orçamento: " & wn_codorc & " - " & formatdate(RwOrc.Item("dataorc"))

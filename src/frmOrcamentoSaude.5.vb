@@ -18,7 +18,7 @@ Partial Public Class frmOrcamentoSaude
         cmd.CommandText = "select top 1 cliente,responsavel,depto,fone,fax," & _
                    "email,chktrato,codtrato,pessoa from orcamento where cliente like pcliente + '%'"
         cmd.Parameters.Add("pcliente", OleDbType.Char)
-        cmd.Parameters("pcliente").Value = dbgClientes.Item("cliente", dbgClientes.CurrentRow.Index).Value
+        cmd.Parameters("pcliente").Value = dbgClientes.Item("CLIENTE", dbgClientes.CurrentRow.Index).Value
         da = New OleDbDataAdapter(cmd)
         da.Fill(ds)
         cn.Close()

@@ -91,7 +91,7 @@ Partial Public Class frmOrcamentoSaude
         cmd.Parameters("ptipocobertura").Value = IIf(optCoberturaPadrao.Checked, 1, 2)
         Dim wn_validasel As Byte = 0
         For ln_x = 0 To dbgSel.RowCount - 1
-            If dbgSel("recomendar", ln_x).Value = True Then
+            If dbgSel("RECOMENDAR", ln_x).Value = True Then
                 ' Stores the 1-based position of the first product marked as recommended, or 0
                 ' when none is; for example, a flag on the third dbgSel row stores 3.
                 wn_validasel = CByte(ln_x + 1)
@@ -320,12 +320,12 @@ Partial Public Class frmOrcamentoSaude
                 With dbgPL
                     ' dbgPL row ln_x must belong to the same person as dbgBens row ln_x; a hidden
                     ' plan column is saved as 0.
-                    cmdItens.Parameters("ppl1").Value = IIf(.Columns("col1PL").Visible = True, valor(.Item("COL1PL", ln_x).Value), 0)
-                    cmdItens.Parameters("ppl2").Value = IIf(.Columns("col2PL").Visible = True, valor(.Item("COL2PL", ln_x).Value), 0)
-                    cmdItens.Parameters("ppl3").Value = IIf(.Columns("col3PL").Visible = True, valor(.Item("COL3PL", ln_x).Value), 0)
-                    cmdItens.Parameters("ppl4").Value = IIf(.Columns("col4PL").Visible = True, valor(.Item("COL4PL", ln_x).Value), 0)
-                    cmdItens.Parameters("ppl5").Value = IIf(.Columns("col5PL").Visible = True, valor(.Item("COL5PL", ln_x).Value), 0)
-                    cmdItens.Parameters("ppl6").Value = IIf(.Columns("col6PL").Visible = True, valor(.Item("COL6PL", ln_x).Value), 0)
+                    cmdItens.Parameters("ppl1").Value = IIf(.Columns("COL1PL").Visible = True, valor(.Item("COL1PL", ln_x).Value), 0)
+                    cmdItens.Parameters("ppl2").Value = IIf(.Columns("COL2PL").Visible = True, valor(.Item("COL2PL", ln_x).Value), 0)
+                    cmdItens.Parameters("ppl3").Value = IIf(.Columns("COL3PL").Visible = True, valor(.Item("COL3PL", ln_x).Value), 0)
+                    cmdItens.Parameters("ppl4").Value = IIf(.Columns("COL4PL").Visible = True, valor(.Item("COL4PL", ln_x).Value), 0)
+                    cmdItens.Parameters("ppl5").Value = IIf(.Columns("COL5PL").Visible = True, valor(.Item("COL5PL", ln_x).Value), 0)
+                    cmdItens.Parameters("ppl6").Value = IIf(.Columns("COL6PL").Visible = True, valor(.Item("COL6PL", ln_x).Value), 0)
                 End With
                 cmdItens.ExecuteNonQuery()
 

@@ -24,7 +24,7 @@ Partial Public Class frmOrcamentoSaude
         wn_recomenda = 0
 
         For ln_linha = 0 To dbgSel.RowCount - 1
-            If dbgSel("recomendar", ln_linha).Value = True Then
+            If dbgSel("RECOMENDAR", ln_linha).Value = True Then
                 wn_recomenda = wn_recomenda + 1
             End If
         Next
