@@ -62,6 +62,7 @@ Partial Class frmPrincipal
         Dim ListViewItem34 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem("Limpeza", "Lixeira.png")
         Dim ListViewItem35 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem("Backup", "Floppy.png")
         Dim ListViewItem36 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem("Senha de Limpeza", "Senha.png")
+        Dim ListViewItem43 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem("Senha de Liberação", "Senha.png")
         Dim ListViewItem37 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem("Restaurar Backup", "Floppy.png")
         Dim ListViewItem38 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem("Cliente WinSeg", "clientewinseg.png")
         Dim ListViewItem39 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem("Cliente SegFlex/ConecSeg", "Visualizar.png")
@@ -381,6 +382,8 @@ Partial Class frmPrincipal
         ListViewItem35.Tag = "lstBackup"
         ListViewItem36.Group = ListViewGroup7
         ListViewItem36.Tag = "lstSenhaLimpeza"
+        ListViewItem43.Group = ListViewGroup7
+        ListViewItem43.Tag = "lstLiberacao"
         ListViewItem37.Group = ListViewGroup7
         ListViewItem37.Tag = "lstRestaurar"
         ListViewItem38.Group = ListViewGroup7
@@ -393,7 +396,7 @@ Partial Class frmPrincipal
         ListViewItem41.Tag = "lstCompacta"
         ListViewItem42.Group = ListViewGroup7
         ListViewItem42.Tag = "lstDesconectar"
-        Me.lstManutencao.Items.AddRange(New System.Windows.Forms.ListViewItem() {ListViewItem34, ListViewItem35, ListViewItem36, ListViewItem37, ListViewItem38, ListViewItem39, ListViewItem40, ListViewItem41, ListViewItem42})
+        Me.lstManutencao.Items.AddRange(New System.Windows.Forms.ListViewItem() {ListViewItem34, ListViewItem35, ListViewItem36, ListViewItem43, ListViewItem37, ListViewItem38, ListViewItem39, ListViewItem40, ListViewItem41, ListViewItem42})
         Me.lstManutencao.LargeImageList = Me.imgList
         Me.lstManutencao.Location = New System.Drawing.Point(0, 0)
         Me.lstManutencao.Name = "lstManutencao"

@@ -76,7 +76,8 @@ CREATE TABLE parametros (
     chkcoluna                INT DEFAULT 0,  -- Access: Integer
     recomendar               VARCHAR(255) COLLATE NOCASE DEFAULT '',  -- Access: Text; text, unlike orcamento.recomendar (int)
     frasesemjuros            VARCHAR(1) COLLATE NOCASE DEFAULT 'N',  -- Access: Text
-    tolerancia               DOUBLE DEFAULT 0  -- Access: Currency/Double
+    tolerancia               DOUBLE DEFAULT 0,  -- Access: Currency/Double
+    senhalimpeza             VARCHAR(50) COLLATE NOCASE DEFAULT ''  -- Access: Text; cleanup password (criptSenha)
 );
 
 -- Licence / registration state; loaded into dsParametros (not in demo build).  Key: single row, no key

@@ -1,0 +1,122 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmSenhaLiberacao
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.lblRegistro = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.txtSenha = New System.Windows.Forms.TextBox()
+        Me.cmdConfirma = New System.Windows.Forms.Button()
+        Me.cmdSair = New System.Windows.Forms.Button()
+        Me.cmdAjuda = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(12, 15)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(0, 0)
+        Me.Label1.AutoSize = True
+        Me.Label1.Text = "Número do registro"
+        '
+        'lblRegistro
+        '
+        Me.lblRegistro.Location = New System.Drawing.Point(130, 15)
+        Me.lblRegistro.Name = "lblRegistro"
+        Me.lblRegistro.Size = New System.Drawing.Size(0, 0)
+        Me.lblRegistro.AutoSize = True
+        Me.lblRegistro.Text = ""
+        '
+        'Label2
+        '
+        Me.Label2.Location = New System.Drawing.Point(12, 45)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(0, 0)
+        Me.Label2.AutoSize = True
+        Me.Label2.Text = "Senha de liberação"
+        '
+        'txtSenha
+        '
+        Me.txtSenha.Location = New System.Drawing.Point(130, 42)
+        Me.txtSenha.Name = "txtSenha"
+        Me.txtSenha.Size = New System.Drawing.Size(275, 20)
+        Me.txtSenha.TabIndex = 0
+        Me.txtSenha.MaxLength = 50
+        '
+        'cmdConfirma
+        '
+        Me.cmdConfirma.Location = New System.Drawing.Point(12, 85)
+        Me.cmdConfirma.Name = "cmdConfirma"
+        Me.cmdConfirma.Size = New System.Drawing.Size(61, 40)
+        Me.cmdConfirma.TabIndex = 1
+        Me.cmdConfirma.Text = "Confirma"
+        Me.cmdConfirma.UseVisualStyleBackColor = True
+        '
+        'cmdSair
+        '
+        Me.cmdSair.Location = New System.Drawing.Point(78, 85)
+        Me.cmdSair.Name = "cmdSair"
+        Me.cmdSair.Size = New System.Drawing.Size(61, 40)
+        Me.cmdSair.TabIndex = 2
+        Me.cmdSair.Text = "Sair"
+        Me.cmdSair.UseVisualStyleBackColor = True
+        '
+        'cmdAjuda
+        '
+        Me.cmdAjuda.Location = New System.Drawing.Point(144, 85)
+        Me.cmdAjuda.Name = "cmdAjuda"
+        Me.cmdAjuda.Size = New System.Drawing.Size(61, 40)
+        Me.cmdAjuda.TabIndex = 3
+        Me.cmdAjuda.Text = "Ajuda"
+        Me.cmdAjuda.UseVisualStyleBackColor = True
+        '
+        'frmSenhaLiberacao
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 14.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(420, 140)
+        Me.Controls.Add(Me.cmdAjuda)
+        Me.Controls.Add(Me.cmdSair)
+        Me.Controls.Add(Me.cmdConfirma)
+        Me.Controls.Add(Me.txtSenha)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.lblRegistro)
+        Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmSenhaLiberacao"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Senha de Liberação"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lblRegistro As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtSenha As System.Windows.Forms.TextBox
+    Friend WithEvents cmdConfirma As System.Windows.Forms.Button
+    Friend WithEvents cmdSair As System.Windows.Forms.Button
+    Friend WithEvents cmdAjuda As System.Windows.Forms.Button
+End Class
