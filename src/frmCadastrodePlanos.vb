@@ -76,8 +76,8 @@ Public Class frmCadastrodePlanos
                 ' connection.
                 wr_verifica.Close()
 
-                dbg("CODIGO", wn_indice).Value = .Item("codigo_pro")
-                dbg("ORDEM", wn_indice).Value = .Item("ordem_pro")
+                dbg("codigo", wn_indice).Value = .Item("codigo_pro")
+                dbg("ordem", wn_indice).Value = .Item("ordem_pro")
 
             End With
 

@@ -61,7 +61,7 @@ Public Class frmCadastrodeProdutos
             dbg.Item("PRODUTO", A).Value = rowEscolhas.Item("descricao_pro")
             cm_01.Parameters("pcodproduto").Value = rowEscolhas.Item("codigo_pro")
             ' Only the value 1 shows "SIM". Anything else shows "NÃO".
-            If rowEscolhas.Item("exibirnomeproduto") = 1 Then dbg.Item("exibirnomeproduto", A).Value = "SIM" Else dbg.Item("exibirnomeproduto", A).Value = "NÃO"
+            If rowEscolhas.Item("exibirnomeproduto") = 1 Then dbg.Item("EXIBIRNOMEPRODUTO", A).Value = "SIM" Else dbg.Item("EXIBIRNOMEPRODUTO", A).Value = "NÃO"
             ' One existence query runs per product row. The reader must be closed before the next
             ' ExecuteReader on the same connection.
             dr = cm_01.ExecuteReader

@@ -48,8 +48,8 @@ Public Class frmClausulas
                         dbg.Item("PADRAO", x).Value = False
                 End Select
                 dbg.Item("NOME", x).Value = .Item("DESCRICAO")
-                dbg.Item("CODIGO", x).Value = .Item("CODIGO")
-                dbg.Item("ORDEM", x).Value = .Item("ORDEM")
+                dbg.Item("codigo", x).Value = .Item("CODIGO")
+                dbg.Item("ordem", x).Value = .Item("ORDEM")
             End With
 
         Next

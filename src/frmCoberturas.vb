@@ -56,8 +56,8 @@ Public Class frmCoberturas
                     End If
                 End If
 
-                dbg.Item("CODIGO", i).Value = .Item("CODIGO")
-                dbg.Item("ORDEM", i).Value = .Item("ORDEM")
+                dbg.Item("codigo", i).Value = .Item("CODIGO")
+                dbg.Item("ordem", i).Value = .Item("ORDEM")
             End With
         Next
 

@@ -21,7 +21,7 @@ Public Class frmConfigParcelas
                     ' li_sel is a Byte, so source row indexes run from 0 to 255.
                     For li_sel = 0 To .Rows.Count - 1
                         ' Only offers whose tipoparcela is "O" are listed.
-                        If .Item("tipoparcela", li_sel).Value = "O" Then
+                        If .Item("TIPOPARCELA", li_sel).Value = "O" Then
                             dbgSel.Rows.Add()
                             dbgSel.Item("SEGURADORASEL", dbgSel.Rows.Count - 1).Value = .Item("SEGURADORASEL", li_sel).Value
                             dbgSel.Item("PRODUTOSEL", dbgSel.Rows.Count - 1).Value = .Item("PRODUTOSEL", li_sel).Value
@@ -41,7 +41,7 @@ Public Class frmConfigParcelas
             Case "R"
                 With frmOrcamentoRE.dbgSel
                     For li_sel = 0 To .Rows.Count - 1
-                        If .Item("tipoparcela", li_sel).Value = "O" Then
+                        If .Item("TIPOPARCELA", li_sel).Value = "O" Then
                             dbgSel.Rows.Add()
                             dbgSel.Item("SEGURADORASEL", dbgSel.Rows.Count - 1).Value = .Item("SEGURADORASEL", li_sel).Value
                             dbgSel.Item("PRODUTOSEL", dbgSel.Rows.Count - 1).Value = .Item("PRODUTOSEL", li_sel).Value
@@ -58,7 +58,7 @@ Public Class frmConfigParcelas
             Case "P"
                 With frmOrcamentoPessoas.dbgSel
                     For li_sel = 0 To .Rows.Count - 1
-                        If .Item("tipoparcela", li_sel).Value = "O" Then
+                        If .Item("TIPOPARCELA", li_sel).Value = "O" Then
                             dbgSel.Rows.Add()
                             dbgSel.Item("SEGURADORASEL", dbgSel.Rows.Count - 1).Value = .Item("SEGURADORASEL", li_sel).Value
                             dbgSel.Item("PRODUTOSEL", dbgSel.Rows.Count - 1).Value = .Item("PRODUTOSEL", li_sel).Value

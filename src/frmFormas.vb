@@ -47,8 +47,8 @@ Public Class frmFormas
             dbg("NOME", lin).Value = myDataRow("DESCRICAO")
             dbg("PARCELAS", lin).Value = myDataRow("QTD")
             ' The hidden codigo and ordem columns are the names passed to the move helpers.
-            dbg("CODIGO", lin).Value = myDataRow("CODIGO")
-            dbg("ORDEM", lin).Value = myDataRow("ORDEM")
+            dbg("codigo", lin).Value = myDataRow("CODIGO")
+            dbg("ordem", lin).Value = myDataRow("ORDEM")
 
             myDataRow = Nothing
 

@@ -64,8 +64,8 @@ Public Class frmObs
                 Else
                     dbg("RAMO", i).Value = .Item("NOMERAMO")
                 End If
-                dbg("CODOBS", i).Value = .Item("CODOBS")
-                dbg("ORDEM", i).Value = .Item("ORDEM")
+                dbg("codobs", i).Value = .Item("CODOBS")
+                dbg("ordem", i).Value = .Item("ORDEM")
             End With
         Next
         dbg.Select()

@@ -47,9 +47,8 @@ Public Class frmRamosSelecionar
         '
         dbgRamos.SelectionMode = DataGridViewSelectionMode.FullRowSelect
         '
-        Using fontNormal As New Font(dbgRamos.DefaultCellStyle.Font.FontFamily, 7, FontStyle.Regular)
-            dbgRamos.Columns(1).DefaultCellStyle.Font = fontNormal
-        End Using
+        Dim fontNormal As New Font(dbgRamos.DefaultCellStyle.Font.FontFamily, 7, FontStyle.Regular)
+        dbgRamos.Columns(1).DefaultCellStyle.Font = fontNormal
         dbgRamos.RowHeadersVisible = False
         Dim stylAlternate As New DataGridViewCellStyle()
         stylAlternate.BackColor = Color.Beige

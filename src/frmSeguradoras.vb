@@ -50,8 +50,8 @@ Public Class frmSeguradoras
                 End If
 
                 'Parâmetros ocultos
-                dbgSeguradoras.Item("CODIGO", i).Value = .Item("CODIGO")
-                dbgSeguradoras.Item("ORDEM", i).Value = .Item("ORDEM")
+                dbgSeguradoras.Item("codigo", i).Value = .Item("CODIGO")
+                dbgSeguradoras.Item("ordem", i).Value = .Item("ORDEM")
             End With
         Next i
 
