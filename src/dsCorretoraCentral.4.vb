@@ -320,8 +320,9 @@ Partial Module dsCorretoraCentral
             .celObsDes.BackColor = Drawing.Color.FromName(ds.Tables("corretora").Rows(0).Item("corceldes"))
             .celObsDes.BorderColor = Drawing.Color.FromName(ds.Tables("corretora").Rows(0).Item("corborda"))
         End With
-        ' The data source is bound only after every cell is formatted, then the preview opens.
-        ofrm.DataSource = ds
+        ' The data is handed over only after every cell is formatted, then the preview opens. The
+        ' report and each of its bands read DsDados1, so the quote's rows go into it.
+        ofrm.DsDados1.Merge(ds)
         ofrm.ShowPreview()
         Return True
     End Function
