@@ -520,4 +520,8 @@ INSERT INTO apoiobonus (codigo, descricao, ordem) VALUES
     ('4', 'CLASSE 4', 4), ('5', 'CLASSE 5', 5), ('6', 'CLASSE 6', 6), ('7', 'CLASSE 7', 7),
     ('8', 'CLASSE 8', 8), ('9', 'CLASSE 9', 9), ('10', 'CLASSE 10', 10);
 
+-- Help topics: the page of the help site that each form's help opens (frmHelp).
+INSERT INTO help (nomeformulario, nomehtm, obs) VALUES
+    ('frmPrincipal', 'principal', 'Manual do Usuário');
+
 COMMIT;
