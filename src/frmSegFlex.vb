@@ -1,49 +1,31 @@
 ''' <summary>
 ''' Link to SegFlex/ConecSeg: chooses the program's folder (the quote forms read its db\sfdb.mdb
-''' or db\conecdb.mdb), kept in parametros.pastasegflex and in wc_pastasegflex. An empty folder
-''' removes the link, and the quote forms hide their "Cliente SegFlex" button.
+''' or db\conecdb.mdb), kept in parametros.pastasegflex and in wc_pastasegflex, as frmWinSeg does
+''' for WinSeg. An empty folder removes the link, and the quote forms hide their "Cliente SegFlex"
+''' button.
 ''' </summary>
 Public Class frmSegFlex
+    Inherits frmWinSeg
 
-    Private Sub frmSegFlex_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        txtPasta.Text = wc_pastasegflex
+    Public Sub New()
+        Me.Label1.Text = "Pasta do SegFlex"
+        Me.fbdPasta.Description = "Selecione a pasta do SegFlex ou do ConecSeg."
+        Me.Name = "frmSegFlex"
+        Me.Text = "Cliente SegFlex/ConecSeg"
     End Sub
 
-    Private Sub cmdBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBuscar.Click
-        If fbdPasta.ShowDialog() = DialogResult.OK Then
-            txtPasta.Text = fbdPasta.SelectedPath
-        End If
-    End Sub
+    Protected Overrides ReadOnly Property coluna() As String
+        Get
+            Return "pastasegflex"
+        End Get
+    End Property
 
-    Private Sub cmdSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSalvar.Click
-        Dim comando As New OleDb.OleDbCommand
-        comando.Connection = cn
-        comando.CommandText = "update parametros set pastasegflex=@ppastasegflex"
-        comando.Parameters.Add("ppastasegflex", OleDb.OleDbType.VarChar)
-        comando.Parameters("ppastasegflex").Value = Trim(txtPasta.Text)
-
-        cn.Open()
-        Dim transacao As OleDb.OleDbTransaction = cn.BeginTransaction()
-        comando.Transaction = transacao
-        Try
-            comando.ExecuteNonQuery()
-            transacao.Commit()
-            cn.Close()
-            wc_pastasegflex = Trim(txtPasta.Text)
-            Me.Dispose()
-        Catch ex As Exception
-            transacao.Rollback()
-            cn.Close()
-            mensagem_erro2(Err.Description, Err.GetException.ToString, Err.Number)
-        End Try
-    End Sub
-
-    Private Sub cmdSair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSair.Click
-        Me.Dispose()
-    End Sub
-
-    Private Sub cmdAjuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAjuda.Click
-        wc_formhelp = Me.Name.ToString
-        frmHelp.Show()
-    End Sub
+    Protected Overrides Property pasta() As String
+        Get
+            Return wc_pastasegflex
+        End Get
+        Set(ByVal value As String)
+            wc_pastasegflex = value
+        End Set
+    End Property
 End Class

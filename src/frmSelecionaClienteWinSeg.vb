@@ -1,17 +1,21 @@
 Public Class frmSelecionaClienteWinSeg
-    Dim cnWinSeg As New OleDb.OleDbConnection
+    Dim cnClientes As New OleDb.OleDbConnection
     Dim dsClientes As DataSet = New DataSet
 
     Private Sub frmSelecionaClienteWinSeg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' O banco de dados é o do programa WinSeg, na pasta escolhida em Manutenção.
-        cnWinSeg.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(wc_pastawinseg, "dados.mdb")
+        cnClientes.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & banco_clientes()
         carrega_clientes()
     End Sub
+
+    ' O banco de dados é o do programa WinSeg, na pasta escolhida em Manutenção; frmSelecionaClienteSegFlex escolhe o do seu programa.
+    Protected Overridable Function banco_clientes() As String
+        Return IO.Path.Combine(wc_pastawinseg, "dados.mdb")
+    End Function
 
     Function carrega_clientes()
         Dim cmd As New OleDb.OleDbCommand
 
-        cmd.Connection = cnWinSeg
+        cmd.Connection = cnClientes
         cmd.CommandText = "select nome,tipopessoa,contato,departamento,telefone,fax,email from clientes where nome like @pnome order by nome"
         cmd.Parameters.Add("pnome", OleDb.OleDbType.Char)
         cmd.Parameters("pnome").Value = Trim(txtNome.Text) & "%"
@@ -19,7 +23,7 @@ Public Class frmSelecionaClienteWinSeg
         dsClientes.Clear()
         Dim adapter As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter(cmd)
         adapter.Fill(dsClientes)
-        cnWinSeg.Close()
+        cnClientes.Close()
 
         dbgClientes.DataSource = dsClientes.Tables(0)
         dbgClientes.Columns(0).HeaderText = "Cliente"

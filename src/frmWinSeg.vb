@@ -6,7 +6,7 @@
 Public Class frmWinSeg
 
     Private Sub frmWinSeg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        txtPasta.Text = wc_pastawinseg
+        txtPasta.Text = pasta
     End Sub
 
     Private Sub cmdBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBuscar.Click
@@ -18,9 +18,9 @@ Public Class frmWinSeg
     Private Sub cmdSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSalvar.Click
         Dim comando As New OleDb.OleDbCommand
         comando.Connection = cn
-        comando.CommandText = "update parametros set pastawinseg=@ppastawinseg"
-        comando.Parameters.Add("ppastawinseg", OleDb.OleDbType.VarChar)
-        comando.Parameters("ppastawinseg").Value = Trim(txtPasta.Text)
+        comando.CommandText = "update parametros set " & coluna & "=@ppasta"
+        comando.Parameters.Add("ppasta", OleDb.OleDbType.VarChar)
+        comando.Parameters("ppasta").Value = Trim(txtPasta.Text)
 
         cn.Open()
         Dim transacao As OleDb.OleDbTransaction = cn.BeginTransaction()
@@ -29,7 +29,7 @@ Public Class frmWinSeg
             comando.ExecuteNonQuery()
             transacao.Commit()
             cn.Close()
-            wc_pastawinseg = Trim(txtPasta.Text)
+            pasta = Trim(txtPasta.Text)
             Me.Dispose()
         Catch ex As Exception
             transacao.Rollback()
@@ -46,4 +46,20 @@ Public Class frmWinSeg
         wc_formhelp = Me.Name.ToString
         frmHelp.Show()
     End Sub
+
+    ' A coluna de parametros e a variável que guardam a pasta; frmSegFlex guarda a sua nas dele.
+    Protected Overridable ReadOnly Property coluna() As String
+        Get
+            Return "pastawinseg"
+        End Get
+    End Property
+
+    Protected Overridable Property pasta() As String
+        Get
+            Return wc_pastawinseg
+        End Get
+        Set(ByVal value As String)
+            wc_pastawinseg = value
+        End Set
+    End Property
 End Class
