@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 Public Class frmConfiguraProduto
 
     Dim wn_codproduto As Integer
@@ -17,23 +15,23 @@ Public Class frmConfiguraProduto
 
         ' What "Limpar Parâmetros" resets: the product's remarks and its default deductible text
         ' per coverage of the branch.
-        Dim cmdProduto As New OleDbCommand("select obs1,obs2 from produto where codigo=@pcodigo", cn)
-        cmdProduto.Parameters.Add("pcodigo", OleDbType.Integer)
+        Dim cmdProduto As New OleDb.OleDbCommand("select obs1,obs2 from produto where codigo=@pcodigo", cn)
+        cmdProduto.Parameters.Add("pcodigo", OleDb.OleDbType.Integer)
         cmdProduto.Parameters("pcodigo").Value = wn_codproduto
 
-        Dim cmdCoberturas As New OleDbCommand("select codigo,descricao from coberturas where ramo=@pramo order by ordem", cn)
-        cmdCoberturas.Parameters.Add("pramo", OleDbType.Integer)
+        Dim cmdCoberturas As New OleDb.OleDbCommand("select codigo,descricao from coberturas where ramo=@pramo order by ordem", cn)
+        cmdCoberturas.Parameters.Add("pramo", OleDb.OleDbType.Integer)
         cmdCoberturas.Parameters("pramo").Value = wn_codramo
 
-        Dim cmdFranquia As New OleDbCommand("select descrfranquia from prod_franquia where produto=@pproduto and codcobertura=@pcodcobertura", cn)
-        cmdFranquia.Parameters.Add("pproduto", OleDbType.Integer)
-        cmdFranquia.Parameters.Add("pcodcobertura", OleDbType.Integer)
+        Dim cmdFranquia As New OleDb.OleDbCommand("select descrfranquia from prod_franquia where produto=@pproduto and codcobertura=@pcodcobertura", cn)
+        cmdFranquia.Parameters.Add("pproduto", OleDb.OleDbType.Integer)
+        cmdFranquia.Parameters.Add("pcodcobertura", OleDb.OleDbType.Integer)
         cmdFranquia.Parameters("pproduto").Value = wn_codproduto
 
         dsCoberturas.Clear()
-        Dim da As New OleDbDataAdapter(cmdCoberturas)
+        Dim da As New OleDb.OleDbDataAdapter(cmdCoberturas)
         cn.Open()
-        Dim dr As OleDbDataReader = cmdProduto.ExecuteReader
+        Dim dr As OleDb.OleDbDataReader = cmdProduto.ExecuteReader
         If dr.Read Then
             txtObs1.Text = dr("obs1").ToString
             txtObs2.Text = dr("obs2").ToString
@@ -56,28 +54,28 @@ Public Class frmConfiguraProduto
     Private Sub cmdSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSalvar.Click
         dbg.EndEdit()
 
-        Dim cmdProduto As New OleDbCommand("update produto set obs1=@pobs1,obs2=@pobs2 where codigo=@pcodigo", cn)
-        cmdProduto.Parameters.Add("pobs1", OleDbType.VarChar)
-        cmdProduto.Parameters.Add("pobs2", OleDbType.VarChar)
-        cmdProduto.Parameters.Add("pcodigo", OleDbType.Integer)
+        Dim cmdProduto As New OleDb.OleDbCommand("update produto set obs1=@pobs1,obs2=@pobs2 where codigo=@pcodigo", cn)
+        cmdProduto.Parameters.Add("pobs1", OleDb.OleDbType.VarChar)
+        cmdProduto.Parameters.Add("pobs2", OleDb.OleDbType.VarChar)
+        cmdProduto.Parameters.Add("pcodigo", OleDb.OleDbType.Integer)
         cmdProduto.Parameters("pobs1").Value = Trim(txtObs1.Text)
         cmdProduto.Parameters("pobs2").Value = Trim(txtObs2.Text)
         cmdProduto.Parameters("pcodigo").Value = wn_codproduto
 
-        Dim cmdDeleta As New OleDbCommand("delete from prod_franquia where produto=@pproduto", cn)
-        cmdDeleta.Parameters.Add("pproduto", OleDbType.Integer)
+        Dim cmdDeleta As New OleDb.OleDbCommand("delete from prod_franquia where produto=@pproduto", cn)
+        cmdDeleta.Parameters.Add("pproduto", OleDb.OleDbType.Integer)
         cmdDeleta.Parameters("pproduto").Value = wn_codproduto
 
-        Dim cmdInsere As New OleDbCommand("insert into prod_franquia (produto,codcobertura,seguradora,descrfranquia) values (@pproduto,@pcodcobertura,@pseguradora,@pdescrfranquia)", cn)
-        cmdInsere.Parameters.Add("pproduto", OleDbType.Integer)
-        cmdInsere.Parameters.Add("pcodcobertura", OleDbType.Integer)
-        cmdInsere.Parameters.Add("pseguradora", OleDbType.Integer)
-        cmdInsere.Parameters.Add("pdescrfranquia", OleDbType.VarChar)
+        Dim cmdInsere As New OleDb.OleDbCommand("insert into prod_franquia (produto,codcobertura,seguradora,descrfranquia) values (@pproduto,@pcodcobertura,@pseguradora,@pdescrfranquia)", cn)
+        cmdInsere.Parameters.Add("pproduto", OleDb.OleDbType.Integer)
+        cmdInsere.Parameters.Add("pcodcobertura", OleDb.OleDbType.Integer)
+        cmdInsere.Parameters.Add("pseguradora", OleDb.OleDbType.Integer)
+        cmdInsere.Parameters.Add("pdescrfranquia", OleDb.OleDbType.VarChar)
         cmdInsere.Parameters("pproduto").Value = wn_codproduto
         cmdInsere.Parameters("pseguradora").Value = wn_codseguradora
 
         cn.Open()
-        Dim iTran As OleDbTransaction = cn.BeginTransaction()
+        Dim iTran As OleDb.OleDbTransaction = cn.BeginTransaction()
         cmdProduto.Transaction = iTran
         cmdDeleta.Transaction = iTran
         cmdInsere.Transaction = iTran

@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 Public Class frmEstatisticas
 
     Public dsEstatistica As New DataSet
@@ -15,7 +13,7 @@ Public Class frmEstatisticas
     End Sub
 
     Function carrega_grid()
-        Dim cmd As New OleDbCommand
+        Dim cmd As New OleDb.OleDbCommand
         ' Every grouping counts the quotes whose date falls in the period; a quote without a
         ' status or channel counts under an empty name.
         Select Case cmbAgrupar.SelectedIndex
@@ -32,21 +30,21 @@ Public Class frmEstatisticas
                 cmd.CommandText = "select canais.descricao as grupo,count(*) as quantidade from orcamento left join canais on orcamento.codcanal=canais.codigo " & _
                                   "where dataorc >= @pinicio and dataorc <= @pfinal group by canais.descricao order by canais.descricao"
         End Select
-        cmd.Parameters.Add("pinicio", OleDbType.Date)
-        cmd.Parameters.Add("pfinal", OleDbType.Date)
+        cmd.Parameters.Add("pinicio", OleDb.OleDbType.Date)
+        cmd.Parameters.Add("pfinal", OleDb.OleDbType.Date)
         cmd.Parameters("pinicio").Value = dteInicio.Value.Date
         cmd.Parameters("pfinal").Value = dteFinal.Value.Date
         cmd.Connection = cn
 
-        Dim cmdTotal As New OleDbCommand("select count(*) from orcamento where dataorc >= @pinicio and dataorc <= @pfinal", cn)
-        cmdTotal.Parameters.Add("pinicio", OleDbType.Date)
-        cmdTotal.Parameters.Add("pfinal", OleDbType.Date)
+        Dim cmdTotal As New OleDb.OleDbCommand("select count(*) from orcamento where dataorc >= @pinicio and dataorc <= @pfinal", cn)
+        cmdTotal.Parameters.Add("pinicio", OleDb.OleDbType.Date)
+        cmdTotal.Parameters.Add("pfinal", OleDb.OleDbType.Date)
         cmdTotal.Parameters("pinicio").Value = dteInicio.Value.Date
         cmdTotal.Parameters("pfinal").Value = dteFinal.Value.Date
 
         dsEstatistica.Clear()
         dsEstatistica.Tables.Clear()
-        Dim da As New OleDbDataAdapter(cmd)
+        Dim da As New OleDb.OleDbDataAdapter(cmd)
         cn.Open()
         da.Fill(dsEstatistica)
         lblTotal.Text = "Total de orçamentos no período: " & cmdTotal.ExecuteScalar.ToString

@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 Public Class frmMetodo
 
     Public dsSeguradoras As New DataSet
@@ -13,9 +11,9 @@ Public Class frmMetodo
 
     Function carrega_grid()
         ' Health insurers take prices from the plan tables, so only the others have a method.
-        Dim cmd As New OleDbCommand("select codigo,descricao,metodo from seguradoras where saude<>'S' order by ordem", cn)
+        Dim cmd As New OleDb.OleDbCommand("select codigo,descricao,metodo from seguradoras where saude<>'S' order by ordem", cn)
         dsSeguradoras.Clear()
-        Dim da As New OleDbDataAdapter(cmd)
+        Dim da As New OleDb.OleDbDataAdapter(cmd)
         da.Fill(dsSeguradoras)
         cn.Close()
 
@@ -50,14 +48,14 @@ Public Class frmMetodo
         If dsSeguradoras.Tables(0).Rows.Count = 0 Then Exit Sub
         Dim wn_linha As Integer = dbgSeguradoras.CurrentRow.Index
 
-        Dim cmd As New OleDbCommand("update seguradoras set metodo=@pmetodo where codigo=@pcodigo", cn)
-        cmd.Parameters.Add("pmetodo", OleDbType.Integer)
-        cmd.Parameters.Add("pcodigo", OleDbType.Integer)
+        Dim cmd As New OleDb.OleDbCommand("update seguradoras set metodo=@pmetodo where codigo=@pcodigo", cn)
+        cmd.Parameters.Add("pmetodo", OleDb.OleDbType.Integer)
+        cmd.Parameters.Add("pcodigo", OleDb.OleDbType.Integer)
         cmd.Parameters("pmetodo").Value = IIf(optMetodo1.Checked, 1, 2)
         cmd.Parameters("pcodigo").Value = dsSeguradoras.Tables(0).Rows(wn_linha).Item("codigo")
 
         cn.Open()
-        Dim iTran As OleDbTransaction = cn.BeginTransaction()
+        Dim iTran As OleDb.OleDbTransaction = cn.BeginTransaction()
         cmd.Transaction = iTran
         Try
             cmd.ExecuteNonQuery()

@@ -1,14 +1,12 @@
-Imports System.Data.OleDb
-
 Public Class frmPlanosManutencao
 
     Dim dsSeguradoras As New DataSet
 
     Private Sub frmPlanosManutencao_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Any active insurer may offer plans of the health branch.
-        Dim cmd As New OleDbCommand("select codigo,descricao from seguradoras where situacao='A' order by ordem", cn)
+        Dim cmd As New OleDb.OleDbCommand("select codigo,descricao from seguradoras where situacao='A' order by ordem", cn)
         dsSeguradoras.Clear()
-        Dim da As New OleDbDataAdapter(cmd)
+        Dim da As New OleDb.OleDbDataAdapter(cmd)
         da.Fill(dsSeguradoras)
         cn.Close()
 
@@ -40,29 +38,29 @@ Public Class frmPlanosManutencao
             Exit Sub
         End If
 
-        Dim sql As New OleDbCommand
+        Dim sql As New OleDb.OleDbCommand
         sql.Connection = cn
         If wc_auxoperacao = "I" Then
             sql.CommandText = "insert into produto (descricao,ramo,seguradora,padrao,tipoparcela) values (@pdescricao,@pramo,@pseguradora,'N','N')"
-            sql.Parameters.Add("pdescricao", OleDbType.VarChar)
-            sql.Parameters.Add("pramo", OleDbType.Integer)
-            sql.Parameters.Add("pseguradora", OleDbType.Integer)
+            sql.Parameters.Add("pdescricao", OleDb.OleDbType.VarChar)
+            sql.Parameters.Add("pramo", OleDb.OleDbType.Integer)
+            sql.Parameters.Add("pseguradora", OleDb.OleDbType.Integer)
             sql.Parameters("pramo").Value = frmCadastrodePlanos.wn_ramoCadastroPlanos
             sql.Parameters("pseguradora").Value = dsSeguradoras.Tables(0).Rows(cmbSeguradora.SelectedIndex).Item("codigo")
         Else
             sql.CommandText = "update produto set descricao=@pdescricao where codigo=@pcodigo"
-            sql.Parameters.Add("pdescricao", OleDbType.VarChar)
-            sql.Parameters.Add("pcodigo", OleDbType.Integer)
+            sql.Parameters.Add("pdescricao", OleDb.OleDbType.VarChar)
+            sql.Parameters.Add("pcodigo", OleDb.OleDbType.Integer)
             sql.Parameters("pcodigo").Value = frmCadastrodePlanos.ds.Tables(0).Rows(frmCadastrodePlanos.dbg.CurrentRow.Index).Item("codigo_pro")
         End If
         sql.Parameters("pdescricao").Value = Trim(txtPlano.Text)
 
-        Dim sqlCodigo As New OleDbCommand("select top 1 codigo from produto order by codigo desc", cn)
-        Dim sqlOrdem As New OleDbCommand("update produto set ordem=@pordem where codigo=@pordem", cn)
-        sqlOrdem.Parameters.Add("pordem", OleDbType.Integer)
+        Dim sqlCodigo As New OleDb.OleDbCommand("select top 1 codigo from produto order by codigo desc", cn)
+        Dim sqlOrdem As New OleDb.OleDbCommand("update produto set ordem=@pordem where codigo=@pordem", cn)
+        sqlOrdem.Parameters.Add("pordem", OleDb.OleDbType.Integer)
 
         cn.Open()
-        Dim iTran As OleDbTransaction = cn.BeginTransaction()
+        Dim iTran As OleDb.OleDbTransaction = cn.BeginTransaction()
         sql.Transaction = iTran
         sqlCodigo.Transaction = iTran
         sqlOrdem.Transaction = iTran

@@ -1,6 +1,3 @@
-Imports System.Data.OleDb
-Imports System.IO
-
 Public Class frmProdutoresLogotipo
     ' Set by carrega_logos and used as the key of the update on save.
     Dim wn_codprodutor As Integer
@@ -29,7 +26,7 @@ Public Class frmProdutoresLogotipo
     Function mostra_logo(ByVal wc_arquivo As String, ByVal wp_imagem As PictureBox, ByVal wc_uso As String) As String
         If wc_arquivo = "" Then Return ""
         Dim wf_logo As String = wc_curdir & "\AssinaturaProdutor\" & wc_arquivo
-        If New FileInfo(wf_logo).Exists Then
+        If New IO.FileInfo(wf_logo).Exists Then
             wp_imagem.ImageLocation = wf_logo
             Return "OK"
         End If
@@ -72,26 +69,26 @@ Public Class frmProdutoresLogotipo
         Dim wl_novai As Boolean = (Trim(txtArqI.Text) <> "OK" And Trim(txtArqI.Text) <> "")
         Dim wl_novae As Boolean = (Trim(txtLogoEmail.Text) <> "OK" And Trim(txtLogoEmail.Text) <> "")
 
-        If wl_novai AndAlso Not New FileInfo(txtArqI.Text).Exists Then
+        If wl_novai AndAlso Not New IO.FileInfo(txtArqI.Text).Exists Then
             mensagem("Arquivo selecionado como assinatura para impressão encontra-se ausente no momento. Verifique se o arquivo está na pasta selecionada.")
             Exit Sub
         End If
-        If wl_novae AndAlso Not New FileInfo(txtLogoEmail.Text).Exists Then
+        If wl_novae AndAlso Not New IO.FileInfo(txtLogoEmail.Text).Exists Then
             mensagem("Arquivo selecionado como assinatura para email encontra-se ausente no momento. Verifique se o arquivo está na pasta selecionada.")
             Exit Sub
         End If
 
         Dim wr_rowprod As DataRow = frmProdutores.ds.Tables(0).Rows(frmProdutores.dbg.CurrentRow.Index)
-        Dim sql As New OleDbCommand("update produtores set nomeassi=@pnomeassi,chkasse=@pchkasse,logoi=@plogoi,logoe=@plogoe where codigo=@pcodigo", cn)
-        sql.Parameters.Add("pnomeassi", OleDbType.VarChar)
-        sql.Parameters.Add("pchkasse", OleDbType.Integer)
-        sql.Parameters.Add("plogoi", OleDbType.VarChar)
-        sql.Parameters.Add("plogoe", OleDbType.VarChar)
-        sql.Parameters.Add("pcodigo", OleDbType.Integer)
+        Dim sql As New OleDb.OleDbCommand("update produtores set nomeassi=@pnomeassi,chkasse=@pchkasse,logoi=@plogoi,logoe=@plogoe where codigo=@pcodigo", cn)
+        sql.Parameters.Add("pnomeassi", OleDb.OleDbType.VarChar)
+        sql.Parameters.Add("pchkasse", OleDb.OleDbType.Integer)
+        sql.Parameters.Add("plogoi", OleDb.OleDbType.VarChar)
+        sql.Parameters.Add("plogoe", OleDb.OleDbType.VarChar)
+        sql.Parameters.Add("pcodigo", OleDb.OleDbType.Integer)
         sql.Parameters("pnomeassi").Value = Trim(txtNomeAssi.Text)
         sql.Parameters("pchkasse").Value = IIf(chkAsse.Checked, 1, 0)
         sql.Parameters("pcodigo").Value = wn_codprodutor
-        Dim iTran As OleDbTransaction = Nothing
+        Dim iTran As OleDb.OleDbTransaction = Nothing
 
         Try
             ' The files are named after the producer code, as the insurer logos are, e.g.
@@ -99,13 +96,13 @@ Public Class frmProdutoresLogotipo
             ' that is not in the folder.
             If wl_novai Then
                 wf_logoi = strzeron(wn_codprodutor, 5) & "i." & Mid(txtArqI.Text, Len(txtArqI.Text) - 2, 3)
-                File.Copy(txtArqI.Text, wc_curdir & "\AssinaturaProdutor\" & wf_logoi, True)
+                IO.File.Copy(txtArqI.Text, wc_curdir & "\AssinaturaProdutor\" & wf_logoi, True)
             Else
                 wf_logoi = wr_rowprod("logoi").ToString
             End If
             If wl_novae Then
                 wf_logoe = strzeron(wn_codprodutor, 5) & "e." & Mid(txtLogoEmail.Text, Len(txtLogoEmail.Text) - 2, 3)
-                File.Copy(txtLogoEmail.Text, wc_curdir & "\AssinaturaProdutor\" & wf_logoe, True)
+                IO.File.Copy(txtLogoEmail.Text, wc_curdir & "\AssinaturaProdutor\" & wf_logoe, True)
             Else
                 wf_logoe = wr_rowprod("logoe").ToString
             End If

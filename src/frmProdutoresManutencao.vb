@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 Public Class frmProdutoresManutencao
 
     Private Sub frmProdutoresManutencao_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
@@ -27,7 +25,7 @@ Public Class frmProdutoresManutencao
     End Sub
 
     Private Sub cmdSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSalvar.Click
-        Dim sql As New OleDbCommand
+        Dim sql As New OleDb.OleDbCommand
 
         If Trim(txtNome.Text) = "" Then
             mensagem("Nome do produtor deve ser preenchido.")
@@ -43,28 +41,28 @@ Public Class frmProdutoresManutencao
                               "falarcom=@pfalarcom,fones=@pfones where codigo=@pcodigo"
         End If
         ' OleDb binds parameters by position, so they are added in the order of the placeholders.
-        sql.Parameters.Add("pdescricao", OleDbType.VarChar)
-        sql.Parameters.Add("pemail", OleDbType.VarChar)
-        sql.Parameters.Add("pcopiaemail", OleDbType.VarChar)
-        sql.Parameters.Add("pfalarcom", OleDbType.VarChar)
-        sql.Parameters.Add("pfones", OleDbType.VarChar)
+        sql.Parameters.Add("pdescricao", OleDb.OleDbType.VarChar)
+        sql.Parameters.Add("pemail", OleDb.OleDbType.VarChar)
+        sql.Parameters.Add("pcopiaemail", OleDb.OleDbType.VarChar)
+        sql.Parameters.Add("pfalarcom", OleDb.OleDbType.VarChar)
+        sql.Parameters.Add("pfones", OleDb.OleDbType.VarChar)
         sql.Parameters("pdescricao").Value = Trim(txtNome.Text)
         sql.Parameters("pemail").Value = Trim(txtEmail.Text)
         sql.Parameters("pcopiaemail").Value = Trim(txtCopiaEmail.Text)
         sql.Parameters("pfalarcom").Value = Trim(txtFalarCom.Text)
         sql.Parameters("pfones").Value = Trim(txtFones.Text)
 
-        Dim sqlCodigo As New OleDbCommand("select top 1 codigo from produtores order by codigo desc", cn)
-        Dim sqlOrdem As New OleDbCommand("update produtores set ordem=@pordem where codigo=@pordem", cn)
-        sqlOrdem.Parameters.Add("pordem", OleDbType.Integer)
+        Dim sqlCodigo As New OleDb.OleDbCommand("select top 1 codigo from produtores order by codigo desc", cn)
+        Dim sqlOrdem As New OleDb.OleDbCommand("update produtores set ordem=@pordem where codigo=@pordem", cn)
+        sqlOrdem.Parameters.Add("pordem", OleDb.OleDbType.Integer)
 
         If wc_auxoperacao <> "I" Then
-            sql.Parameters.Add("pcodigo", OleDbType.Integer)
+            sql.Parameters.Add("pcodigo", OleDb.OleDbType.Integer)
             sql.Parameters("pcodigo").Value = frmProdutores.ds.Tables(0).Rows(frmProdutores.dbg.CurrentRow.Index).Item("codigo")
         End If
 
         cn.Open()
-        Dim iTran As OleDbTransaction = cn.BeginTransaction()
+        Dim iTran As OleDb.OleDbTransaction = cn.BeginTransaction()
         sql.Transaction = iTran
         sqlCodigo.Transaction = iTran
         sqlOrdem.Transaction = iTran

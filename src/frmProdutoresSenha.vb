@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 Public Class frmProdutoresSenha
 
     Dim wn_codprodutor As Integer
@@ -28,14 +26,14 @@ Public Class frmProdutoresSenha
         End If
 
         ' The password is kept scrambled, the same way the login compares it.
-        Dim sql As New OleDbCommand("update produtores set senha=@psenha where codigo=@pcodigo", cn)
-        sql.Parameters.Add("psenha", OleDbType.VarChar)
-        sql.Parameters.Add("pcodigo", OleDbType.Integer)
+        Dim sql As New OleDb.OleDbCommand("update produtores set senha=@psenha where codigo=@pcodigo", cn)
+        sql.Parameters.Add("psenha", OleDb.OleDbType.VarChar)
+        sql.Parameters.Add("pcodigo", OleDb.OleDbType.Integer)
         sql.Parameters("psenha").Value = criptSenha(txtSenha.Text)
         sql.Parameters("pcodigo").Value = wn_codprodutor
 
         cn.Open()
-        Dim iTran As OleDbTransaction = cn.BeginTransaction()
+        Dim iTran As OleDb.OleDbTransaction = cn.BeginTransaction()
         sql.Transaction = iTran
         Try
             sql.ExecuteNonQuery()

@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 Public Class frmProdutosManutencao
 
     Dim dsSeguradoras As New DataSet
@@ -8,9 +6,9 @@ Public Class frmProdutosManutencao
         lblRamo.Text = stRamo.DESCRICAO
 
         ' Products of the other branches belong to the insurers of all branches that are active.
-        Dim cmd As New OleDbCommand("select codigo,descricao from seguradoras where situacao='A' and saude<>'S' order by ordem", cn)
+        Dim cmd As New OleDb.OleDbCommand("select codigo,descricao from seguradoras where situacao='A' and saude<>'S' order by ordem", cn)
         dsSeguradoras.Clear()
-        Dim da As New OleDbDataAdapter(cmd)
+        Dim da As New OleDb.OleDbDataAdapter(cmd)
         da.Fill(dsSeguradoras)
         cn.Close()
 
@@ -53,7 +51,7 @@ Public Class frmProdutosManutencao
             Exit Sub
         End If
 
-        Dim sql As New OleDbCommand
+        Dim sql As New OleDb.OleDbCommand
         sql.Connection = cn
         If wc_auxoperacao = "I" Then
             sql.CommandText = "insert into produto (descricao,tipoparcela,exibirnomeproduto,ramo,seguradora,padrao) " & _
@@ -63,29 +61,29 @@ Public Class frmProdutosManutencao
                               "exibirnomeproduto=@pexibirnomeproduto where codigo=@pcodigo"
         End If
         ' OleDb binds by position: the parameters follow the placeholders' order.
-        sql.Parameters.Add("pdescricao", OleDbType.VarChar)
-        sql.Parameters.Add("ptipoparcela", OleDbType.VarChar)
-        sql.Parameters.Add("pexibirnomeproduto", OleDbType.Integer)
+        sql.Parameters.Add("pdescricao", OleDb.OleDbType.VarChar)
+        sql.Parameters.Add("ptipoparcela", OleDb.OleDbType.VarChar)
+        sql.Parameters.Add("pexibirnomeproduto", OleDb.OleDbType.Integer)
         sql.Parameters("pdescricao").Value = Trim(txtProduto.Text)
         ' N = equal instalments, D = the first one differs, O = the first one may vary per quote.
         sql.Parameters("ptipoparcela").Value = IIf(optPrimeiraDiferente.Checked, "D", IIf(optPrimeiraVaria.Checked, "O", "N"))
         sql.Parameters("pexibirnomeproduto").Value = IIf(chkExibirNome.Checked, 1, 0)
         If wc_auxoperacao = "I" Then
-            sql.Parameters.Add("pramo", OleDbType.Integer)
-            sql.Parameters.Add("pseguradora", OleDbType.Integer)
+            sql.Parameters.Add("pramo", OleDb.OleDbType.Integer)
+            sql.Parameters.Add("pseguradora", OleDb.OleDbType.Integer)
             sql.Parameters("pramo").Value = stRamo.CODIGO
             sql.Parameters("pseguradora").Value = dsSeguradoras.Tables(0).Rows(cmbSeguradora.SelectedIndex).Item("codigo")
         Else
-            sql.Parameters.Add("pcodigo", OleDbType.Integer)
+            sql.Parameters.Add("pcodigo", OleDb.OleDbType.Integer)
             sql.Parameters("pcodigo").Value = frmCadastrodeProdutos.ds.Tables(0).Rows(frmCadastrodeProdutos.dbg.CurrentRow.Index).Item("codigo_pro")
         End If
 
-        Dim sqlCodigo As New OleDbCommand("select top 1 codigo from produto order by codigo desc", cn)
-        Dim sqlOrdem As New OleDbCommand("update produto set ordem=@pordem where codigo=@pordem", cn)
-        sqlOrdem.Parameters.Add("pordem", OleDbType.Integer)
+        Dim sqlCodigo As New OleDb.OleDbCommand("select top 1 codigo from produto order by codigo desc", cn)
+        Dim sqlOrdem As New OleDb.OleDbCommand("update produto set ordem=@pordem where codigo=@pordem", cn)
+        sqlOrdem.Parameters.Add("pordem", OleDb.OleDbType.Integer)
 
         cn.Open()
-        Dim iTran As OleDbTransaction = cn.BeginTransaction()
+        Dim iTran As OleDb.OleDbTransaction = cn.BeginTransaction()
         sql.Transaction = iTran
         sqlCodigo.Transaction = iTran
         sqlOrdem.Transaction = iTran

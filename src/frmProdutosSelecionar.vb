@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 Public Class frmProdutosSelecionar
     Public dsProdutos As DataSet = New DataSet
 
@@ -10,16 +8,16 @@ Public Class frmProdutosSelecionar
 
     Function carrega_grid()
         ' The products of the chosen insurer in the chosen branch.
-        Dim Cmd As New OleDbCommand
+        Dim Cmd As New OleDb.OleDbCommand
         Cmd.CommandText = "select codigo,descricao from produto where seguradora=@pseguradora and ramo=@pramo order by ordem,codigo"
-        Cmd.Parameters.Add("pseguradora", OleDbType.Integer)
-        Cmd.Parameters.Add("pramo", OleDbType.Integer)
+        Cmd.Parameters.Add("pseguradora", OleDb.OleDbType.Integer)
+        Cmd.Parameters.Add("pramo", OleDb.OleDbType.Integer)
         Cmd.Parameters("pseguradora").Value = stSeguradora.CODIGO
         Cmd.Parameters("pramo").Value = stRamo.CODIGO
         Cmd.Connection = cn
 
         dsProdutos.Clear()
-        Dim adapter As OleDbDataAdapter = New OleDbDataAdapter(Cmd)
+        Dim adapter As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter(Cmd)
         adapter.Fill(dsProdutos)
         cn.Close()
 

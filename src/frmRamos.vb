@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 Public Class frmRamos
 
     ' frmRamosManutencao reads the row under dbgRamos.CurrentRow from this dataset, so the grid
@@ -13,11 +11,11 @@ Public Class frmRamos
     End Sub
 
     Public Function carrega_grid()
-        Dim cmd As New OleDbCommand
+        Dim cmd As New OleDb.OleDbCommand
         cmd.CommandText = "select codigo,descricao,poriof,cabecalho1,cabecalho2,pessoas,padrao,ordem from ramos order by ordem"
         cmd.Connection = cn
         dsRamos.Clear()
-        Dim da As New OleDbDataAdapter(cmd)
+        Dim da As New OleDb.OleDbDataAdapter(cmd)
         da.Fill(dsRamos)
         cn.Close()
 
@@ -98,12 +96,12 @@ Public Class frmRamos
             "delete from ramos where codigo=@pramo"}
 
         cn.Open()
-        Dim trans As OleDbTransaction = cn.BeginTransaction
+        Dim trans As OleDb.OleDbTransaction = cn.BeginTransaction
         Try
             For Each texto As String In comandos
-                Dim cmd As New OleDbCommand(texto, cn)
+                Dim cmd As New OleDb.OleDbCommand(texto, cn)
                 cmd.Transaction = trans
-                cmd.Parameters.Add("pramo", OleDbType.Integer)
+                cmd.Parameters.Add("pramo", OleDb.OleDbType.Integer)
                 cmd.Parameters("pramo").Value = wn_codigo
                 cmd.ExecuteNonQuery()
             Next

@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 Public Class frmRelatorio
 
     Private Sub frmRelatorio_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -14,19 +12,19 @@ Public Class frmRelatorio
     ''' Fills dsRelatorio.relatorio with the quotes of the period, one row per quote.
     ''' </summary>
     Function carrega_relatorio()
-        Dim cmd As New OleDbCommand
+        Dim cmd As New OleDb.OleDbCommand
         cmd.CommandText = "select codorc,cliente,dataorc,vencimento,ramos.descricao as descr_ramo,produtores.descricao as descr_produtor," & _
                           "canais.descricao as descr_canal,fone,fax from ((orcamento left join ramos on orcamento.codramo=ramos.codigo) " & _
                           "left join produtores on orcamento.codprodutor=produtores.codigo) left join canais on orcamento.codcanal=canais.codigo " & _
                           "where dataorc >= @pinicio and dataorc <= @pfinal order by codorc"
-        cmd.Parameters.Add("pinicio", OleDbType.Date)
-        cmd.Parameters.Add("pfinal", OleDbType.Date)
+        cmd.Parameters.Add("pinicio", OleDb.OleDbType.Date)
+        cmd.Parameters.Add("pfinal", OleDb.OleDbType.Date)
         cmd.Parameters("pinicio").Value = dteInicio.Value.Date
         cmd.Parameters("pfinal").Value = dteFinal.Value.Date
         cmd.Connection = cn
 
         Dim ds As New DataSet
-        Dim da As New OleDbDataAdapter(cmd)
+        Dim da As New OleDb.OleDbDataAdapter(cmd)
         da.Fill(ds)
         cn.Close()
 

@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 Public Class frmSeguradorasSelecionar
     Public dsSeguradoras As DataSet = New DataSet
 
@@ -10,16 +8,16 @@ Public Class frmSeguradorasSelecionar
 
     Function carrega_grid()
         ' Active insurers of all branches that have a product in the chosen branch.
-        Dim Cmd As New OleDbCommand
+        Dim Cmd As New OleDb.OleDbCommand
         Cmd.CommandText = "select distinct seguradoras.codigo,seguradoras.descricao,seguradoras.metodo,seguradoras.ordem " & _
                           "from seguradoras inner join produto on seguradoras.codigo=produto.seguradora " & _
                           "where produto.ramo=@pramo and seguradoras.situacao='A' and seguradoras.saude<>'S' order by seguradoras.ordem"
-        Cmd.Parameters.Add("pramo", OleDbType.Integer)
+        Cmd.Parameters.Add("pramo", OleDb.OleDbType.Integer)
         Cmd.Parameters("pramo").Value = stRamo.CODIGO
         Cmd.Connection = cn
 
         dsSeguradoras.Clear()
-        Dim adapter As OleDbDataAdapter = New OleDbDataAdapter(Cmd)
+        Dim adapter As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter(Cmd)
         adapter.Fill(dsSeguradoras)
         cn.Close()
 

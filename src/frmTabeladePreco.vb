@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 Public Class frmTabeladePreco
 
     Dim wn_codproduto As Integer
@@ -10,11 +8,11 @@ Public Class frmTabeladePreco
             lblPlano.Text = .Item("descricao_seg") & " - " & .Item("descricao_pro")
         End With
 
-        Dim cmd As New OleDbCommand("select inicio,final,preco from tabsaude where codproduto=@pcodproduto order by inicio", cn)
-        cmd.Parameters.Add("pcodproduto", OleDbType.Integer)
+        Dim cmd As New OleDb.OleDbCommand("select inicio,final,preco from tabsaude where codproduto=@pcodproduto order by inicio", cn)
+        cmd.Parameters.Add("pcodproduto", OleDb.OleDbType.Integer)
         cmd.Parameters("pcodproduto").Value = wn_codproduto
         Dim ds As New DataSet
-        Dim da As New OleDbDataAdapter(cmd)
+        Dim da As New OleDb.OleDbDataAdapter(cmd)
         da.Fill(ds)
         cn.Close()
 
@@ -60,19 +58,19 @@ Public Class frmTabeladePreco
             Exit Sub
         End If
 
-        Dim cmdDeleta As New OleDbCommand("delete from tabsaude where codproduto=@pcodproduto", cn)
-        cmdDeleta.Parameters.Add("pcodproduto", OleDbType.Integer)
+        Dim cmdDeleta As New OleDb.OleDbCommand("delete from tabsaude where codproduto=@pcodproduto", cn)
+        cmdDeleta.Parameters.Add("pcodproduto", OleDb.OleDbType.Integer)
         cmdDeleta.Parameters("pcodproduto").Value = wn_codproduto
 
-        Dim cmdInsere As New OleDbCommand("insert into tabsaude (codproduto,inicio,final,preco) values (@pcodproduto,@pinicio,@pfinal,@ppreco)", cn)
-        cmdInsere.Parameters.Add("pcodproduto", OleDbType.Integer)
-        cmdInsere.Parameters.Add("pinicio", OleDbType.Integer)
-        cmdInsere.Parameters.Add("pfinal", OleDbType.Integer)
-        cmdInsere.Parameters.Add("ppreco", OleDbType.Double)
+        Dim cmdInsere As New OleDb.OleDbCommand("insert into tabsaude (codproduto,inicio,final,preco) values (@pcodproduto,@pinicio,@pfinal,@ppreco)", cn)
+        cmdInsere.Parameters.Add("pcodproduto", OleDb.OleDbType.Integer)
+        cmdInsere.Parameters.Add("pinicio", OleDb.OleDbType.Integer)
+        cmdInsere.Parameters.Add("pfinal", OleDb.OleDbType.Integer)
+        cmdInsere.Parameters.Add("ppreco", OleDb.OleDbType.Double)
         cmdInsere.Parameters("pcodproduto").Value = wn_codproduto
 
         cn.Open()
-        Dim iTran As OleDbTransaction = cn.BeginTransaction()
+        Dim iTran As OleDb.OleDbTransaction = cn.BeginTransaction()
         cmdDeleta.Transaction = iTran
         cmdInsere.Transaction = iTran
         Try
