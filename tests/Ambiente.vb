@@ -38,6 +38,7 @@ Public Module Ambiente
 
         wl_demo = False
         wl_carregaclientes = False
+        wl_confirma = False
         wc_versao = frmLogin.wc_versaoprograma
         wc_release = ""
         Global.PrisaTec.My.MyProject.Forms.frmLogin.abre_conexoes(Pasta)
@@ -51,7 +52,10 @@ Public Module Ambiente
         carrega_tabela("controle", "controle", "primeira", dsParametros)
         carrega_tabela("usuarios", "produtores", "ordem", dsParametros)
         cn.Close()
+        ' What procedimentos_entrada takes from parametros on the server (the seed names no folders).
         wn_qtdgrid = 5000
+        wc_pastawinseg = ""
+        wc_pastasegflex = ""
         wc_versaomdb = dsParametros.Tables("parametros").Rows(0).Item("versao")
 
         Dim adm As DataRow = dsParametros.Tables("usuarios").Select("adm = 'S'")(0)

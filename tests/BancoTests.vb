@@ -1,9 +1,10 @@
 ''' <summary>
 ''' The Access database as the program reaches it (issue 4): the program's own routines run their
-''' Jet SQL unchanged on the shipped databases through the OleDb stand-in over SQLite (TOP, a
-''' bare parameter joined with + in LIKE, a parameter named twice, a new key read back with
-''' "select top 1 ... desc", a transaction rolled back after a failure, dates and numbers read back
-''' with Jet's types).
+''' Jet SQL unchanged on the shipped databases through the OleDb stand-in over SQLite: TOP, a bare
+''' parameter joined with + in LIKE, dates and numbers read back with Jet's types, a transaction
+''' rolled back after a failure. The parameter named twice is checked in CadastrosTests' basic
+''' tables (ordem = codigo), the new key read back with "select top 1 ... desc" in PrincipalTests'
+''' Salvar Cópia.
 ''' </summary>
 Public Class BancoTests
 
@@ -35,59 +36,15 @@ Public Class BancoTests
     End Sub
 
     <Fact>
-    Public Sub Novo_registro_basico_recebe_ordem_igual_ao_codigo()
-        Ambiente.Inicia()
-        stBasicos.TITULO = "Canais de Venda"
-        stBasicos.TABELA = "canais"
-        stBasicos.CAMPOCODIGO = "codcanal"
-        stBasicos.CAMPOMAXLENGHT = 20
-        wc_auxoperacao = "I"
-        wl_confirma = False
-        Dim frm As New frmBasicosManutencao
-        frm.Show()
-
-        frm.txtBasico.Text = "WHATSAPP"
-        frm.cmdSalvar.PerformClick()
-
-        ' "update canais set ordem=@pordem where codigo=@pordem": one parameter for both names.
-        Dim novo As DataRow = Ambiente.Consulta("select codigo, ordem from canais where descricao = 'WHATSAPP'").Rows(0)
-        Assert.Equal(5, CInt(novo("codigo")))
-        Assert.Equal(5, CInt(novo("ordem")))
-        Assert.True(wl_confirma)
-        Assert.Empty(Ambiente.Mensagens)
-    End Sub
-
-    Private Function copia_do_orcamento_1() As Boolean
-        orcamento(1, "JOSÉ DA SILVA", "2024-03-05 00:00:00")
-        Ambiente.Executa("insert into orcitens (codorc, item, descr, vlfipe, franq1, nascimento) values (1, '00001', 'TOYOTA COROLLA 2.0 4P', 98765.43, 4500.5, '')")
-        Dim frm As New frmPrincipal
-        frm.txtCliente.Text = ""
-        frm.carrega_clientes(5000)
-        Return frm.salvar_copia(1)
-    End Function
-
-    <Fact>
-    Public Sub Copia_de_orcamento_le_a_nova_chave_e_copia_os_itens()
-        Ambiente.Inicia()
-
-        Assert.True(copia_do_orcamento_1())
-
-        Dim novo As DataRow = Ambiente.Consulta("select codorc, dataorc, cliente from orcamento where codorc = 2").Rows(0)
-        Assert.Equal(Today, CDate(novo("dataorc")))
-        Assert.Equal("JOSÉ DA SILVA", CStr(novo("cliente")))
-        Dim item As DataRow = Ambiente.Consulta("select descr, vlfipe, franq1 from orcitens where codorc = 2").Rows(0)
-        Assert.Equal("TOYOTA COROLLA 2.0 4P", CStr(item("descr")))
-        Assert.Equal(98765.43, CDbl(item("vlfipe")))
-        Assert.Equal(4500.5, CDbl(item("franq1")))
-        Assert.Contains("Novo orçamento gerado número: 2.", Ambiente.Mensagens)
-    End Sub
-
-    <Fact>
     Public Sub Falha_na_copia_desfaz_o_orcamento_ja_gravado()
         Ambiente.Inicia()
+        orcamento(1, "JOSÉ DA SILVA", "2024-03-05 00:00:00")
+        Ambiente.Executa("insert into orcitens (codorc, item, descr) values (1, '00001', 'TOYOTA COROLLA 2.0 4P')")
         Ambiente.Executa("create trigger falha before insert on orcitens when new.codorc <> 1 begin select raise(abort, 'falha simulada'); end")
+        Dim frm As New frmPrincipal
+        frm.carrega_clientes(5000)
 
-        Assert.False(copia_do_orcamento_1())
+        Assert.False(frm.salvar_copia(1))
 
         ' The quote header was inserted before the item failed: the rollback takes it back.
         Assert.Equal(1, CInt(Ambiente.Consulta("select count(*) as total from orcamento").Rows(0)("total")))

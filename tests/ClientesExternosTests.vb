@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' Client import from WinSeg and SegFlex/ConecSeg (issue 14), through the quote forms' buttons.
 ''' The other programs' databases are the stand-ins of stubs/, built beside the test assembly.
@@ -10,11 +8,8 @@ Public Class ClientesExternosTests
 
     Private Sub prepara(ByVal ramo As Integer)
         Ambiente.Inicia()
-        Dim r As DataRow = Ambiente.Consulta("select codigo, descricao, auto, pessoas, saude, poriof from ramos where codigo = ?", ramo).Rows(0)
-        stRamo.CODIGO = r("codigo") : stRamo.DESCRICAO = r("descricao") : stRamo.AUTO = r("auto")
-        stRamo.PESSOAS = r("pessoas") : stRamo.SAUDE = r("saude") : stRamo.PORIOF = r("poriof")
+        escolhe_ramo(ramo)
         wn_codorc = 0
-        wn_widthform = 800 : wn_heightform = 600
         ' The Cliente tab opens once an insurer is chosen.
         Ambiente.Executa("insert into seguradoras (codigo, descricao, saude, situacao, metodo, ordem) values (1, 'ALFA SEGUROS', 'N', 'A', 1, 1)")
         Ambiente.Executa("insert into produto (codigo, descricao, ramo, seguradora, tipoparcela, valorca) values (1, 'PRODUTO ALFA', ?, 1, 'N', 0)", ramo)
@@ -30,7 +25,6 @@ Public Class ClientesExternosTests
     Public Sub Cliente_WinSeg_preenche_o_orcamento_auto()
         prepara(1)
         wc_pastawinseg = Path.Combine(origem, "WinSeg")
-        wc_pastasegflex = ""
         Dim campos As String = ""
         Ambiente.AoAbrir(Of frmSelecionaClienteWinSeg)(Sub(s)
                                                            s.txtNome.Text = "transp"
@@ -47,27 +41,30 @@ Public Class ClientesExternosTests
     End Sub
 
     <Fact>
-    Public Sub Cliente_SegFlex_preenche_o_orcamento_pessoas()
+    Public Sub Cliente_SegFlex_preenche_o_orcamento_pessoas_que_salva_com_ele()
         prepara(4)
-        wc_pastawinseg = ""
         wc_pastasegflex = Path.Combine(origem, "SegFlex")
+        Ambiente.Executa("insert into coberturas (codigo, ramo, descricao, situacao, padrao, padraoexibe, ordem) values (1, 4, 'MORTE', 'C', '50.000,00', 'S', 1)")
+        Ambiente.Executa("insert into formapag (codigo, descricao, qtd, padraoexibe, pessoas, ordem) values (1, 'À VISTA', 1, 'S', 'N', 1)")
         Dim campos As String = ""
         Ambiente.AoAbrir(Of frmSelecionaClienteSegFlex)(Sub(s) s.cmdConfirma.PerformClick())
         Ambiente.AoAbrir(Of frmOrcamentoPessoas)(Sub(f)
                                                      abre_aba_cliente(f.txtSeguradora, f.cmdIncluiSeguradora, f.tabOrcamento)
                                                      f.cmdSegFlex.PerformClick()
                                                      campos = f.txtCliente.Text & "|" & f.txtResponsavel.Text & "|" & f.txtFAX.Text & "|" & f.optPJ.Checked
-                                                     f.Dispose()
+                                                     completa_pessoas(f)
+                                                     f.cmdSalvar.PerformClick()
+                                                     If Not f.IsDisposed Then f.Dispose()
                                                  End Sub)
         Global.PrisaTec.My.MyProject.Forms.frmOrcamentoPessoas.ShowDialog()
         Assert.Equal("Padaria Bom Pão Ltda|Marta Lima|(21) 2233-4456|True", campos)
+        Assert.Equal("Padaria Bom Pão Ltda|Marta Lima|(21) 2233-4456|J", lista("select cliente || '|' || responsavel || '|' || fax || '|' || pessoa from orcamento"))
     End Sub
 
     <Fact>
     Public Sub Pasta_sem_o_banco_do_WinSeg_da_a_mensagem_do_programa()
         prepara(1)
         wc_pastawinseg = Ambiente.Pasta
-        wc_pastasegflex = ""
         Ambiente.AoAbrir(Of frmOrcamentoAuto)(Sub(f)
                                                   abre_aba_cliente(f.txtSeguradora, f.cmdIncluiSeguradora, f.tabOrcamento)
                                                   f.cmdWinSeg.PerformClick()

@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' Print, e-mail and HTML file of a saved auto quote with two insurers (issue 9), from the main
 ''' window's Imprimir and Enviar por Email, through frmCentraldeImpressao, frmCentraldeEmail and
@@ -24,26 +22,6 @@ Public Class ImpressaoEmailTests
         Return codorc
     End Function
 
-    ''' <summary>Money as the program writes it (in the machine's culture).</summary>
-    Private Shared Function dinheiro(ByVal v As Double) As String
-        Return Format(v, "###,###,##0.00")
-    End Function
-
-    Private Shared Function abre_principal() As frmPrincipal
-        Dim f As frmPrincipal = Global.PrisaTec.My.MyProject.Forms.frmPrincipal
-        f.Show()
-        Application.DoEvents()
-        Return f
-    End Function
-
-    ''' <summary>Selects the item with this Tag and clicks it, as the user does in the tab's list.</summary>
-    Private Shared Sub clica(ByVal lista As ListView, ByVal tag As String)
-        For Each item As ListViewItem In lista.Items
-            item.Selected = (item.Tag = tag)
-        Next
-        GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(lista, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
-    End Sub
-
     ''' <summary>The text of the report preview window that Imprimir left open, which is then closed.</summary>
     Private Shared Function texto_da_visualizacao() As String
         Dim janela As Form = Application.OpenForms.Cast(Of Form).Single(Function(j) j.Text = "Visualização de impressão")
@@ -61,17 +39,17 @@ Public Class ImpressaoEmailTests
         Ambiente.Inicia()
         Dim codorc = orcamento_auto()
         Dim f = abre_principal()
-
-        Ambiente.AoAbrir(Of frmCentraldeImpressao)(Sub(c) c.cmdImprimir.PerformClick())
-        clica(f.lstView, "lstImprimir")
-        Dim sem_fax As String = texto_da_visualizacao()
-
+        Dim fax As Boolean
         Ambiente.AoAbrir(Of frmCentraldeImpressao)(Sub(c)
-                                                       c.chkFAX.Checked = True
+                                                       c.chkFAX.Checked = fax
                                                        c.cmbAvisos.Text = "URGENTE"
                                                        c.txtComentarios.Text = "SEGUE O ORÇAMENTO PEDIDO"
                                                        c.cmdImprimir.PerformClick()
                                                    End Sub)
+        fax = False
+        clica(f.lstView, "lstImprimir")
+        Dim sem_fax As String = texto_da_visualizacao()
+        fax = True
         clica(f.lstView, "lstImprimir")
         Dim com_fax As String = texto_da_visualizacao()
 
@@ -80,9 +58,11 @@ Public Class ImpressaoEmailTests
             Assert.Contains(esperado, sem_fax)
             Assert.Contains(esperado, com_fax)
         Next
-        Assert.DoesNotContain("SEGUE O ORÇAMENTO PEDIDO", sem_fax)
-        Assert.Contains("SEGUE O ORÇAMENTO PEDIDO", com_fax)
-        Assert.Contains("URGENTE", com_fax)
+        ' The fax cover page: its own labels and what was typed for it.
+        For Each da_folha_de_fax In {"Para:", "(incluindo esta)", "URGENTE", "SEGUE O ORÇAMENTO PEDIDO"}
+            Assert.DoesNotContain(da_folha_de_fax, sem_fax)
+            Assert.Contains(da_folha_de_fax, com_fax)
+        Next
         Assert.Equal(2L, historico(codorc, 2))
         ' The colour scheme chosen (the broker's default for print) is kept with the quote.
         Assert.Equal(1L, CLng(Ambiente.Consulta("select corimp from orcamento where codorc = ?", codorc).Rows(0)(0)))

@@ -5,24 +5,6 @@
 ''' </summary>
 Public Class ManutencaoTests
 
-    Private Function abre_principal() As frmPrincipal
-        Dim f As frmPrincipal = Global.PrisaTec.My.MyProject.Forms.frmPrincipal
-        f.Show()
-        Application.DoEvents()
-        Return f
-    End Function
-
-    ''' <summary>Selects the item with this Tag in the Manutenção list and clicks it.</summary>
-    Private Shared Sub clica(ByVal f As frmPrincipal, ByVal tag As String)
-        Dim achou As Boolean = False
-        For Each item As ListViewItem In f.lstManutencao.Items
-            item.Selected = (item.Tag = tag)
-            If item.Selected Then achou = True
-        Next
-        Assert.True(achou, "no item with Tag " & tag)
-        GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.lstManutencao, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
-    End Sub
-
     Private Shared Function novo_orcamento(ByVal cliente As String, ByVal data As String) As Integer
         Ambiente.Executa("insert into orcamento (dataorc, codramo, codprodutor, cliente) values (?, 1, 1, ?)", data & " 00:00:00", cliente)
         Dim codorc As Integer = CInt(Ambiente.Consulta("select max(codorc) from orcamento").Rows(0)(0))
@@ -45,7 +27,7 @@ Public Class ManutencaoTests
                                                  s.cmdSalvar.PerformClick()
                                              End Sub)
 
-        clica(abre_principal(), "lstSenhaLimpeza")
+        clica(abre_principal().lstManutencao, "lstSenhaLimpeza")
 
         Assert.Equal(criptSenha("limpa123"), Ambiente.Consulta("select senhalimpeza from parametros").Rows(0)(0))
         Assert.Equal({"Senha de limpeza cadastrada com sucesso."}, Ambiente.Mensagens)
@@ -72,7 +54,7 @@ Public Class ManutencaoTests
                                                 End Sub)
         Dim f = abre_principal()
 
-        clica(f, "lstLimpeza")
+        clica(f.lstManutencao, "lstLimpeza")
 
         Assert.True(recusada)
         Assert.Equal("Senha inválida.", Ambiente.Mensagens(0))
@@ -90,7 +72,7 @@ Public Class ManutencaoTests
                                            b.txtPasta.Text = destino
                                            b.cmdBackup.PerformClick()
                                        End Sub)
-        clica(abre_principal(), "lstBackup")
+        clica(abre_principal().lstManutencao, "lstBackup")
         Dim copia As String = IO.Directory.GetFiles(destino, "*.mdb").Single()
 
         novo_orcamento("BRUNO", "2024-05-11")
@@ -99,7 +81,7 @@ Public Class ManutencaoTests
                                             r.cmdRestaurar.PerformClick()
                                         End Sub)
         Dim f = abre_principal()
-        clica(f, "lstRestaurar")
+        clica(f.lstManutencao, "lstRestaurar")
 
         Assert.True(wl_confirma)
         Assert.True(f.IsDisposed)
@@ -116,7 +98,7 @@ Public Class ManutencaoTests
         Ambiente.Executa("delete from orcamento")
         Dim antes As Long = New IO.FileInfo(wc_pathfile).Length
 
-        clica(abre_principal(), "lstCompacta")
+        clica(abre_principal().lstManutencao, "lstCompacta")
 
         Assert.Equal("Operação realizada com sucesso.", Ambiente.Mensagens.Last)
         Assert.True(New IO.FileInfo(wc_pathfile).Length < antes)
@@ -140,8 +122,8 @@ Public Class ManutencaoTests
                                         End Sub)
         Dim f = abre_principal()
 
-        clica(f, "lstWinseg")
-        clica(f, "lstSegFlex")
+        clica(f.lstManutencao, "lstWinseg")
+        clica(f.lstManutencao, "lstSegFlex")
 
         Assert.Equal(winseg, wc_pastawinseg)
         Assert.Equal(segflex, wc_pastasegflex)
@@ -163,7 +145,7 @@ Public Class ManutencaoTests
                                                 s.cmdConfirma.PerformClick()
                                             End Sub)
 
-        clica(abre_principal(), "lstSuporteRemoto")
+        clica(abre_principal().lstManutencao, "lstSuporteRemoto")
 
         Assert.True(recusada)
         Assert.True(wl_confirma)
@@ -181,7 +163,7 @@ Public Class ManutencaoTests
                                                    s.cmdSair.PerformClick()
                                                End Sub)
 
-        clica(abre_principal(), "lstLiberacao")
+        clica(abre_principal().lstManutencao, "lstLiberacao")
 
         Assert.True(abriu)
         Assert.Equal({"Senha de liberação inválida."}, Ambiente.Mensagens)
@@ -204,7 +186,7 @@ Public Class ManutencaoTests
         Assert.Equal("E", wc_tipodemaquina)
         Dim f = abre_principal()
 
-        clica(f, "lstDesconectar")
+        clica(f.lstManutencao, "lstDesconectar")
 
         Assert.True(f.IsDisposed)
         Using con As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & conexao), cmd As New Mono.Data.Sqlite.SqliteCommand("select nomepasta from tabela", con)

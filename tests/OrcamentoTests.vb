@@ -16,14 +16,6 @@ Public Class OrcamentoTests
         Ambiente.Executa("insert into detclausula (codclausula, codseguradora, descr, ordem) values (1, 1, 'REBOQUE 200 KM', 1), (1, 1, 'REBOQUE 500 KM', 2), (2, 1, 'BÁSICA', 1)")
     End Sub
 
-    Private Sub escolhe_ramo(ByVal codigo As Integer)
-        ' frmPrincipal gives the quote forms its size.
-        wn_widthform = 800 : wn_heightform = 600
-        Dim r As DataRow = Ambiente.Consulta("select codigo, descricao, auto, pessoas, saude, poriof from ramos where codigo = ?", codigo).Rows(0)
-        stRamo.CODIGO = r("codigo") : stRamo.DESCRICAO = r("descricao") : stRamo.AUTO = r("auto")
-        stRamo.PESSOAS = r("pessoas") : stRamo.SAUDE = r("saude") : stRamo.PORIOF = r("poriof")
-    End Sub
-
     ''' <summary>
     ''' Mono re-enables the forms that ShowDialog disabled only when the dialog is closed, not when
     ''' it is disposed (the program's dialogs end with Me.Dispose()), so the caller is enabled again.
@@ -31,18 +23,6 @@ Public Class OrcamentoTests
     Private Sub reabilita(ByVal f As Form)
         f.Enabled = True
     End Sub
-
-    Private Sub mostra(ByVal ctl As Control)
-        ' Selects the tab that holds ctl, as the user does before clicking it.
-        While Not TypeOf ctl Is TabPage
-            ctl = ctl.Parent
-        End While
-        CType(ctl.Parent, TabControl).SelectedTab = CType(ctl, TabPage)
-    End Sub
-
-    Private Function valor_texto(ByVal v As Double) As String
-        Return Format(v, "###,###,##0.00")
-    End Function
 
     <Fact>
     Public Sub Orcamento_auto_novo_salvo_e_reaberto()
@@ -82,23 +62,24 @@ Public Class OrcamentoTests
                                                   f.possibilidades_clausulas(2, 0)
                                                   reabilita(f)
                                                   f.tabOrcamento.SelectedIndex = 5
-                                                  f.dbgFranquias(1, 0).Value = valor_texto(1500)
-                                                  f.dbgFranquias(2, 0).Value = valor_texto(1800)
+                                                  f.dbgFranquias(1, 0).Value = dinheiro(1500)
+                                                  f.dbgFranquias(2, 0).Value = dinheiro(1800)
                                                   f.tabOrcamento.SelectedIndex = 6
-                                                  f.dbgPL(1, 0).Value = valor_texto(1000)
-                                                  f.dbgPL(2, 0).Value = valor_texto(900)
+                                                  f.dbgPL(1, 0).Value = dinheiro(1000)
+                                                  f.dbgPL(2, 0).Value = dinheiro(900)
                                                   f.tabOrcamento.SelectedIndex = 7
                                                   f.cmdCalcular.PerformClick()
                                                   f.tabOrcamento.SelectedIndex = 0
                                                   f.cmdMenorPreco.PerformClick()
                                                   calculado = f.dbgSel("SEGURADORASEL", 0).Value & "|" & f.dbgFormas(2, 0).Value & "|" & f.dbgFormas(3, 0).Value
                                                   f.cmdSalvar.PerformClick()
+                                                  If Not f.IsDisposed Then f.Dispose()
                                               End Sub)
         Global.PrisaTec.My.MyProject.Forms.frmOrcamentoAuto.ShowDialog()
 
         Assert.True(wl_confirma And calculado <> "", String.Join(" / ", Ambiente.Mensagens))
         ' Menor Preço put the cheaper insurer first: BETA, 900 net + 40 policy cost, plus IOF 7.38%.
-        Assert.Equal("BETA SEGUROS|" & valor_texto((900 + 40) * 1.0738) & "|" & valor_texto((1000 + 50) * 1.0738), calculado)
+        Assert.Equal("BETA SEGUROS|" & dinheiro((900 + 40) * 1.0738) & "|" & dinheiro((1000 + 50) * 1.0738), calculado)
         Dim orc As DataTable = Ambiente.Consulta("select codorc, cliente from orcamento")
         Assert.Equal("JOSÉ DA SILVA", orc.Rows(0)("cliente"))
         Assert.Equal("TOYOTA COROLLA 2.0 4P", Ambiente.Consulta("select descr from orcitens").Rows(0)("descr"))
@@ -112,7 +93,7 @@ Public Class OrcamentoTests
                                               End Sub)
         Global.PrisaTec.My.MyProject.Forms.frmOrcamentoAuto.ShowDialog()
         ' Columns follow the saved order (BETA, ALFA): ALFA's clause option REBOQUE 500 KM is now in column 3.
-        Assert.Equal("JOSÉ DA SILVA|TOYOTA COROLLA 2.0 4P|BETA SEGUROS|SIM|REBOQUE 500 KM|" & valor_texto(1500) & "|" & valor_texto(900), reaberto)
+        Assert.Equal("JOSÉ DA SILVA|TOYOTA COROLLA 2.0 4P|BETA SEGUROS|SIM|REBOQUE 500 KM|" & dinheiro(1500) & "|" & dinheiro(900), reaberto)
     End Sub
 
     <Fact>
@@ -134,11 +115,12 @@ Public Class OrcamentoTests
     End Sub
 
     <Fact>
-    Public Sub Orcamento_saude_calcula_por_faixa_etaria_e_mostra_total_e_media()
+    Public Sub Orcamento_saude_calcula_por_faixa_etaria_mostra_total_e_media_e_salva()
         Ambiente.Inicia()
         Ambiente.Executa("insert into seguradoras (codigo, descricao, saude, situacao, metodo, ordem) values (3, 'GAMA SAÚDE', 'S', 'A', 1, 1)")
         Ambiente.Executa("insert into produto (codigo, descricao, ramo, seguradora, tipoparcela) values (5, 'PLANO BÁSICO', 5, 3, 'N'), (6, 'PLANO MASTER', 5, 3, 'N')")
         Ambiente.Executa("insert into tabsaude (codproduto, inicio, final, preco) values (5, 0, 29, 100), (5, 30, 59, 200), (5, 60, 99, 400), (6, 0, 29, 150), (6, 30, 59, 300), (6, 60, 99, 600)")
+        Ambiente.Executa("insert into coberturas (codigo, ramo, descricao, situacao, padrao, padraoexibe, ordem) values (1, 5, 'CONSULTAS', 'C', 'ILIMITADAS', 'S', 1)")
         escolhe_ramo(5)
         wn_codorc = 0
         Dim recusa As Integer = 0
@@ -173,17 +155,35 @@ Public Class OrcamentoTests
                                                        precos &= f.dbgFormas(2, i).Value & "/" & f.dbgFormas(3, i).Value & ";"
                                                    Next
                                                    f.cmdTotalMedia.PerformClick()
+                                                   mostra(f.txtCliente)
+                                                   f.txtCliente.Text = "FAMÍLIA SOUZA"
+                                                   f.cmbTipo.SelectedIndex = 1
+                                                   mostra(f.dbgCoberturas)
+                                                   f.dbgCoberturas("CHKCOBERTURA", 0).Value = True
+                                                   f.cmdSalvar.PerformClick()
+                                                   If Not f.IsDisposed Then f.Dispose()
+                                               End Sub)
+        Global.PrisaTec.My.MyProject.Forms.frmOrcamentoSaude.ShowDialog()
+        sem_falhas()
+        wn_codorc = CInt(lista("select codorc from orcamento"))
+        Dim reaberto As String = ""
+        Ambiente.AoAbrir(Of frmOrcamentoSaude)(Sub(f)
+                                                   reaberto = f.txtCliente.Text & "|"
+                                                   For i As Integer = 0 To 2
+                                                       reaberto &= f.dbgFormas(2, i).Value & "/" & f.dbgFormas(3, i).Value & ";"
+                                                   Next
                                                    f.Dispose()
                                                End Sub)
         Global.PrisaTec.My.MyProject.Forms.frmOrcamentoSaude.ShowDialog()
+        Assert.Equal("FAMÍLIA SOUZA|" & precos, reaberto)
         Assert.Equal(0, recusa)
         Assert.Contains("Data de nascimento não pode ser maior que a data de hoje.", Ambiente.Mensagens)
-        Assert.Equal(String.Format("{0}/{1};{2}/{3};{4}/{5};", valor_texto(100), valor_texto(150), valor_texto(200), valor_texto(300), valor_texto(400), valor_texto(600)), precos)
-        Assert.Equal(String.Format("GAMA SAÚDE - PLANO BÁSICO={0}/{1};GAMA SAÚDE - PLANO MASTER={2}/{3};", valor_texto(700), valor_texto(700 / 3), valor_texto(1050), valor_texto(350)), totais)
+        Assert.Equal(String.Format("{0}/{1};{2}/{3};{4}/{5};", dinheiro(100), dinheiro(150), dinheiro(200), dinheiro(300), dinheiro(400), dinheiro(600)), precos)
+        Assert.Equal(String.Format("GAMA SAÚDE - PLANO BÁSICO={0}/{1};GAMA SAÚDE - PLANO MASTER={2}/{3};", dinheiro(700), dinheiro(700 / 3), dinheiro(1050), dinheiro(350)), totais)
     End Sub
 
     <Fact>
-    Public Sub Orcamento_re_com_item_alterado_e_parcelas_diferentes()
+    Public Sub Orcamento_re_com_item_alterado_e_parcelas_diferentes_salvo_e_reaberto()
         Ambiente.Inicia()
         semeia_ramos_elementares()
         escolhe_ramo(2)
@@ -221,6 +221,7 @@ Public Class OrcamentoTests
                                                     reabilita(f)
                                                 Next
                                                 f.cmdSalvar.PerformClick()
+                                                If Not f.IsDisposed Then f.Dispose()
                                             End Sub)
         Global.PrisaTec.My.MyProject.Forms.frmOrcamentoRE.ShowDialog()
 
@@ -229,6 +230,15 @@ Public Class OrcamentoTests
         Assert.Equal("00002 APARTAMENTO 302", itens.Rows(1)("item") & " " & itens.Rows(1)("descr"))
         Dim pagto As DataRow = Ambiente.Consulta("select valor, valordemais from orcpagto where codformapag = 2").Rows(0)
         Assert.Equal("500|450", CDbl(pagto("valor")) & "|" & CDbl(pagto("valordemais")))
+
+        wn_codorc = CInt(lista("select codorc from orcamento"))
+        Dim reaberto As String = ""
+        Ambiente.AoAbrir(Of frmOrcamentoRE)(Sub(f)
+                                                reaberto = f.txtCliente.Text & "|" & f.dbgBens("DESCRICAO", 0).Value & "|" & f.dbgBens("DESCRICAO", 1).Value & "|" & f.dbgFormas(2, 1).Value
+                                                f.Dispose()
+                                            End Sub)
+        Global.PrisaTec.My.MyProject.Forms.frmOrcamentoRE.ShowDialog()
+        Assert.Equal("MARIA SOUZA|CASA|APARTAMENTO 302|" & dinheiro(500) & " | " & dinheiro(450), reaberto)
     End Sub
 
     <Fact>
@@ -244,17 +254,9 @@ Public Class OrcamentoTests
                                                      f.cmdIncluiSeguradora.PerformClick()
                                                      mostra(f.txtCliente)
                                                      f.txtCliente.Text = "CARLOS LIMA"
-                                                     f.cmbTipo.SelectedIndex = 1
-                                                     mostra(f.cmdIncluiBem)
-                                                     f.cmdUsarSeguro.PerformClick()
-                                                     f.dteNascimento.DateTime = Today.AddYears(-40)
-                                                     f.txtIdade.Text = "40"
-                                                     f.cmdIncluiBem.PerformClick()
-                                                     mostra(f.dbgCoberturas)
-                                                     f.dbgCoberturas("CHKCOBERTURA", 0).Value = True
-                                                     mostra(f.dbgFormas)
-                                                     f.dbgFormas(2, 0).Value = valor_texto(1000)
+                                                     completa_pessoas(f)
                                                      f.cmdSalvar.PerformClick()
+                                                     If Not f.IsDisposed Then f.Dispose()
                                                  End Sub)
         Global.PrisaTec.My.MyProject.Forms.frmOrcamentoPessoas.ShowDialog()
         Assert.True(wl_confirma, String.Join(" / ", Ambiente.Mensagens))
@@ -266,7 +268,7 @@ Public Class OrcamentoTests
                                                      f.Dispose()
                                                  End Sub)
         Global.PrisaTec.My.MyProject.Forms.frmOrcamentoPessoas.ShowDialog()
-        Assert.Equal("CARLOS LIMA|CARLOS LIMA|40|" & valor_texto(1000), reaberto)
+        Assert.Equal("CARLOS LIMA|CARLOS LIMA|40|" & dinheiro(1000), reaberto)
     End Sub
 
 End Class

@@ -5,47 +5,6 @@
 ''' </summary>
 Public Class ParametrizacaoTests
 
-    Private Shared Sub mantem(Of T As Form)(ByVal botao As Button, ByVal preenche As Action(Of T))
-        Ambiente.AoAbrir(Of T)(preenche)
-        botao.PerformClick()
-    End Sub
-
-    Private Shared Sub seleciona(ByVal g As DataGridView, ByVal coluna As String, ByVal texto As String)
-        For Each r As DataGridViewRow In g.Rows
-            If r.Cells(coluna).Value & "" = texto Then
-                g.CurrentCell = r.Cells(coluna)
-                Exit Sub
-            End If
-        Next
-        Throw New Exception("linha não encontrada: " & texto)
-    End Sub
-
-    Private Shared Function lista(ByVal sql As String, ParamArray valores() As Object) As String
-        Return String.Join("|", Ambiente.Consulta(sql, valores).Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString))
-    End Function
-
-    Private Shared Sub sem_falhas()
-        For Each m In Ambiente.Mensagens
-            Assert.False(m.StartsWith("Falha") OrElse m.StartsWith("Erro"), m)
-        Next
-    End Sub
-
-    Private Shared Sub escolhe_ramo(ByVal codigo As Integer)
-        Dim r As DataRow = Ambiente.Consulta("select codigo, descricao, auto, pessoas, saude, poriof from ramos where codigo = ?", codigo).Rows(0)
-        stRamo.CODIGO = r("codigo") : stRamo.DESCRICAO = r("descricao") : stRamo.AUTO = r("auto")
-        stRamo.PESSOAS = r("pessoas") : stRamo.SAUDE = r("saude") : stRamo.PORIOF = r("poriof")
-    End Sub
-
-    ''' <summary>Clicks the item of frmPrincipal's Parametrizações list whose tag is tag.</summary>
-    Private Shared Sub clica_parametrizacao(ByVal tag As String)
-        Dim principal As frmPrincipal = Global.PrisaTec.My.MyProject.Forms.frmPrincipal
-        For Each item As ListViewItem In principal.lstParametrizacao.Items
-            item.Selected = (item.Tag = tag)
-        Next
-        GetType(frmPrincipal).GetMethod("lstParametrizacao_MouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) _
-            .Invoke(principal, New Object() {principal.lstParametrizacao, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
-    End Sub
-
     Private Shared Sub digita(ByVal g As DataGridView, ByVal coluna As String, ByVal linha As Integer, ByVal texto As String)
         g.CurrentCell = g(coluna, linha)
         g.BeginEdit(True)
@@ -57,7 +16,7 @@ Public Class ParametrizacaoTests
     Public Sub Plano_de_saude_com_tabela_de_precos_calcula_o_orcamento_saude()
         Ambiente.Inicia()
         Ambiente.Executa("insert into seguradoras (codigo, descricao, saude, situacao, padrao, metodo, ordem) values (1, 'VIVA SAÚDE', 'S', 'A', 'N', 2, 1)")
-        Ambiente.AoAbrir(Of frmCadastrodePlanos)(
+        abre(Global.PrisaTec.My.MyProject.Forms.frmCadastrodePlanos,
             Sub(f)
                 For Each nome In {"VIVA MASTER", "VIVA BÁSICO"}
                     mantem(Of frmPlanosManutencao)(f.cmdIncluir,
@@ -83,17 +42,13 @@ Public Class ParametrizacaoTests
                         t.dbg.Rows.Add(59, 120, "300")
                         t.cmdSalvar.PerformClick()
                     End Sub)
-                f.cmdVoltar.PerformClick()
             End Sub)
-        Global.PrisaTec.My.MyProject.Forms.frmCadastrodePlanos.ShowDialog()
 
-        sem_falhas()
         Assert.Equal("VIVA MASTER", lista("select descricao from produto where ramo = 5"))
         Assert.Equal("0-18:100|19-58:200|59-120:300", lista("select inicio || '-' || final || ':' || cast(preco as integer) from tabsaude order by inicio"))
 
         ' A Saúde quote for a 30-year-old takes the price of the 19-58 band.
         escolhe_ramo(5)
-        wn_widthform = 800 : wn_heightform = 600
         wn_codorc = 0
         Dim preco As String = ""
         Ambiente.AoAbrir(Of frmOrcamentoSaude)(
@@ -113,7 +68,7 @@ Public Class ParametrizacaoTests
             End Sub)
         Global.PrisaTec.My.MyProject.Forms.frmOrcamentoSaude.ShowDialog()
         sem_falhas()
-        Assert.Equal(Format(200, "###,###,##0.00"), preco)
+        Assert.Equal(dinheiro(200), preco)
     End Sub
 
     <Fact>
@@ -148,7 +103,7 @@ Public Class ParametrizacaoTests
                 digita(a.dbg, "PRECO", 1, "380")
                 a.cmdSalvar.PerformClick()
             End Sub)
-        clica_parametrizacao("lstAssistente")
+        clica(Global.PrisaTec.My.MyProject.Forms.frmPrincipal.lstParametrizacao, "lstAssistente")
 
         sem_falhas()
         Assert.Equal(2, stSeguradora.METODO)
@@ -158,7 +113,7 @@ Public Class ParametrizacaoTests
 
         ' Run again: the product has rates, so the wizard asks first, and No leaves them as they are.
         Ambiente.Resposta = MsgBoxResult.No
-        clica_parametrizacao("lstAssistente")
+        clica(Global.PrisaTec.My.MyProject.Forms.frmPrincipal.lstParametrizacao, "lstAssistente")
         Assert.Equal(1, assistentes)
         Assert.Contains("Este produto já tem configurações de juros cadastradas. Deseja refazer as configurações ?", Ambiente.Mensagens)
     End Sub
@@ -168,7 +123,7 @@ Public Class ParametrizacaoTests
         Ambiente.Inicia()
         stUsuario.TIPOUSUARIO = "N"
         For Each tag In {"lstPlanos", "lstAssistente", "lstProdutos", "lstCalculo"}
-            clica_parametrizacao(tag)
+            clica(Global.PrisaTec.My.MyProject.Forms.frmPrincipal.lstParametrizacao, tag)
         Next
         Assert.Equal(4, Ambiente.Mensagens.Where(Function(m) m = "Somente o administrador do sistema tem acesso a esta opção.").Count)
     End Sub
@@ -179,7 +134,7 @@ Public Class ParametrizacaoTests
         Ambiente.Executa("insert into seguradoras (codigo, descricao, saude, situacao, padrao, metodo, ordem) values (1, 'ALFA', 'N', 'A', 'N', 2, 1)")
         Ambiente.Executa("insert into coberturas (codigo, ramo, descricao, situacao, padrao, padraoexibe, ordem) values (1, 2, 'INCÊNDIO', 'N', '', 'S', 1), (2, 2, 'ROUBO', 'N', '', 'S', 2)")
         escolhe_ramo(2)
-        Ambiente.AoAbrir(Of frmCadastrodeProdutos)(
+        abre(Global.PrisaTec.My.MyProject.Forms.frmCadastrodeProdutos,
             Sub(f)
                 mantem(Of frmProdutosManutencao)(f.cmdIncluir,
                     Sub(m)
@@ -202,11 +157,8 @@ Public Class ParametrizacaoTests
                         m.chkExibirNome.Checked = True
                         m.cmdSalvar.PerformClick()
                     End Sub)
-                f.cmdVoltar.PerformClick()
             End Sub)
-        Global.PrisaTec.My.MyProject.Forms.frmCadastrodeProdutos.ShowDialog()
 
-        sem_falhas()
         Assert.Equal("RESIDENCIAL ALFA MAIS|2|1|1|D|1|FRANQUIA DE ROUBO SÓ COM ALARME", lista("select descricao || '|' || ramo || '|' || seguradora || '|' || (ordem = codigo) || '|' || tipoparcela || '|' || exibirnomeproduto || '|' || obs1 from produto"))
         Assert.Equal("2:1:10% DOS PREJUÍZOS", lista("select codcobertura || ':' || seguradora || ':' || descrfranquia from prod_franquia"))
     End Sub
@@ -215,25 +167,20 @@ Public Class ParametrizacaoTests
     Public Sub Metodo_de_calculo_alterado_fica_gravado()
         Ambiente.Inicia()
         Ambiente.Executa("insert into seguradoras (codigo, descricao, saude, situacao, padrao, metodo, ordem) values (1, 'ALFA', 'N', 'A', 'N', 2, 1), (2, 'BETA', 'N', 'A', 'N', 2, 2), (3, 'VIVA', 'S', 'A', 'N', 2, 3)")
-        Ambiente.AoAbrir(Of frmMetodo)(
+        abre(Global.PrisaTec.My.MyProject.Forms.frmMetodo,
             Sub(f)
                 seleciona(f.dbgSeguradoras, "NOME", "BETA")
                 f.optMetodo1.Checked = True
                 f.cmdSalvar.PerformClick()
-                f.cmdVoltar.PerformClick()
             End Sub)
-        Global.PrisaTec.My.MyProject.Forms.frmMetodo.ShowDialog()
 
         Dim visto As String = ""
-        Ambiente.AoAbrir(Of frmMetodo)(
+        abre(Global.PrisaTec.My.MyProject.Forms.frmMetodo,
             Sub(f)
                 seleciona(f.dbgSeguradoras, "NOME", "BETA")
                 visto = f.dbgSeguradoras.Rows.Count & "|" & f.optMetodo1.Checked
-                f.cmdVoltar.PerformClick()
             End Sub)
-        Global.PrisaTec.My.MyProject.Forms.frmMetodo.ShowDialog()
 
-        sem_falhas()
         Assert.Equal("2|True", visto)
         Assert.Equal("ALFA:2|BETA:1|VIVA:2", lista("select descricao || ':' || metodo from seguradoras order by codigo"))
     End Sub
@@ -253,7 +200,7 @@ Public Class ParametrizacaoTests
         Ambiente.Inicia()
         semeia_orcamentos()
         Dim porRamo As String = "", porProdutor As String = "", total As String = ""
-        Ambiente.AoAbrir(Of frmEstatisticas)(
+        abre(Global.PrisaTec.My.MyProject.Forms.frmEstatisticas,
             Sub(f)
                 f.dteInicio.Value = Today.AddDays(-7)
                 f.dteFinal.Value = Today
@@ -264,11 +211,8 @@ Public Class ParametrizacaoTests
                 f.cmbAgrupar.SelectedIndex = 1
                 f.cmdAtualizar.PerformClick()
                 porProdutor = String.Join("|", f.dbg.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & ":" & r.Cells(1).Value))
-                f.cmdVoltar.PerformClick()
             End Sub)
-        Global.PrisaTec.My.MyProject.Forms.frmEstatisticas.ShowDialog()
 
-        sem_falhas()
         Assert.Equal("AUTOMÓVEL:2|RESIDENCIAL:1", porRamo)
         Assert.Equal("ADMINISTRADOR:1|ANA:2", porProdutor)
         Assert.EndsWith(": 3", total)
@@ -279,18 +223,15 @@ Public Class ParametrizacaoTests
         Ambiente.Inicia()
         semeia_orcamentos()
         Dim linhas As String = ""
-        Ambiente.AoAbrir(Of frmRelatorio)(
+        abre(Global.PrisaTec.My.MyProject.Forms.frmRelatorio,
             Sub(f)
                 f.dteInicio.Value = Today.AddDays(-7)
                 f.dteFinal.Value = Today
                 f.cmdAtualizar.PerformClick()
                 linhas = String.Join("|", Global.PrisaTec.My.MyProject.Forms.frmPrincipal.DsRelatorio.relatorio.Rows.Cast(Of DataRow) _
                     .Select(Function(r) String.Join(";", r.ItemArray.Select(Function(v) v.ToString))))
-                f.cmdVoltar.PerformClick()
             End Sub)
-        Global.PrisaTec.My.MyProject.Forms.frmRelatorio.ShowDialog()
 
-        sem_falhas()
         Dim hoje As String = Today.ToString("dd/MM/yyyy")
         Assert.Equal("1;CARLOS;" & hoje & ";10/10/2030;AUTOMÓVEL;ADMINISTRADOR;TELEFONE;1111-1111|" &
                      "2;DÉBORA;" & hoje & ";;AUTOMÓVEL;ANA;E-MAIL;2222-2222 / 3333-3333|" &

@@ -1,25 +1,8 @@
-Imports System.IO
-
 ''' <summary>
 ''' Preferences (issue 10): frmPreferencias opened from the main window, filled, saved and opened
 ''' again; the broker's name it saves is what Novo Orçamento asks for.
 ''' </summary>
 Public Class PreferenciasTests
-
-    Private Shared Function abre_principal() As frmPrincipal
-        Dim f As frmPrincipal = Global.PrisaTec.My.MyProject.Forms.frmPrincipal
-        f.Show()
-        Application.DoEvents()
-        Return f
-    End Function
-
-    ''' <summary>Selects the item with this Tag and clicks it, as the user does in the tab's list.</summary>
-    Private Shared Sub clica(ByVal lista As ListView, ByVal tag As String)
-        For Each item As ListViewItem In lista.Items
-            item.Selected = (item.Tag = tag)
-        Next
-        GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(lista, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
-    End Sub
 
     ''' <summary>What the form shows, one entry per control filled below.</summary>
     Private Shared Function mostrado(ByVal p As frmPreferencias) As String()

@@ -4,13 +4,6 @@
 ''' </summary>
 Public Class PrincipalTests
 
-    Private Function abre_principal() As frmPrincipal
-        Dim f As frmPrincipal = Global.PrisaTec.My.MyProject.Forms.frmPrincipal
-        f.Show()
-        Application.DoEvents()
-        Return f
-    End Function
-
     Private Shared Function novo_orcamento(ByVal cliente As String, ByVal data As String, ByVal codprodutor As Integer, ParamArray itens() As String) As Integer
         Ambiente.Executa("insert into orcamento (dataorc, codramo, codprodutor, cliente) values (?, 1, ?, ?)", data & " 00:00:00", codprodutor, cliente)
         Dim codorc As Integer = CInt(Ambiente.Consulta("select max(codorc) from orcamento").Rows(0)(0))
@@ -19,14 +12,6 @@ Public Class PrincipalTests
         Next
         Return codorc
     End Function
-
-    ''' <summary>Selects the item with this Tag and clicks it, as the user does in the tab's list.</summary>
-    Private Shared Sub clica(ByVal lista As ListView, ByVal tag As String)
-        For Each item As ListViewItem In lista.Items
-            item.Selected = (item.Tag = tag)
-        Next
-        GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(lista, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
-    End Sub
 
     Private Shared Function clientes(ByVal f As frmPrincipal) As List(Of String)
         Return f.DsRelatorio.orcamentos.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("cliente"))).ToList()
@@ -64,17 +49,22 @@ Public Class PrincipalTests
     End Sub
 
     <Fact>
-    Public Sub BuscaFiltraPelaDescricaoDoItem()
+    Public Sub BuscaFiltraPelaDescricaoDoItemECancelaNaoMexe()
         Ambiente.Inicia()
         novo_orcamento("ANA", "2024-05-10", 1, "GOL 1.0")
         novo_orcamento("BRUNO", "2024-05-11", 1, "UNO MILLE")
         Dim f = abre_principal()
+        Dim confirma As Boolean
         Ambiente.AoAbrir(Of frmBuscaOrcamento)(Sub(b)
                                                    b.chkDescricao.Checked = True
                                                    b.txtDescricao.Text = "gol"
-                                                   b.cmdConfirma.PerformClick()
+                                                   If confirma Then b.cmdConfirma.PerformClick() Else b.cmdCancela.PerformClick()
                                                End Sub)
+        confirma = False
+        f.cmdBuscaDetalhada.PerformClick()
+        Assert.Equal({"BRUNO", "ANA"}, clientes(f))
 
+        confirma = True
         f.cmdBuscaDetalhada.PerformClick()
 
         Assert.Equal({"ANA"}, clientes(f))
@@ -86,15 +76,19 @@ Public Class PrincipalTests
     Public Sub SalvarCopiaGeraNovoOrcamentoComOsItens()
         Ambiente.Inicia()
         Dim codorc = novo_orcamento("ANA", "2024-05-10", 1, "JOSE", "MARIA")
+        Ambiente.Executa("update orcitens set vlfipe = 98765.43, franq1 = 4500.5")
         Dim f = abre_principal()
 
         clica(f.lstView, "lstCopia")
 
+        ' The new key is read back with "select top 1 codorc ... order by codorc desc"; the copy is
+        ' dated today, and both its items keep their numbers with their decimals.
         Dim novo As Integer = CInt(Ambiente.Consulta("select max(codorc) from orcamento").Rows(0)(0))
         Assert.NotEqual(codorc, novo)
+        Assert.Equal(Today, CDate(Ambiente.Consulta("select dataorc from orcamento where codorc = ?", novo).Rows(0)(0)))
+        Assert.Equal("98765.43|4500.5|98765.43|4500.5", lista("select vlfipe || '|' || franq1 from orcitens where codorc = ?", novo))
         Assert.Equal("Pode salvar cópia do orçamento " & codorc & " ?", Ambiente.Mensagens.First)
         Assert.Contains(novo.ToString, Ambiente.Mensagens.Last)
-        Assert.Equal(2L, CLng(Ambiente.Consulta("select count(*) from orcitens where codorc = ?", novo).Rows(0)(0)))
         Assert.Equal(1L, CLng(Ambiente.Consulta("select count(*) from historicoarq where codorc = ? and tipo = 7", novo).Rows(0)(0)))
         Assert.Equal({"ANA", "ANA"}, clientes(f))
         f.Close()
@@ -150,8 +144,7 @@ Public Class PrincipalTests
 
         clica(f.lstView, "lstExcluir")
 
-        Assert.Equal(1, Ambiente.Mensagens.Count)
-        Assert.DoesNotContain("Pode excluir", Ambiente.Mensagens(0))
+        Assert.Equal({"Somente o administrador do sistema tem acesso a esta opção."}, Ambiente.Mensagens)
         Assert.Equal(1L, CLng(Ambiente.Consulta("select count(*) from orcamento").Rows(0)(0)))
         f.Close()
     End Sub
@@ -179,13 +172,13 @@ Public Class PrincipalTests
     <Fact>
     Public Sub ManualAbreAAjudaNoEnderecoDaTabelaHelp()
         Ambiente.Inicia()
-        Ambiente.Executa("insert into help (nomeformulario, nomehtm) values ('frmPrincipal', 'manual')")
         Dim f = abre_principal()
 
         clica(f.lstView, "lstManual")
         Application.DoEvents()
 
-        ' Mono's WebBrowser has no engine here, so the page itself is not shown.
+        ' The seed's help row for frmPrincipal names the page. Mono's WebBrowser has no engine here
+        ' (Mono.NullBrowser): it neither shows the page nor keeps the address it was sent to.
         Dim ajuda As frmHelp = Application.OpenForms.OfType(Of frmHelp).Single()
         Assert.True(ajuda.Visible)
         Assert.Equal("frmPrincipal", wc_formhelp)

@@ -1,7 +1,9 @@
 ''' <summary>
 ''' The helpers of Module Rotinas as the forms call them: dates, ages, zero padding, numbers read
-''' from pt-BR text and grid cells, key filters, the administrator check, and, through frmBasicos'
-''' own buttons, a row moved up and down in the database and a delete refused while in use.
+''' from pt-BR text and grid cells, key filters, and, through frmBasicos' own buttons, a row moved
+''' up and down in the database. The administrator check, the password encoding and the delete
+''' refused while in use are checked through the jobs that rest on them (PrincipalTests,
+''' InicioTests, CadastrosTests).
 ''' </summary>
 Public Class RotinasTests
 
@@ -79,33 +81,6 @@ Public Class RotinasTests
         Assert.True(teclas_campo_numerico(New KeyPressEventArgs("x"c)))
     End Sub
 
-    <Fact>
-    Public Sub So_o_administrador_passa()
-        Ambiente.Inicia()
-        Assert.True(usuario_adm())
-        stUsuario.TIPOUSUARIO = "N"
-        Assert.False(usuario_adm())
-        Assert.Single(Ambiente.Mensagens)
-    End Sub
-
-    <Fact>
-    Public Sub Senha_codificada_sempre_igual()
-        Assert.Equal(criptSenha("senha1"), criptSenha("senha1"))
-        Assert.NotEqual(criptSenha("senha1"), criptSenha("senha2"))
-    End Sub
-
-    Private Function abre_canais() As frmBasicos
-        Ambiente.Executa("insert into canais (descricao, ordem) values (?, 901)", "Canal Teste A")
-        Ambiente.Executa("insert into canais (descricao, ordem) values (?, 902)", "Canal Teste B")
-        stBasicos.TITULO = "Canais de Venda"
-        stBasicos.TABELA = "canais"
-        stBasicos.CAMPOCODIGO = "codcanal"
-        stBasicos.CAMPOMAXLENGHT = 20
-        Dim frm As New frmBasicos
-        frm.Show()
-        Return frm
-    End Function
-
     Private Function ordem_de(ByVal descricao As String) As Integer
         Return CInt(Ambiente.Consulta("select ordem from canais where descricao = ?", descricao).Rows(0)("ordem"))
     End Function
@@ -113,7 +88,13 @@ Public Class RotinasTests
     <Fact>
     Public Sub Linha_sobe_e_desce_no_banco()
         Ambiente.Inicia()
-        Dim frm As frmBasicos = abre_canais()
+        Ambiente.Executa("insert into canais (descricao, ordem) values ('Canal Teste A', 901), ('Canal Teste B', 902)")
+        stBasicos.TITULO = "Canais de Venda"
+        stBasicos.TABELA = "canais"
+        stBasicos.CAMPOCODIGO = "codcanal"
+        stBasicos.CAMPOMAXLENGHT = 20
+        Dim frm As New frmBasicos
+        frm.Show()
         Dim ultima As Integer = frm.dbg.Rows.Count - 1
         frm.dbg.CurrentCell = frm.dbg.Item(1, ultima)
 
@@ -130,19 +111,6 @@ Public Class RotinasTests
         frm.cmdBaixo.PerformClick()
         Assert.Equal(902, ordem_de("Canal Teste B"))
         Assert.Empty(Ambiente.Mensagens)
-    End Sub
-
-    <Fact>
-    Public Sub Exclusao_recusada_enquanto_o_codigo_esta_em_uso()
-        Ambiente.Inicia()
-        Dim frm As frmBasicos = abre_canais()
-        Dim codigo As Integer = CInt(Ambiente.Consulta("select codigo from canais where descricao = ?", "Canal Teste A").Rows(0)("codigo"))
-        Ambiente.Executa("insert into orcamento (cliente, codcanal) values (?, ?)", "Cliente Teste", codigo)
-        frm.dbg.CurrentCell = frm.dbg.Item(1, frm.dbg.Rows.Count - 2)
-
-        frm.cmdExcluir.PerformClick()
-        Assert.Contains(Ambiente.Mensagens, Function(m) m.StartsWith("Este registro está sendo utilizado"))
-        Assert.Equal(1, Ambiente.Consulta("select codigo from canais where codigo = ?", codigo).Rows.Count)
     End Sub
 
 End Class
