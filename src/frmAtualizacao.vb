@@ -27,6 +27,7 @@ Public Class frmAtualizacao
             criar_novo_campo(cn, "nascimento", "orcitens", "text(10)", "C", "''", 0)
             criar_novo_campo(cn, "idade", "orcitens", "integer", "N", "", 0)
             criar_novo_campo(cn, "obsfranquia", "orcpagto", "text(255)", "X", "", 0)
+            criar_novo_campo(cn, "senhalimpeza", "parametros", "text(50)", "C", "''", 0)
             novo_htm("frmPrincipal", "principal", "Manual do Usuário")
             novo_htm("frmHistorico", "historico", "Histórico do Orçamento")
             cmd.ExecuteNonQuery()
