@@ -162,13 +162,16 @@ Public Class frmLogin
 
     ''' <summary>
     ''' Under Mono a modal dialog that ends with Dispose, as this program's dialogs do, leaves the
-    ''' windows it disabled disabled. A window with no open modal window above it is enabled again.
+    ''' windows it disabled disabled. A window with no open modal window above it is enabled again
+    ''' and gets the Activated event that Windows gives the window below a closing dialog (Mono drops
+    ''' a disabled window's deactivation, so it never activates it again).
     ''' </summary>
-    Private Shared Sub reabilita_janelas(ByVal sender As Object, ByVal e As System.EventArgs)
+    Friend Shared Sub reabilita_janelas(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim abertas As List(Of Form) = Application.OpenForms.Cast(Of Form).ToList()
         For i As Integer = 0 To abertas.Count - 1
             If Not abertas(i).Enabled AndAlso Not abertas.Skip(i + 1).Any(Function(f) f.Visible AndAlso f.Modal) Then
                 abertas(i).Enabled = True
+                GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(abertas(i), {EventArgs.Empty})
             End If
         Next
     End Sub

@@ -15,7 +15,6 @@ Public Module Ambiente
 
     Private acoes As New Dictionary(Of Type, Action(Of Form))
     Private atendidos As New List(Of Form)
-    Private ativa As Form
     Private WithEvents relogio As Timer
 
     Public Sub Inicia()
@@ -24,7 +23,6 @@ Public Module Ambiente
         Resposta = MsgBoxResult.Yes
         acoes.Clear()
         atendidos.Clear()
-        ativa = Nothing
         If relogio IsNot Nothing Then relogio.Dispose()
         relogio = New Timer With {.Interval = 50}
         relogio.Start()
@@ -119,13 +117,6 @@ Public Module Ambiente
     ''' </summary>
     Private Sub relogio_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles relogio.Tick
         Dim abertas = Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso Not x.IsDisposed).ToList()
-        ' Without a window manager (Xvfb) no window gets activated: the window on top, a modal
-        ' one first, gets its Activated event when it comes to the top, as a window manager does.
-        Dim topo As Form = If(abertas.LastOrDefault(Function(x) x.Modal), abertas.LastOrDefault())
-        If topo IsNot Nothing AndAlso topo IsNot ativa Then
-            ativa = topo
-            topo.BeginInvoke(New MethodInvoker(Sub() ativa_janela(topo)))
-        End If
         For Each f As Form In atendidos.Where(Function(x) x.IsDisposed).ToList()
             restaura(f)
             atendidos.Remove(f)
@@ -167,18 +158,12 @@ Public Module Ambiente
     ''' Mono re-enables the windows that a modal dialog disabled only when the dialog closes, not
     ''' when it is disposed (as the program's dialogs end), and it keeps the disposed dialog in its
     ''' lists of modal windows; the window below then stays disabled and cannot be closed. This
-    ''' does what Mono leaves undone.
+    ''' runs the program's own repair at once and cleans Mono's lists.
     ''' </summary>
     Private Sub restaura(ByVal f As Form)
         If Not f.IsDisposed Then Exit Sub
         Dim estatico = Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic
-        Dim desabilitadas = TryCast(GetType(Form).GetField("disabled_by_showdialog", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)?.GetValue(f), Collections.ArrayList)
-        If desabilitadas IsNot Nothing Then
-            For Each janela As Form In desabilitadas
-                If Not janela.IsDisposed Then janela.Enabled = True
-            Next
-            desabilitadas.Clear()
-        End If
+        frmLogin.reabilita_janelas(Nothing, EventArgs.Empty)
         TryCast(GetType(Form).GetField("modal_dialogs", estatico)?.GetValue(Nothing), Collections.ArrayList)?.Remove(f)
         Dim x11 As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
         Dim pilha = TryCast(x11?.GetField("ModalWindows", estatico)?.GetValue(Nothing), Collections.Stack)
@@ -189,11 +174,6 @@ Public Module Ambiente
         For Each h In vivas
             pilha.Push(h)
         Next
-    End Sub
-
-    Private Sub ativa_janela(ByVal f As Form)
-        If f.IsDisposed Then Exit Sub
-        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {EventArgs.Empty})
     End Sub
 
     Private Function campo_privado(ByVal f As Form, ByVal nome As String) As Object

@@ -31,6 +31,7 @@ Public Class InicioTests
         Dim usuario As String = "", maquina As String = "", versao As String = ""
         Dim linhas As Integer = -1
         Ambiente.AoAbrir(Of frmPrincipal)(Sub(f)
+                                              espera()
                                               usuario = f.strUsuario.Text
                                               maquina = f.strMaquina.Text
                                               versao = f.strVersao.Text
@@ -102,32 +103,31 @@ Public Class InicioTests
     End Sub
 
     <Fact>
-    Public Sub TrocaParaUsuarioComumMostraSoOsSeusOrcamentos()
+    Public Sub TrocaDeUsuarioMostraONomeEOsOrcamentosDoNovoUsuario()
         Ambiente.Inicia()
         Ambiente.Executa("insert into produtores (codigo, descricao, ordem, adm, senha) values (2, 'JOAO', 2, 'N', '')")
         Ambiente.Executa("insert into orcamento (dataorc, codramo, codprodutor, cliente) values ('2024-05-10 00:00:00', 1, 1, 'ANA')")
         Ambiente.Executa("insert into orcamento (dataorc, codramo, codprodutor, cliente) values ('2024-05-11 00:00:00', 1, 2, 'BRUNO')")
-        Dim antes As Integer = -1
-        Dim clientes As New List(Of String)
+        ' Each switch is answered once the dialog is up, as a user would, and read right after it.
+        Dim usuario As Integer
+        Dim telas As New List(Of String)
         Ambiente.AoAbrir(Of frmTrocaUsuario)(Sub(t)
-                                                 t.cmbUsuario.SelectedValue = 2
+                                                 espera()
+                                                 t.cmbUsuario.SelectedValue = usuario
                                                  t.cmdConfirma.PerformClick()
                                              End Sub)
         Ambiente.AoAbrir(Of frmPrincipal)(Sub(f)
-                                              antes = f.GridView1.RowCount
-                                              f.strTrocaUsuario.PerformClick()
                                               espera()
-                                              For Each linha As DataRow In f.DsRelatorio.orcamentos.Rows
-                                                  clientes.Add(linha("cliente"))
+                                              For Each usuario In {2, 1}
+                                                  f.strTrocaUsuario.PerformClick()
+                                                  espera()
+                                                  telas.Add(f.strUsuario.Text & ": " & String.Join(",", f.DsRelatorio.orcamentos.Rows.Cast(Of DataRow).Select(Function(l) l("cliente"))))
                                               Next
                                               f.Close()
                                           End Sub)
 
         Assert.True(Login.entrar(1, ""))
 
-        Assert.Equal(2, antes)
-        Assert.Equal({"BRUNO"}, clientes)
-        Assert.Equal(2, stUsuario.CODUSUARIO)
-        Assert.Equal("N", stUsuario.TIPOUSUARIO)
+        Assert.Equal({"Usuário: JOAO: BRUNO", "Usuário: ADMINISTRADOR - (Administrador): BRUNO,ANA"}, telas)
     End Sub
 End Class

@@ -1,12 +1,13 @@
 #!/usr/bin/env bash
-# Builds the program and the tests, then runs the tests under Mono + Xvfb.
+# Builds the program and the tests, then runs the tests under Mono + Xvfb + openbox.
 # Prints the closing line "N passed, N failed".
 set -u
 cd "$(dirname "$0")/.."
 dotnet build tests/PrisaTec.Tests.vbproj -nologo -v q || exit 1
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 export LANG=pt_BR.UTF-8 MONO_IOMAP=all PATH="$PWD/stubs:$PATH"
-timeout 2400 xvfb-run -a mono "$runner" tests/bin/Debug/net48/PrisaTec.Tests.dll -noappdomain -xml tests/bin/resultado.xml
+# openbox is the window manager: it activates the windows as a desktop does.
+timeout 2400 xvfb-run -a bash -c 'openbox >/dev/null 2>&1 & sleep 1; mono "$0" tests/bin/Debug/net48/PrisaTec.Tests.dll -noappdomain -xml tests/bin/resultado.xml' "$runner"
 rc=$?
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
