@@ -3,6 +3,11 @@ Public Class frmTabeladePreco
     Dim wn_codproduto As Integer
 
     Private Sub frmTabeladePreco_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' With no plan listed there is no table to open: the window leaves as soon as it shows.
+        If frmCadastrodePlanos.dbg.CurrentRow Is Nothing Then
+            BeginInvoke(New MethodInvoker(AddressOf Dispose))
+            Exit Sub
+        End If
         With frmCadastrodePlanos.ds.Tables(0).Rows(frmCadastrodePlanos.dbg.CurrentRow.Index)
             wn_codproduto = .Item("codigo_pro")
             lblPlano.Text = .Item("descricao_seg") & " - " & .Item("descricao_pro")

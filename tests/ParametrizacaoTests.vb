@@ -18,6 +18,10 @@ Public Class ParametrizacaoTests
         Ambiente.Executa("insert into seguradoras (codigo, descricao, saude, situacao, padrao, metodo, ordem) values (1, 'VIVA SAÚDE', 'S', 'A', 'N', 2, 1)")
         abre(Global.PrisaTec.My.MyProject.Forms.frmCadastrodePlanos,
             Sub(f)
+                ' With no plan listed, Tabela de Preços leaves quietly and the list stays usable.
+                f.cmdTabela.PerformClick()
+                frmLogin.reabilita_janelas(Nothing, EventArgs.Empty)  ' what the program runs when idle
+                Assert.False(Application.OpenForms.OfType(Of frmTabeladePreco).Any())
                 For Each nome In {"VIVA MASTER", "VIVA BÁSICO"}
                     mantem(Of frmPlanosManutencao)(f.cmdIncluir,
                         Sub(m)
