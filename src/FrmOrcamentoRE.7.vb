@@ -603,7 +603,7 @@ Partial Public Class frmOrcamentoRE
     '********** PREMIO LIQUIDO
     Private Sub dbgPL_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbgPL.CellEndEdit
         Dim dbgResp As System.Windows.Forms.DataGridView
-        Dim wn_valor As Single
+        Dim wn_valor As Decimal
         dbgResp = dbgPL
         If e.ColumnIndex >= 1 And e.ColumnIndex <= 6 Then
             wn_valor = Rotinas.numero_grid(dbgResp.Item(e.ColumnIndex, e.RowIndex).Value, 999999999)
@@ -623,7 +623,7 @@ Partial Public Class frmOrcamentoRE
 
     Private Sub dbgFormas_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbgFormas.CellEndEdit
         Dim dbgResp As System.Windows.Forms.DataGridView
-        Dim wn_valor As Single
+        Dim wn_valor As Decimal
         dbgResp = dbgFormas
         If e.ColumnIndex >= 2 And e.ColumnIndex <= 7 Then
             wn_valor = Rotinas.numero_grid(dbgResp.Item(e.ColumnIndex, e.RowIndex).Value, 999999999)
