@@ -90,7 +90,7 @@ Partial Module dsCorretoraCentral
             Case 4
                 larg_tit = "220"
                 larg_cel = "100"
-                larg_celcobi = "420"
+                larg_celcobi = "400"
                 colspant = "5"
                 colspand = "4"
             Case 5
@@ -319,6 +319,7 @@ Partial Module dsCorretoraCentral
         Return True
     End Function
     Function htm_titlogo(ByVal ds As DataSet)
+        htm += "<tr>" & Chr(13) + Chr(10)
         ' The first cell of the logo row shows the "recomendar" text in red on white.
         htm_celula("B", ds.Tables("Logo").Rows(0).Item("recomendar").ToString, larg_tit, "55", "left", "#FF0000", "#FFFFFF", "", 7)
         Dim rowLogo As DataRow
