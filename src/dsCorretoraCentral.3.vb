@@ -131,11 +131,13 @@ Partial Module dsCorretoraCentral
                     End With
 
                 Case 1 'logo
-                    ' A blank logo path writes no image cell.
+                    ' A blank logo path leaves the image cell empty.
+                    htm &= "<td bgcolor='#FFFFFF' width='310' height='110' align='right'>" & vbCrLf
                     If .Item("logo") <> "" Then
-                        htm &= "<td bgcolor='#FFFFFF' width='310' height='110' align='right'>" & vbCrLf
-                        wn_largura = Image.FromFile(.Item("logo")).Width
-                        wn_altura = Image.FromFile(.Item("logo")).Height
+                        Using img As Image = Image.FromFile(.Item("logo"))
+                            wn_largura = img.Width
+                            wn_altura = img.Height
+                        End Using
                         ' Keeps the logo's proportions. If it is more than twice as wide as tall,
                         ' the width is capped at 200; otherwise the height is capped at 100. For
                         ' example, 600x150 gives a factor of 1/3 and becomes 200x50, while 300x400
@@ -224,9 +226,9 @@ Partial Module dsCorretoraCentral
         ' A single insured life uses the ramo heading cabecalho1, and several lives use
         ' cabecalho2. Both come from row 0 of dsAux's "ramos" table.
         If ds.Tables("Vida").Rows.Count = 1 Then
-            Call htm_celula("B", dsAux.Tables("ramos").Rows(0).Item("cabecalho1"), "620", "30", "left", cor_letratit, cor_celtit, "", 8)
+            Call htm_celula("B", dsAux.Tables("ramos").Rows(0).Item("cabecalho1"), "420", "30", "left", cor_letratit, cor_celtit, "", 8)
         Else
-            Call htm_celula("B", dsAux.Tables("ramos").Rows(0).Item("cabecalho2"), "620", "30", "left", cor_letratit, cor_celtit, "", 8)
+            Call htm_celula("B", dsAux.Tables("ramos").Rows(0).Item("cabecalho2"), "420", "30", "left", cor_letratit, cor_celtit, "", 8)
         End If
         Call htm_celula("B", "NASCIMENTO", "100", "30", "center", cor_letratit, cor_celtit, "", 7)
         Call htm_celula("B", "IDADE", "100", "30", "center", cor_letratit, cor_celtit, "", 7)
@@ -306,8 +308,10 @@ Partial Module dsCorretoraCentral
                 ' If the signature file cannot be read, a message is shown and the method carries
                 ' on. The sizes then keep whatever values the module fields already held.
                 Try
-                    wn_largura = Image.FromFile(.Item("logo")).Width
-                    wn_altura = Image.FromFile(.Item("logo")).Height
+                    Using img As Image = Image.FromFile(.Item("logo"))
+                        wn_largura = img.Width
+                        wn_altura = img.Height
+                    End Using
                 Catch ex As Exception
                     mensagem("Falha na leitura da assinatura do produtor. Verifique se o arquivo está ok. Acesse o cadastro do produtor.")
                 End Try
