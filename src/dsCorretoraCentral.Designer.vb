@@ -398,6 +398,7 @@ Partial Module dsCorretoraCentral
         cmd_controle.CommandText = "select registro from controle"
 
         cn.Open()
+        Try
 
         wc_textoforma = cmd_texto.ExecuteScalar
 
@@ -468,7 +469,9 @@ Partial Module dsCorretoraCentral
         dao.Fill(dsAux.Tables("controle"))
         wc_registro = dsAux.Tables("controle").Rows(0).Item("registro")
 
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
 
         wn_qtdcolunas = wds_orcitensinicio.Tables(0).Rows.Count
 
