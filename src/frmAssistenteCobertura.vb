@@ -26,6 +26,7 @@ Public Class frmAssistenteCobertura
         For wi_cont = 0 To wn_limite
             rsTmp = dsAuxAssistente.Rows(wi_cont)
             dbgCoberturas.Rows.Add()
+            dbgCoberturas.Rows(dbgCoberturas.Rows.Count - 1).Tag = wi_cont
             ' Coverages with padraoexibe "S" start ticked.
             dbgCoberturas.Item("CHKCOBERTURA", dbgCoberturas.Rows.Count - 1).Value = IIf(rsTmp("padraoexibe") = "S", True, False)
             dbgCoberturas.Item("DESCRCOBERTURA", dbgCoberturas.Rows.Count - 1).Value = rsTmp("descricao")
@@ -48,10 +49,10 @@ Public Class frmAssistenteCobertura
 
     Private Sub dbgCoberturas_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbgCoberturas.CellEndEdit
         With dbgCoberturas
-            ' Grid row N is read against table row N. This holds because carrega_coberturas adds
-            ' the grid rows in the same order as the table rows.
-            If e.ColumnIndex = 2 AndAlso dsAuxAssistente.Rows(.CurrentRow.Index).Item("situacao") = "N" Then
-                Dim wf_valor As Single '*--| Atribui um valor numérico retornado do grid a um valor single...
+            ' Each grid row's Tag holds the index of its table row, set by carrega_coberturas,
+            ' so the grid row is read against the matching table row in any sort order.
+            If e.ColumnIndex = 2 AndAlso dsAuxAssistente.Rows(CInt(.Rows(e.RowIndex).Tag)).Item("situacao") = "N" Then
+                Dim wf_valor As Double '*--| Atribui um valor numérico retornado do grid a um valor double...
                 wf_valor = numero_grid(.Item(e.ColumnIndex, e.RowIndex).Value, 999999999)
                 ' The edited amount is reformatted so numeric rows keep the same format they had
                 ' on load.
