@@ -16,8 +16,8 @@ Public Class frmBasicos
         dr.Fill(ds)
         cn.Close()
         dbg.Rows.Clear()
-        ' Grid row x holds ds row x. cmdExcluir reads ds through dbg.CurrentRow.Index, so both
-        ' must stay in the same order.
+        ' Grid row x holds ds row x when loaded. cmdExcluir reads the selected record from the
+        ' grid cells of dbg.CurrentRow.
         For x = 0 To ds.Tables(0).Rows.Count - 1
             dbg.Rows.Add()
             With ds.Tables(0).Rows(x)
@@ -75,10 +75,10 @@ Public Class frmBasicos
         Dim cms As OleDb.OleDbCommand
         Dim tr As OleDb.OleDbTransaction
         Dim vcodigoaux As Integer
-        ' The empty check must come first, since it guards the Rows(CurrentRow.Index) lookups
+        ' The empty check must come first, since it guards the CurrentRow lookups
         ' below.
         If ds.Tables(0).Rows.Count = 0 Then Exit Sub
-        vcodigoaux = ds.Tables(0).Rows(Me.dbg.CurrentRow.Index).Item("codigo").ToString
+        vcodigoaux = Me.dbg.CurrentRow.Cells("CODIGO").Value.ToString
         ' When CAMPOCODIGO is empty, the check against quotes is skipped.
         If stBasicos.CAMPOCODIGO <> "" Then
             If verifica_utilizacao("orcamento", stBasicos.CAMPOCODIGO, vcodigoaux) = True Then
@@ -92,7 +92,7 @@ Public Class frmBasicos
             mensagem("Deve haver pelo menos um registro cadastrado. Antes de excluir este registro, cadastre um outro.")
             Exit Sub
         End If
-        If MsgBox("Pode excluir " & ds.Tables(0).Rows(Me.dbg.CurrentRow.Index).Item("descricao") & " ?", MsgBoxStyle.YesNo, "Excluir") = MsgBoxResult.No Then Exit Sub
+        If MsgBox("Pode excluir " & Me.dbg.CurrentRow.Cells("DESCRICAO").Value.ToString & " ?", MsgBoxStyle.YesNo, "Excluir") = MsgBoxResult.No Then Exit Sub
         cms = New OleDb.OleDbCommand
         cms.Connection = cn
         ' OLE DB binds parameters by position, so @pcodigo is filled by the first added parameter,
