@@ -53,10 +53,18 @@ Public Class frmBasicosManutencao
             cm_auxiliar.CommandText = "update " & stBasicos.TABELA & " set ordem=@pordem where codigo=@pordem"
             cm_auxiliar.Parameters.Add("pordem", OleDbType.Integer)
 
-            cn.Open()
-            ' The insert and the ordem update commit together, so a failure in either leaves no
-            ' row behind.
-            tran = cn.BeginTransaction
+            Try
+                cn.Open()
+                ' The insert and the ordem update commit together, so a failure in either leaves no
+                ' row behind.
+                tran = cn.BeginTransaction
+            Catch ex As Exception
+                If cn.State = ConnectionState.Open Then
+                    cn.Close()
+                End If
+                mensagem_erro2(Err.Description, Err.GetException.ToString(), Err.Number)
+                Exit Sub
+            End Try
 
             cm.Transaction = tran
             cm_maxcodigo.Transaction = tran
