@@ -27,12 +27,12 @@ Public Class frmBuscaOrcamento
         Me.txtNumero.Clear()
         Me.dteInicio.EditValue = Nothing
         Me.dteFinal.EditValue = Nothing
-        ' Setting index 0 needs at least one row in each lookup table; an empty table makes this
-        ' assignment throw.
+        ' Setting index 0 needs at least one row in the ramo, canal and status tables; an empty
+        ' table makes this assignment throw. The producer combo may be empty.
         Me.cmbRamo.SelectedIndex = 0
         Me.cmbCanal.SelectedIndex = 0
         Me.cmbStatus.SelectedIndex = 0
-        Me.cmbProdutor.SelectedIndex = 0
+        If Me.cmbProdutor.Items.Count > 0 Then Me.cmbProdutor.SelectedIndex = 0
         Me.txtEmail.Clear()
         Me.txtNome.Clear()
         Me.txtDescricao.Clear()
@@ -110,7 +110,7 @@ Public Class frmBuscaOrcamento
         For I = 0 To Me.dsProdutor.Tables(0).Rows.Count - 1
             Me.cmbProdutor.Items.Add(Me.dsProdutor.Tables(0).Rows(I).Item("descricao").ToString)
         Next
-        Me.cmbProdutor.SelectedIndex = 0
+        If Me.cmbProdutor.Items.Count > 0 Then Me.cmbProdutor.SelectedIndex = 0
         Return True
     End Function
 
