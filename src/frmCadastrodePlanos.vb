@@ -49,6 +49,8 @@ Public Class frmCadastrodePlanos
 
         cn.Open()
 
+        Try
+
         ' Only the first code is kept if several branches have saude='S'; with none, Nothing
         ' converts to 0.
         wn_ramoCadastroPlanos = wc_sql2.ExecuteScalar
@@ -83,7 +85,10 @@ Public Class frmCadastrodePlanos
 
         Next
 
-        cn.Close()
+        Finally
+            If wr_verifica IsNot Nothing AndAlso Not wr_verifica.IsClosed Then wr_verifica.Close()
+            cn.Close()
+        End Try
 
         dbg.Select()
 
@@ -179,7 +184,7 @@ Public Class frmCadastrodePlanos
 
         Catch ex As Exception
             'cancela a transacao
-            wt_transacao.Rollback()
+            If wt_transacao.Connection IsNot Nothing Then wt_transacao.Rollback()
 
             If cn.State = ConnectionState.Open Then cn.Close()
 
