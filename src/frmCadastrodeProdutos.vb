@@ -38,12 +38,13 @@ Public Class frmCadastrodeProdutos
         ' Clear keeps the existing table, so the refill repopulates ds.Tables(0) instead of adding
         ' a second table.
         ds.Clear()
-        Dim dr As OleDbDataReader
+        Dim dr As OleDbDataReader = Nothing
         Dim da As New OleDbDataAdapter(cm)
 
         ' The connection is opened here so it stays open for the per-row readers. Fill leaves an
         ' already open connection open.
         cn.Open()
+        Try
 
         da.Fill(ds)
 
@@ -74,7 +75,10 @@ Public Class frmCadastrodeProdutos
 
             rowEscolhas = Nothing
         Next
-        cn.Close()
+        Finally
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+            If cn.State = ConnectionState.Open Then cn.Close()
+        End Try
         dbg.Select()
 
         Return True
@@ -158,7 +162,7 @@ Public Class frmCadastrodeProdutos
             ' while it is already open.
             carrega_grid()
         Catch exc As Exception
-            trans.Rollback()
+            If trans.Connection IsNot Nothing Then trans.Rollback()
             If cn.State = ConnectionState.Open Then cn.Close()
             mensagem_erro2(Err.Description, Err.GetException.ToString, Err.Number)
         End Try
