@@ -129,7 +129,7 @@ Public Class frmCentraldeEmail
         If wn_corpadrao = 0 Then
             wn_corpadrao = dsCorretora.Tables(0).Rows(0).Item("corpadraoemail")
         End If
-        txtPara.Text = Trim(dr.GetString(1).ToString)
+        txtPara.Text = Trim(dr.GetValue(1).ToString)
         If IsDBNull(dr.GetValue(2)) Then
             txtMensagem.Text = ""
         Else
@@ -232,6 +232,7 @@ Public Class frmCentraldeEmail
         mail.CC.Clear()
         mail.Bcc.Clear()
         mail.Headers.Clear()
+        libera_anexos()
         mail.AlternateViews.Clear()
         mail.Attachments.Clear()
 
@@ -468,6 +469,7 @@ Public Class frmCentraldeEmail
                     mail.Attachments.Add(complete_filename)
                 Next
                 frmEnvioEmail.ShowDialog()
+                libera_anexos()
                 If wl_confirma = True Then
                     sqlHistorico.Parameters("ptipo").Value = 3
                 Else
@@ -506,6 +508,17 @@ Public Class frmCentraldeEmail
                     cn.Close()
                 End Try
         End Select
+    End Sub
+
+    Private Sub libera_anexos()
+        For Each anexo As Attachment In mail.Attachments
+            anexo.Dispose()
+        Next
+        For Each vista As AlternateView In mail.AlternateViews
+            vista.Dispose()
+        Next
+        mail.Attachments.Clear()
+        mail.AlternateViews.Clear()
     End Sub
 
     ''' <summary>
