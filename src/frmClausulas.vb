@@ -190,9 +190,16 @@ Public Class frmClausulas
                 cmd.Parameters("ppadraoexibe").Value = "N"
             End If
             cmd.Parameters("pcodigo").Value = ds.Tables(0).Rows(dbg.CurrentRow.Index).Item("codigo")
-            VariaveisPublicas.cn.Open()
-            cmd.ExecuteNonQuery()
-            VariaveisPublicas.cn.Close()
+            Try
+                VariaveisPublicas.cn.Open()
+                cmd.ExecuteNonQuery()
+                VariaveisPublicas.cn.Close()
+            Catch exc As Exception
+                If VariaveisPublicas.cn.State = ConnectionState.Open Then
+                    VariaveisPublicas.cn.Close()
+                End If
+                mensagem_erro2(Err.Description, Err.GetException.ToString, Err.Number)
+            End Try
         End If
 
     End Sub
