@@ -180,7 +180,7 @@ Public Class frmCoberturas
 
     Private Sub dbgSeguradoras_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbg.CellContentClick
         ' Column 0 is the PADRAO checkbox. The value is flipped here and saved as "S" or "N".
-        If e.ColumnIndex = 0 Then
+        If e.ColumnIndex = 0 AndAlso e.RowIndex >= 0 Then
             Dim cmd As New OleDbCommand
 
             cmd.Connection = cn
@@ -198,8 +198,11 @@ Public Class frmCoberturas
             cmd.Parameters("pcodigo").Value = ds.Tables(0).Rows(dbg.CurrentRow.Index())("codigo")
 
             cn.Open()
-            cmd.ExecuteNonQuery()
-            cn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                cn.Close()
+            End Try
         End If
     End Sub
 
