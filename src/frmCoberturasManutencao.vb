@@ -120,7 +120,7 @@ Public Class frmCoberturasManutencao
             Dim aux_char, aux_var As String
             aux_var = ""
             ' A Byte counter is enough because MaxLength is 15. For "12a-3" the result is "123".
-            For i As Byte = 1 To Len(Trim(txtVlpadrao.Text))
+            For i As Byte = 1 To Len(txtVlpadrao.Text)
                 aux_char = Mid$(txtVlpadrao.Text, i, 1)
                 If InStr("0123456789", aux_char) Then
                     aux_var = aux_var + aux_char
