@@ -14,11 +14,11 @@ Public Class frmConfigParcelas
     ''' </summary>
     Public Function carrega_grid()
         dbgSel.Rows.Clear()
-        Dim li_sel As Byte
+        Dim li_sel As Integer
         Select Case wc_tiporamoparcelavariavel
             Case "A"
                 With frmOrcamentoAuto.dbgSel
-                    ' li_sel is a Byte, so source row indexes run from 0 to 255.
+                    ' li_sel is the source row index.
                     For li_sel = 0 To .Rows.Count - 1
                         ' Only offers whose tipoparcela is "O" are listed.
                         If .Item("TIPOPARCELA", li_sel).Value = "O" Then
@@ -83,7 +83,7 @@ Public Class frmConfigParcelas
     End Sub
 
     Private Sub cmdConfirma_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdConfirma.Click
-        Dim li_sel As Byte
+        Dim li_sel As Integer
         Dim LI As Byte
         Dim ll_linha As Byte
         Select Case wc_tiporamoparcelavariavel
