@@ -168,7 +168,7 @@ Public Class frmCores
             cn.Close()
             carrega_grid()
         Catch ex As Exception
-            tr.Rollback()
+            If tr.Connection IsNot Nothing Then tr.Rollback()
             If cn.State = ConnectionState.Open Then cn.Close()
             mensagem_erro(Err.Description)
         End Try
