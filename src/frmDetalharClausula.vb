@@ -20,9 +20,10 @@ Public Class frmDetalharClausula
         ds.Tables.Add(dt1)
 
         Call carrega_grid()
-        ' Assumes at least one active insurer. With no rows, Item(0, 0) throws and the form never
-        ' finishes loading.
-        dbgSeguradoras.CurrentCell = dbgSeguradoras.Item(0, 0)
+        ' Selects the first active insurer, when there is one.
+        If dbgSeguradoras.Rows.Count > 0 Then
+            dbgSeguradoras.CurrentCell = dbgSeguradoras.Item(0, 0)
+        End If
         Call trava_grid(dbgSeguradoras)
         With frmClausulas
             lblClausula.Text = .ds.Tables(0).Rows(.dbg.CurrentRow.Index)("descricao") ' exibe o título
@@ -67,6 +68,7 @@ Public Class frmDetalharClausula
         monta_detalhe()
     End Sub
     Function monta_detalhe()
+        If dbgSeguradoras.CurrentRow Is Nothing Then Return False
         Dim cmd As New OleDb.OleDbCommand
         Dim da As OleDb.OleDbDataAdapter
 
@@ -157,6 +159,7 @@ Public Class frmDetalharClausula
             If cn.State = ConnectionState.Open Then
                 cn.Close()
             End If
+            mensagem_erro2(Err.Description, Err.GetException.ToString, Err.Number)
         End Try
     End Sub
 
