@@ -142,6 +142,7 @@ Public Class frmDetalharCobertura
             If cn.State = ConnectionState.Open Then
                 cn.Close()
             End If
+            mensagem_erro2(Err.Description, Err.GetException.ToString, Err.Number)
         End Try
 
     End Sub
