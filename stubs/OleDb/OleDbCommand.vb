@@ -7,6 +7,7 @@
 '                            column) in order of first appearance takes the next parameter; a
 '                            repeated name reuses that value; surplus parameters are ignored
 '   ALTER TABLE ... ADD   -> Access type words as SQLite declared types
+'   @@IDENTITY            -> last_insert_rowid(): the last AutoNumber this connection made
 ' Dates are bound as 'yyyy-MM-dd HH:mm:ss' text, the one format the databases store.
 Imports System.Globalization
 Imports System.Text
@@ -95,6 +96,10 @@ Namespace Global.System.Data.OleDb
                     saida.Append(sql, i, Math.Min(j + 1, sql.Length) - i)
                     i = j + 1
                     anterior = "'"
+                ElseIf String.Compare(sql, i, "@@identity", 0, 10, StringComparison.OrdinalIgnoreCase) = 0 Then
+                    saida.Append("last_insert_rowid()")
+                    i += 10
+                    anterior = ")"
                 ElseIf Char.IsLetter(c) OrElse c = "_"c OrElse c = "@"c Then
                     Dim j As Integer = i + 1
                     While j < sql.Length AndAlso (Char.IsLetterOrDigit(sql(j)) OrElse sql(j) = "_"c)
