@@ -61,7 +61,7 @@ Public Class frmDetalheCoberturasManutencao
         ' pega novo id para nova linha
         q_ult = New OleDbCommand
         ' Runs inside the same transaction, so it sees the row just inserted.
-        q_ult.CommandText = "select top 1 codigo from detcobertura order by codigo desc"
+        q_ult.CommandText = "select @@IDENTITY"
         q_ult.Connection = cn
 
         ' atualiza ordem = codigo para o novo id
