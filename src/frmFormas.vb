@@ -174,7 +174,7 @@ Public Class frmFormas
     End Sub
 
     Private Sub dbg_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbg.CellContentClick
-        If e.ColumnIndex = 0 Then ' Se for a primeira coluna, que é o checkbox de ativação.
+        If e.ColumnIndex = 0 AndAlso e.RowIndex >= 0 Then ' Se for a primeira coluna, que é o checkbox de ativação.
             Dim cmd As New OleDbCommand
             cmd.Connection = cn
             cmd.CommandText = "update formapag set padraoexibe=@ppadraoexibe where codigo=@pcodigo"
