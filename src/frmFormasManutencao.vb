@@ -52,16 +52,18 @@ Public Class frmFormasManutencao
             cgravaordem.CommandText = "update formapag set ordem=@pordem where codigo=@pordem"
             cgravaordem.Parameters.Add("pordem", OleDbType.Integer)
 
-            cn.Open()
-            ' All three commands must carry this transaction, or OleDb refuses to execute them on
-            ' a connection with a pending transaction.
-            Dim tran As OleDbTransaction = cn.BeginTransaction
-
-            c.Transaction = tran
-            cpegcodigo.Transaction = tran
-            cgravaordem.Transaction = tran
+            Dim tran As OleDbTransaction = Nothing
 
             Try
+                cn.Open()
+                ' All three commands must carry this transaction, or OleDb refuses to execute them on
+                ' a connection with a pending transaction.
+                tran = cn.BeginTransaction
+
+                c.Transaction = tran
+                cpegcodigo.Transaction = tran
+                cgravaordem.Transaction = tran
+
                 c.ExecuteNonQuery()
                 Dim i As Integer = cpegcodigo.ExecuteScalar
                 cgravaordem.Parameters("pordem").Value = i
@@ -77,7 +79,7 @@ Public Class frmFormasManutencao
             Catch ex As Exception
                 ' Rolling back removes the inserted row if the code lookup or the ordem update
                 ' fails.
-                tran.Rollback()
+                If tran IsNot Nothing Then tran.Rollback()
                 If cn.State = ConnectionState.Open Then cn.Close()
                 Rotinas.mensagem_erro2(Err.Description, Err.GetException.ToString, Err.Number)
             End Try
