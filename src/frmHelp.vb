@@ -18,8 +18,17 @@ Public Class frmHelp
 
         cmd.Connection = cn
         cn.Open()
-        Dim nomehtm As String = cmd.ExecuteScalar()
-        cn.Close()
+        Dim nomehtm As String = Nothing
+        Try
+            nomehtm = cmd.ExecuteScalar()
+        Finally
+            cn.Close()
+        End Try
+
+        If String.IsNullOrEmpty(nomehtm) Then
+            mensagem("Não há página de ajuda cadastrada para este formulário.")
+            Exit Sub
+        End If
 
         Try
             ' The stored page name becomes a file under the help site, e.g. "apolice" opens
