@@ -209,8 +209,11 @@ Public Class frmObs
 
             cd.Parameters("pcodigo").Value = ds.Tables(0).Rows(dbg.CurrentRow.Index).Item("codobs")
             cn.Open()
-            cd.ExecuteNonQuery()
-            cn.Close()
+            Try
+                cd.ExecuteNonQuery()
+            Finally
+                cn.Close()
+            End Try
         End If
 
     End Sub
