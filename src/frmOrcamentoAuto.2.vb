@@ -31,6 +31,7 @@ Partial Public Class frmOrcamentoAuto
         Catch ex As Exception
         End Try
 
+        Try
         If wl_existe Then
             Dim adoramo As New OleDb.OleDbCommand
             adoramo.Connection = cn
@@ -90,7 +91,9 @@ Partial Public Class frmOrcamentoAuto
             cmdSegFlex.Visible = True
         End If
 
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
         wl_colunas = True
 
     End Sub
