@@ -201,6 +201,7 @@ Partial Public Class frmOrcamentoAuto
             dbgSel("TEMPARAMETRO", dbgSel.Rows.Count - 1).Value = "N"
             dbgSel("PARAMETRIZADO", dbgSel.Rows.Count - 1).Value = "NÃO"
           End If
+          drpar.Close()
 
           monta_colunas()
 
