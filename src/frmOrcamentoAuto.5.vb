@@ -84,6 +84,10 @@ Partial Public Class frmOrcamentoAuto
 
     Function carrega_cliente_grid()
 
+        If dbgClientes.CurrentRow Is Nothing Then
+            Return (False)
+        End If
+
         With dbgClientes
 
             Dim cmdseg As New OleDbCommand
@@ -94,7 +98,7 @@ Partial Public Class frmOrcamentoAuto
             cmdseg.Connection = cn
 
             ' Any one quote row that matches the chosen name supplies the contact fields.
-            cmdseg.CommandText = "select top 1 cliente,responsavel,depto,fone,fax,email,chktrato,codtrato,pessoa from orcamento where cliente like pcliente + '%'"
+            cmdseg.CommandText = "select top 1 cliente,responsavel,depto,fone,fax,email,chktrato,codtrato,pessoa from orcamento where cliente = pcliente"
 
             cmdseg.Parameters.Add("pcliente", OleDbType.Char)
             cmdseg.Parameters("pcliente").Value = dbgClientes("CLIENTE", dbgClientes.CurrentRow.Index).Value
@@ -261,7 +265,7 @@ Partial Public Class frmOrcamentoAuto
                 For j = 0 To dbgSel.RowCount - 1 'percorre os 6 primeiros produtos 
 
                     ' Only insurers with an interest parameter and parcel type other than "D" get
-                    ' a fresh sum of their dbgPL column. vlr_pl is reset only inside this branch.
+                    ' a fresh sum of their dbgPL column and have it shown.
                     If dbgSel("TEMPARAMETRO", j).Value = "S" And dbgSel("TIPOPARCELAUSADO", j).Value <> "D" Then
                         'se tiver parâmetro 
 
@@ -276,8 +280,6 @@ Partial Public Class frmOrcamentoAuto
                             vlr_pl = vlr_pl + valor(dbgPL.Item(j + 1, i).Value)
 
                         Next
-
-                    End If
 
                     'Coloca os valores de retorno do calculo de PL do seguro
                     Select Case j
@@ -308,6 +310,8 @@ Partial Public Class frmOrcamentoAuto
                             dbgSel("VALORCALCULO", j).Value = calValSeg6.Value
 
                     End Select
+
+                    End If
 
                 Next
 
