@@ -443,20 +443,23 @@ Partial Public Class frmOrcamentoAuto
             myCmd.Parameters.Item("pcodcobertura").Value = dsaux.Tables.Item("coberturas").Rows(sequencia).Item("codigo")
             myCmd.Parameters.Item("pcodseguradora").Value = Convert.ToInt32(Val(dbgSel.Item("CODSEGSEL", wn_coluna).Value))
             myReader = myCmd.ExecuteReader()
-            ' The insurer-specific text with the lowest ordem wins. Without one, the coverage
-            ' default is used, formatted as a number when situacao is "N".
-            If myReader.Read Then
-                Me.dbgCoberturas.Item(wn_colunadestino, sequencia).Value = myReader.GetString(0)
-            Else
-                With dsaux.Tables.Item("coberturas").Rows(sequencia)
-                    If .Item("situacao") = "N" Then
-                        Me.dbgCoberturas.Item(wn_colunadestino, sequencia).Value = Format(Val(.Item("padrao")), "###,###,##0.00")
-                    Else
-                        Me.dbgCoberturas.Item(wn_colunadestino, sequencia).Value = .Item("padrao")
-                    End If
-                End With
-            End If
-            myReader.Close()
+            Try
+                ' The insurer-specific text with the lowest ordem wins. Without one, the coverage
+                ' default is used, formatted as a number when situacao is "N".
+                If myReader.Read Then
+                    Me.dbgCoberturas.Item(wn_colunadestino, sequencia).Value = myReader.GetString(0)
+                Else
+                    With dsaux.Tables.Item("coberturas").Rows(sequencia)
+                        If .Item("situacao") = "N" Then
+                            Me.dbgCoberturas.Item(wn_colunadestino, sequencia).Value = Format(Val(.Item("padrao")), "###,###,##0.00")
+                        Else
+                            Me.dbgCoberturas.Item(wn_colunadestino, sequencia).Value = .Item("padrao")
+                        End If
+                    End With
+                End If
+            Finally
+                myReader.Close()
+            End Try
         Next
         Return True
     End Function
@@ -540,20 +543,23 @@ Partial Public Class frmOrcamentoAuto
                 ' This opens the shared connection itself, so it must be closed on entry.
                 ' padrao_cobertura and padrao_clausula expect it already open.
                 VariaveisPublicas.cn.Open()
-                ' sequencia is 1-based here, so dbgSel row sequencia - 1 fills grid column
-                ' sequencia + 1.
-                For sequencia = 1 To Me.dbgSel.RowCount
-                    myCmd.Parameters.Item("pcodseguradora").Value = Convert.ToInt32(Val(dbgSel.Item("CODSEGSEL", sequencia - 1).Value))
-                    Dim myReader As OleDb.OleDbDataReader
-                    myReader = myCmd.ExecuteReader()
-                    If myReader.Read Then
-                        Me.dbgClausulas.Item(sequencia + 1, wn_row).Value = myReader.GetString(0)
-                    Else
-                        Me.dbgClausulas.Item(sequencia + 1, wn_row).Value = "SIM"
-                    End If
-                    myReader.Close()
-                Next
-                VariaveisPublicas.cn.Close()
+                Try
+                    ' sequencia is 1-based here, so dbgSel row sequencia - 1 fills grid column
+                    ' sequencia + 1.
+                    For sequencia = 1 To Me.dbgSel.RowCount
+                        myCmd.Parameters.Item("pcodseguradora").Value = Convert.ToInt32(Val(dbgSel.Item("CODSEGSEL", sequencia - 1).Value))
+                        Dim myReader As OleDb.OleDbDataReader
+                        myReader = myCmd.ExecuteReader()
+                        If myReader.Read Then
+                            Me.dbgClausulas.Item(sequencia + 1, wn_row).Value = myReader.GetString(0)
+                        Else
+                            Me.dbgClausulas.Item(sequencia + 1, wn_row).Value = "SIM"
+                        End If
+                        myReader.Close()
+                    Next
+                Finally
+                    VariaveisPublicas.cn.Close()
+                End Try
             End If
         End If
         Return True
