@@ -21,10 +21,10 @@ Partial Public Class frmOrcamentoAuto
     End Function
 
     Private Sub dbgFranquias_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbgFranquias.CellEndEdit
-        Dim nvalor As Single
+        Dim nvalor As Double
         With dbgFranquias
             If e.ColumnIndex >= 1 And e.ColumnIndex <= 6 Then
-                ' Single keeps about 7 significant digits, so large amounts lose their cents.
+                ' Double keeps the cents of amounts up to the cap.
                 nvalor = numero_grid(.Item(e.ColumnIndex, e.RowIndex).Value, 999999999)
                 ' The format gives two decimals with group separators from the current culture,
                 ' e.g. 1234.5 as "1,234.50" or "1.234,50".
@@ -118,6 +118,7 @@ Partial Public Class frmOrcamentoAuto
         cmd.Parameters.Add("pproduto", OleDbType.Integer)
 
         cn.Open()
+        Try
 
 
         For iseg = 0 To dbgSel.RowCount - 1
@@ -177,7 +178,7 @@ Partial Public Class frmOrcamentoAuto
                                 nValorLinha = nValorLinha + valor(dbgSel.Item("VALORCA", iseg).Value)
                                 nValorLinha = nValorLinha * n_iof
                             Else
-                                nValorLinha = nValorLinha + valor(dbgSel.Item("VALORCA", iseg).Value) + ((nValorLinha + dbgSel.Item("VALORCA", iseg).Value) * nvllinha) / 100
+                                nValorLinha = nValorLinha + valor(dbgSel.Item("VALORCA", iseg).Value) + ((nValorLinha + valor(dbgSel.Item("VALORCA", iseg).Value)) * nvllinha) / 100
                                 nValorLinha = nValorLinha * n_iof
                             End If
                             ' Insurer iseg is shown in column iseg + 2; iparc always equals icont,
@@ -199,7 +200,9 @@ Partial Public Class frmOrcamentoAuto
                 Next
             End If
         Next
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
 
     End Sub
 
