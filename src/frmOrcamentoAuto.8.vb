@@ -54,7 +54,11 @@ Partial Public Class frmOrcamentoAuto
         cmd.Parameters("pdepto").Value = Trim(txtDepartamento.Text)
         cmd.Parameters("pchktrato").Value = IIf(chkTrato.Checked = True, 1, 0)
         ' When chkTrato is checked, codtrato is stored as 0 and cmbTrato is not read.
-        cmd.Parameters("pcodtrato").Value = IIf(chkTrato.Checked = True, 0, dsaux.Tables("trato").Rows(cmbTrato.SelectedIndex).Item("codigo"))
+        If chkTrato.Checked = True Then
+            cmd.Parameters("pcodtrato").Value = 0
+        Else
+            cmd.Parameters("pcodtrato").Value = dsaux.Tables("trato").Rows(cmbTrato.SelectedIndex).Item("codigo")
+        End If
         cmd.Parameters("pfone").Value = Trim(txtFone.Text)
         cmd.Parameters("pfax").Value = Trim(txtFAX.Text)
         cmd.Parameters("pemail").Value = Trim(txtEmail.Text)
@@ -98,9 +102,9 @@ Partial Public Class frmOrcamentoAuto
 
         cmdmaxchave = New OleDbCommand
         cmdmaxchave.Connection = cn
-        ' After an insert, the new quote's key is taken as the highest codorc. It is read inside
-        ' the same transaction, right after the insert.
-        cmdmaxchave.CommandText = "select top 1 codorc from orcamento order by codorc desc"
+        ' After an insert, the new quote's key is taken as the identity last generated on this
+        ' connection. It is read inside the same transaction, right after the insert.
+        cmdmaxchave.CommandText = "select @@IDENTITY"
 
         Dim cmdhistorico As OleDbCommand
         cmdhistorico = New OleDbCommand
