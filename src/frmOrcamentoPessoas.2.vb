@@ -28,6 +28,7 @@ Partial Public Class frmOrcamentoPessoas
         ' The loaders below run while this shared connection is open, so keep them between this
         ' Open and the Close at the end.
         cn.Open()
+        Try
 
         If wl_existe Then
             Dim wcmd As New OleDb.OleDbCommand
@@ -38,6 +39,7 @@ Partial Public Class frmOrcamentoPessoas
             wcmd.Parameters.Add("pcodorc", OleDb.OleDbType.Integer)
             wcmd.Parameters("pcodorc").Value = wn_codorc
             Dim wdr As OleDb.OleDbDataReader = wcmd.ExecuteReader
+            Try
             If wdr.Read = True Then
                 stRamo.CODIGO = wdr.GetInt32(0)
                 stRamo.DESCRICAO = wdr.GetString(1)
@@ -47,10 +49,12 @@ Partial Public Class frmOrcamentoPessoas
                 stRamo.SAUDE = wdr.GetString(4)
                 stRamo.PORIOF = CSng(wdr.GetValue(5))
             End If
+            Finally
 
             ' The reader must be closed before the loaders run other commands on cn, because a
             ' connection with an open reader can't execute other commands.
             wdr.Close()
+            End Try
         End If
 
         ' For a new quote nothing here sets stRamo, so it must already hold the line before the
@@ -84,7 +88,9 @@ Partial Public Class frmOrcamentoPessoas
             cmdSegFlex.Visible = True
         End If
 
+        Finally
         cn.Close()
+        End Try
         wl_colunas = True
     End Sub
 
