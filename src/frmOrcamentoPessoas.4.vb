@@ -77,6 +77,7 @@ Partial Public Class frmOrcamentoPessoas
                 dbgSel.Item("TEMPARAMETRO", dbgSel.Rows.Count - 1).Value = "N"
                 dbgSel.Item("PARAMETRIZADO", dbgSel.Rows.Count - 1).Value = "NÃO"
             End If
+            rd.Close()
             ' Columns are rebuilt after each product is added. From the second product on, the
             ' previous row's coverage pattern is copied to the new row.
             monta_colunas()
