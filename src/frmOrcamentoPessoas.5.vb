@@ -55,6 +55,7 @@ Partial Public Class frmOrcamentoPessoas
     End Function
 
     Private Sub dbgClientes_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dbgClientes.DoubleClick
+        If dbgClientes.CurrentRow Is Nothing Then Exit Sub
         carrega_cliente_grid()
     End Sub
 
@@ -195,7 +196,6 @@ Partial Public Class frmOrcamentoPessoas
                                         ' give the insurer in row 0 a total of 200.
                                         wn_tot = wn_tot + valor(dbgPL.Item(a + 1, x).Value)
                                     Next
-                                End If
                                 ' txtCalcSegN holds the dbgSel row index shown in value field N,
                                 ' so this puts the total in whichever field shows row a. Only the
                                 ' first matching Case runs. Val of an empty box is 0.
@@ -219,6 +219,7 @@ Partial Public Class frmOrcamentoPessoas
                                         calValSeg6.Value = wn_tot
                                         dbgSel.Item("VALORCALCULO", a).Value = calValSeg6.Value
                                 End Select
+                                End If
                             Next
                         End If
                     End If
