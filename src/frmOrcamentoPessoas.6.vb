@@ -605,6 +605,7 @@ Partial Public Class frmOrcamentoPessoas
                 ' OleDbConnection throws on Open. The padrao_* functions instead expect cn to be
                 ' open already.
                 cn.Open()
+                Try
                 ' wn_col2 runs 1-based over dbgSel rows. Row wn_col2 - 1 fills grid column wn_col2
                 ' + 1, so the first insurer goes to column 2.
                 For wn_col2 = 1 To dbgSel.RowCount
@@ -617,7 +618,12 @@ Partial Public Class frmOrcamentoPessoas
                     End If
                     wc_dataread.Close()
                 Next
-                cn.Close()
+                Finally
+                    If wc_dataread IsNot Nothing AndAlso Not wc_dataread.IsClosed Then
+                        wc_dataread.Close()
+                    End If
+                    cn.Close()
+                End Try
             End If
 
         End If
@@ -709,15 +715,15 @@ Partial Public Class frmOrcamentoPessoas
 
     Private Sub dbgPL_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbgPL.CellEndEdit
 
-        Dim wn_valor As Single
+        Dim wn_valor As Double
         Dim wn_ex As Exception
         Dim dbgAux As System.Windows.Forms.DataGridView
 
         dbgAux = dbgPL
 
         If e.ColumnIndex >= 1 And e.ColumnIndex <= 6 Then
-            ' CSng keeps about seven significant digits, so 12345678.91 is shown as 12,345,679.00.
-            wn_valor = CSng(numero_grid(dbgAux.Item(e.ColumnIndex, e.RowIndex).Value, 999999999))
+            ' CDbl keeps the typed value, so 12345678.91 is shown as 12,345,678.91.
+            wn_valor = CDbl(numero_grid(dbgAux.Item(e.ColumnIndex, e.RowIndex).Value, 999999999))
             dbgAux.Item(e.ColumnIndex, e.RowIndex).Value = Format(wn_valor, "###,###,##0.00")
         End If
 
