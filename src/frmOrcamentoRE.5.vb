@@ -65,13 +65,15 @@ Partial Public Class frmOrcamentoRE
                 cmd2.Parameters("pproduto").Value = .Item("codpro")
                 cmd2.Connection = cn
                 ' One row in prod_juros is enough to mark the product as having rate settings.
-                If cmd2.ExecuteReader.Read Then
+                registro = cmd2.ExecuteReader
+                If registro.Read Then
                     dbgSel("TEMPARAMETRO", dbgSel.Rows.Count - 1).Value = "S"
                     dbgSel("PARAMETRIZADO", dbgSel.Rows.Count - 1).Value = "SIM"
                 Else
                     dbgSel("TEMPARAMETRO", dbgSel.Rows.Count - 1).Value = "N"
                     dbgSel("PARAMETRIZADO", dbgSel.Rows.Count - 1).Value = "NÃO"
                 End If
+                registro.Close()
 
                 monta_colunas()
 
