@@ -203,7 +203,6 @@ Partial Public Class frmOrcamentoRE
                             For l_CtMe = 0 To dbgPL.RowCount - 1
                                 l_CValor = l_CValor + valor(dbgPL.Item(l_x + 1, l_CtMe).Value)
                             Next l_CtMe
-                        End If
                         ' Cases are tried in order, so if two txtCalcSeg boxes hold the same index
                         ' only the first gets the value. Val of an empty box is 0, which matches
                         ' row 0.
@@ -227,6 +226,7 @@ Partial Public Class frmOrcamentoRE
                                 calValSeg6.Value = l_CValor
                                 dbgSel.Item("VALORCALCULO", l_x).Value = calValSeg6.Value
                         End Select
+                        End If
                     Next l_x
                 End If
             Case 8
