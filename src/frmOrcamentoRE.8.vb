@@ -47,6 +47,7 @@ Partial Public Class frmOrcamentoRE
 
         ' The connection is opened once and shared by every insurer query.
         cn.Open()
+        Try
         For i = 0 To dbgSel.RowCount - 1
             ' Only insurers with parameters, standard instalments and a nonzero value are priced.
             ' The other columns keep their current contents.
@@ -116,7 +117,7 @@ Partial Public Class frmOrcamentoRE
                                 ' give (1100 + 55) * 1.0738 = 1240.24.
                                 wv_vlformapag = (wv_vlformapag + _
                                 (valor(dbgSel.Item("VALORCA", i).Value))) + (((
-                                wv_vlformapag + dbgSel.Item("VALORCA", i).Value) * vlprjuros) / 100)  ' calcula price
+                                wv_vlformapag + valor(dbgSel.Item("VALORCA", i).Value)) * vlprjuros) / 100)  ' calcula price
                                 wv_vlformapag = wv_vlformapag * fator
                             End If
                             ' Insurer row i of dbgSel fills column i+2 of dbgFormas, and k always
@@ -152,7 +153,9 @@ Partial Public Class frmOrcamentoRE
             End If
 
         Next
+        Finally
         cn.Close()
+        End Try
     End Sub
 
     Private Sub cmdParcelasDiferentes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdParcelasDiferentes.Click
