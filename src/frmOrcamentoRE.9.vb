@@ -56,7 +56,7 @@ Partial Public Class frmOrcamentoRE
         cmd.Parameters("presponsavel").Value = Trim(txtResponsavel.Text)
         cmd.Parameters("pdepto").Value = Trim(txtDepartamento.Text)
         cmd.Parameters("pchktrato").Value = IIf(chkTrato.Checked = True, 1, 0)
-        cmd.Parameters("pcodtrato").Value = IIf(chkTrato.Checked = True, 0, dsaux.Tables("trato").Rows(cmbTrato.SelectedIndex).Item("codigo"))
+        cmd.Parameters("pcodtrato").Value = If(chkTrato.Checked = True, 0, dsaux.Tables("trato").Rows(cmbTrato.SelectedIndex).Item("codigo"))
         cmd.Parameters("pfone").Value = Trim(txtFone.Text)
         cmd.Parameters("pfax").Value = Trim(txtFAX.Text)
         cmd.Parameters("pemail").Value = Trim(txtEmail.Text)
@@ -428,13 +428,13 @@ Partial Public Class frmOrcamentoRE
                     With dbgClausulas
                         For wi_item = 0 To dbgClausulas.RowCount - 1
 
-                            ' Clause text is taken from the product's column as it stands, without
-                            ' the Nothing-to-empty conversion used for coverages.
+                            ' Clause text is taken from the product's column, with the same
+                            ' Nothing-to-empty conversion used for coverages.
                             If dbgClausulas.Item("CHKCLAUSULA", wi_item).Value = True Then
                                 cmd9.Parameters("pcodorc").Value = wn_codorc
                                 cmd9.Parameters("pcodproduto").Value = Val(dbgSel.Item("CODPROSEL", wc_produto).Value)
                                 cmd9.Parameters("pcodclausula").Value = dsaux.Tables("clausulas").Rows(wi_item).Item("codigo")
-                                cmd9.Parameters("pdescr").Value = dbgClausulas.Item(wc_produto + 2, wi_item).Value
+                                cmd9.Parameters("pdescr").Value = IIf(dbgClausulas.Item(wc_produto + 2, wi_item).Value = Nothing, "", dbgClausulas.Item(wc_produto + 2, wi_item).Value)
                                 cmd9.Parameters("pseq").Value = wc_produto
                                 cmd9.ExecuteNonQuery()
                             End If
