@@ -10,7 +10,7 @@ Partial Public Class frmOrcamentoSaude
 
     Private Sub frmOrcamentoSaude_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim cm_update As OleDbCommand
-        Dim dr_resultoriof As OleDbDataReader
+        Dim dr_resultoriof As OleDbDataReader = Nothing
         Dim pp As New Point(wn_widthform, wn_heightform)
 
         ' Point converts explicitly to Size, so wn_widthform becomes Width and wn_heightform
@@ -31,6 +31,7 @@ Partial Public Class frmOrcamentoSaude
         ' The connection stays open from here through carrega_orcamento and is closed only after
         ' the export-button checks.
         cn.Open()
+        Try
         If wl_existe Then
             cm_update = New OleDbCommand
             cm_update.Connection = cn
@@ -78,7 +79,10 @@ Partial Public Class frmOrcamentoSaude
         Else
             Me.cmdSegFlex.Visible = True
         End If
-        cn.Close()
+        Finally
+            If dr_resultoriof IsNot Nothing AndAlso Not dr_resultoriof.IsClosed Then dr_resultoriof.Close()
+            cn.Close()
+        End Try
         wl_colunas = True
 
     End Sub
