@@ -67,6 +67,7 @@ Partial Public Class frmOrcamentoSaude
                 dbgSel.Item("TEMPARAMETRO", dbgSel.Rows.Count - 1).Value = "N"
                 dbgSel.Item("PARAMETRIZADO", dbgSel.Rows.Count - 1).Value = "NÃO"
             End If
+            r.Close()
 
             monta_colunas()
 
