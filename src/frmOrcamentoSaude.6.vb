@@ -59,6 +59,7 @@ Partial Public Class frmOrcamentoSaude
             ' The connection opens once for the whole loop. Each reader is closed before the next
             ' ExecuteReader on the same connection.
             cn.Open()
+            Try
             For j As Integer = 1 To dbgSel.RowCount
                 cmdexiste.Parameters.Item("pcodseguradora").Value = CInt(Val(dbgSel.Item("CODSEGSEL", j - 1).Value))
                 Dim rrr As OleDbDataReader = cmdexiste.ExecuteReader
@@ -71,7 +72,9 @@ Partial Public Class frmOrcamentoSaude
                 End If
                 rrr.Close()
             Next j
-            cn.Close()
+            Finally
+                cn.Close()
+            End Try
 
         End If
 
@@ -150,11 +153,11 @@ Partial Public Class frmOrcamentoSaude
 #Region "PREMIO LIQUIDO"
 
     Private Sub dbgPL_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbgPL.CellEndEdit
-        Dim wv_val As Single
+        Dim wv_val As Decimal
         With dbgPL
             If e.ColumnIndex >= 1 And e.ColumnIndex <= 6 Then
-                ' Single holds about 7 significant digits, so cents survive only below about
-                ' 100,000. For example, 123456789.12 shows as "123,456,792.00".
+                ' Decimal keeps the cents of large amounts. For example, 123456789.12 shows as
+                ' "123,456,789.12".
                 wv_val = numero_grid(.Item(e.ColumnIndex, e.RowIndex).Value, 999999999)
                 ' Separators follow the current culture. 1234.5 becomes "1,234.50".
                 .Item(e.ColumnIndex, e.RowIndex).Value = Format(wv_val, "###,###,##0.00")
@@ -177,7 +180,7 @@ Partial Public Class frmOrcamentoSaude
 #Region "FORMAS PAGAMENTO"
 
     Private Sub dbgFormas_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbgFormas.CellEndEdit
-        Dim wv_val As Single
+        Dim wv_val As Decimal
         With dbgFormas
             ' Amount columns here are 2 to 7. In dbgPL they are 1 to 6.
             If e.ColumnIndex >= 2 And e.ColumnIndex <= 7 Then
