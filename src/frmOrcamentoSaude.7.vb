@@ -76,7 +76,7 @@ Partial Public Class frmOrcamentoSaude
         cmd.Parameters("pdepto").Value = Trim(txtDepartamento.Text)
         cmd.Parameters("pchktrato").Value = IIf(chkTrato.Checked = True, 1, 0)
         ' When chkTrato is checked, codtrato is saved as 0 and cmbTrato is not read.
-        cmd.Parameters("pcodtrato").Value = IIf(chkTrato.Checked = True, 0, dsaux.Tables("trato").Rows(cmbTrato.SelectedIndex).Item("codigo"))
+        cmd.Parameters("pcodtrato").Value = If(chkTrato.Checked = True, 0, dsaux.Tables("trato").Rows(cmbTrato.SelectedIndex).Item("codigo"))
         cmd.Parameters("pfone").Value = Trim(txtFone.Text)
         cmd.Parameters("pfax").Value = Trim(txtFAX.Text)
         cmd.Parameters("pemail").Value = Trim(txtEmail.Text)
