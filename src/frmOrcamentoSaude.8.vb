@@ -249,6 +249,7 @@ Partial Public Class frmOrcamentoSaude
         ' cn must be closed on entry, since Open on an already open connection throws. It stays
         ' open for every lookup in the loops and is closed once at the end.
         cn.Open()
+        Try
 
         For j = 0 To dbgSel.RowCount - 1
             ' Only insurers flagged "S" get table prices. The others keep whatever values were
@@ -278,7 +279,10 @@ Partial Public Class frmOrcamentoSaude
             End If
         Next
 
-        cn.Close()
+        Finally
+            If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
+            cn.Close()
+        End Try
     End Sub
 
     Public Function ordena_valor()
