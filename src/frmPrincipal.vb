@@ -1269,6 +1269,7 @@ Public Class frmPrincipal
         comgravapremio.Transaction = transacao
         comandoGrava10.Transaction = transacao
 
+        Try
         '******************************  lê dados
         adapterGrava = New OleDb.OleDbDataAdapter(comandoleituraorc)
         adapterGrava.Fill(dsGrava.Tables("orcamento"))
@@ -1330,7 +1331,6 @@ Public Class frmPrincipal
         ' The source row is no longer needed once the parameter values are set.
         rowOrcamento = Nothing
 
-        Try
             'gravar
             comandoGrava.ExecuteNonQuery()
 
