@@ -79,7 +79,7 @@ Public Class frmRamosManutencao
 
             ' Puxa ultimo codigo de ramos
             Dim sqlCodigo As New OleDb.OleDbCommand
-            sqlCodigo.CommandText = "select top 1 codigo from ramos order by codigo desc"
+            sqlCodigo.CommandText = "select @@identity"
             sqlCodigo.Connection = cn
 
             'Cria o comando para atualizar a ordem dos ramos
