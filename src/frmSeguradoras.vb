@@ -142,6 +142,7 @@ Public Class frmSeguradoras
         cmdverifica.Parameters("pcodigo").Value = wn_auxcodigo
         cn.Open()
 
+        Try
         With cmdverifica.ExecuteReader
             ' One row is enough to block deletion; the connection is closed on both branches.
             If .Read = True Then
@@ -152,6 +153,9 @@ Public Class frmSeguradoras
                 cn.Close()
             End If
         End With
+        Finally
+            cn.Close()
+        End Try
 
         'confirma se deseja realmente excluir a seguradora
         If MsgBox("Será excluída a seguradora e todas as demais configurações que foram feitas utilizando esta seguradora. Você tem certeza que deseja excluir a seguradora : " & dsSeguradoras.Tables(0).Rows(dbgSeguradoras.CurrentRow.Index).Item("descricao") & " ?", MsgBoxStyle.YesNo, "Excluir Seguradora") = MsgBoxResult.No Then
@@ -236,8 +240,8 @@ Public Class frmSeguradoras
     End Sub
 
     Private Sub dbgSeguradoras_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbgSeguradoras.CellContentClick
-        ' Column 0 is ATIVA; clicks on any other column change nothing.
-        If e.ColumnIndex <> 0 Then
+        ' Column 0 is ATIVA; clicks on any other column or on the header change nothing.
+        If e.ColumnIndex <> 0 Or e.RowIndex < 0 Then
             Exit Sub
         End If
 
@@ -262,8 +266,11 @@ Public Class frmSeguradoras
         cmdalterasituacao.Parameters("pcodigo").Value = dsSeguradoras.Tables(0).Rows(dbgSeguradoras.CurrentRow.Index).Item("codigo")
 
         cn.Open()
-        cmdalterasituacao.ExecuteNonQuery()
-        cn.Close()
+        Try
+            cmdalterasituacao.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
     End Sub
 
     Private Sub cmdLogo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLogo.Click
