@@ -480,6 +480,7 @@ Partial Public Class frmOrcamentoSaude
     End Function
 
     Private Sub dbgClientes_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dbgClientes.DoubleClick
+        If dbgClientes.CurrentRow Is Nothing Then Exit Sub
         carrega_cliente_grid()
     End Sub
 
