@@ -65,9 +65,8 @@ Partial Public Class frmOrcamentoPessoas
         Dim ds As New DataSet
         ds.Clear()
         cmd.Connection = cn
-        ' Any earlier quote whose client starts with the selected name may supply the details.
-        ' Only one row is read.
-        cmd.CommandText = "select top 1 cliente,responsavel,depto,fone,fax,email,chktrato,codtrato,pessoa from orcamento where cliente like pcliente + '%'"
+        ' Any earlier quote of the selected client may supply the details. Only one row is read.
+        cmd.CommandText = "select top 1 cliente,responsavel,depto,fone,fax,email,chktrato,codtrato,pessoa from orcamento where cliente = pcliente"
 
         cmd.Parameters.Add("pcliente", OleDb.OleDbType.Char)
         cmd.Parameters("pcliente").Value = dbgClientes.Item("CLIENTE", dbgClientes.CurrentRow.Index).Value

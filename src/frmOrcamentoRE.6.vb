@@ -67,9 +67,8 @@ Partial Public Class frmOrcamentoRE
         ds_cliente.Clear()
         cmd.Connection = cn
         ' TOP 1 has no ORDER BY, so when a client has several quotes the database decides which
-        ' one supplies the contact data. The LIKE also matches longer names that start with the
-        ' selected one.
-        cmd.CommandText = "select top 1 cliente,responsavel,depto,fone,fax,email,chktrato,codtrato,pessoa from orcamento where cliente like pcliente + '%'"
+        ' one supplies the contact data.
+        cmd.CommandText = "select top 1 cliente,responsavel,depto,fone,fax,email,chktrato,codtrato,pessoa from orcamento where cliente = pcliente"
         cmd.Parameters.Add("pcliente", OleDbType.Char)
 
         cmd.Parameters("pcliente").Value = dbgClientes("CLIENTE", dbgClientes.CurrentRow.Index).Value

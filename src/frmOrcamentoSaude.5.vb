@@ -16,7 +16,7 @@ Partial Public Class frmOrcamentoSaude
         ds.Clear()
         cmd.Connection = cn
         cmd.CommandText = "select top 1 cliente,responsavel,depto,fone,fax," & _
-                   "email,chktrato,codtrato,pessoa from orcamento where cliente like pcliente + '%'"
+                   "email,chktrato,codtrato,pessoa from orcamento where cliente = pcliente"
         cmd.Parameters.Add("pcliente", OleDbType.Char)
         cmd.Parameters("pcliente").Value = dbgClientes.Item("CLIENTE", dbgClientes.CurrentRow.Index).Value
         da = New OleDbDataAdapter(cmd)
