@@ -399,7 +399,7 @@ Partial Public Class frmOrcamentoAuto
                         ' Clause rows are written for every product, whichever coverage option is
                         ' chosen.
                         cmdclausulas.Parameters("pcodclausula").Value = dsaux.Tables("clausulas").Rows(i).Item("codigo")
-                        cmdclausulas.Parameters("pdescr").Value = dbgClausulas.Item(I2 + 2, i).Value
+                        cmdclausulas.Parameters("pdescr").Value = IIf(dbgClausulas.Item(I2 + 2, i).Value = Nothing, "", dbgClausulas.Item(I2 + 2, i).Value)
                         cmdclausulas.Parameters("pseq").Value = I2
                         cmdclausulas.ExecuteNonQuery()
                     End If

@@ -453,7 +453,7 @@ Partial Public Class frmOrcamentoPessoas
                         pcl.Parameters("pcodorc").Value = wn_codorc
                         pcl.Parameters("pcodproduto").Value = Val(dbgSel.Item("CODPROSEL", k).Value)
                         pcl.Parameters("pcodclausula").Value = dsaux.Tables("clausulas").Rows(jj)("codigo")
-                        pcl.Parameters("pdescr").Value = dbgClausulas.Item(k + 2, jj).Value
+                        pcl.Parameters("pdescr").Value = IIf(dbgClausulas.Item(k + 2, jj).Value = Nothing, "", dbgClausulas.Item(k + 2, jj).Value)
                         pcl.Parameters("pseq").Value = k
                         pcl.ExecuteNonQuery()
 

@@ -407,7 +407,7 @@ Partial Public Class frmOrcamentoSaude
                         cmdClausula.Parameters("pcodclausula").Value = dsaux.Tables("clausulas").Rows(ln_x).Item("codigo")
                         ' Clause text columns start at column 2, as in the coverages grid, and row
                         ' ln_x of the clausulas table must match dbgClausulas row ln_x.
-                        cmdClausula.Parameters("pdescr").Value = dbgClausulas((ln_y + 2), ln_x).Value
+                        cmdClausula.Parameters("pdescr").Value = IIf(dbgClausulas((ln_y + 2), ln_x).Value = Nothing, "", dbgClausulas((ln_y + 2), ln_x).Value)
                         cmdClausula.Parameters("pseq").Value = ln_y
                         cmdClausula.ExecuteNonQuery()
                     End If
