@@ -45,7 +45,7 @@ Public Class frmBasicosManutencao
             cm.Parameters.Item("pdescricao").Value = txtBasico.Text
 
             cm_maxcodigo = New OleDbCommand
-            cm_maxcodigo.CommandText = "select top 1 codigo from " & stBasicos.TABELA & " order by codigo desc"
+            cm_maxcodigo.CommandText = "select @@IDENTITY"
             cm_maxcodigo.Connection = cn
 
             cm_auxiliar = New OleDbCommand
@@ -71,8 +71,8 @@ Public Class frmBasicosManutencao
             cm_auxiliar.Transaction = tran
             Try
                 cm.ExecuteNonQuery()
-                ' The new row is taken to be the one with the highest codigo, read inside the same
-                ' transaction right after the insert. Its ordem is then set to that code, e.g. a
+                ' The new row's codigo is the identity this connection's insert just generated, read
+                ' inside the same transaction. Its ordem is then set to that code, e.g. a
                 ' new code of 12 gets ordem 12.
                 Dim maxcodigo As Integer = CInt(cm_maxcodigo.ExecuteScalar)
                 cm_auxiliar.Parameters.Item("pordem").Value = maxcodigo

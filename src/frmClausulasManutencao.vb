@@ -42,9 +42,9 @@ Public Class frmClausulasManutencao
 
                 'PARA PEGAR PROXIMO VALOR CODIGO
                 Dim cm_selecao As New OleDb.OleDbCommand
-                ' This runs inside the same transaction right after the insert, so the highest
-                ' codigo it reads is taken to be the new row's.
-                cm_selecao.CommandText = "select top 1 codigo from clausulas order by codigo desc"
+                ' This runs inside the same transaction right after the insert and reads the new
+                ' row's codigo, the identity that insert generated.
+                cm_selecao.CommandText = "select @@IDENTITY"
                 cm_selecao.Connection = cn
 
                 'para atualizar ordem ===================================

@@ -48,9 +48,9 @@ Public Class frmCoberturasManutencao
             comm.Parameters("psituacao").Value = IIf(optAlfa.Checked, "C", "N")
             comm.Parameters("ppadrao").Value = txtVlpadrao.Text
             comm1 = New OleDb.OleDbCommand
-            ' Runs inside the same transaction as the insert, so the highest codigo is taken to be
-            ' the row just added.
-            comm1.CommandText = "select top 1 codigo from coberturas order by codigo desc"
+            ' Runs inside the same transaction right after the insert and reads the codigo of the
+            ' row just added.
+            comm1.CommandText = "select @@IDENTITY"
             comm1.Connection = cn
             comm2 = New OleDb.OleDbCommand
             comm2.Connection = cn

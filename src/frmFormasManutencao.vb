@@ -41,9 +41,8 @@ Public Class frmFormasManutencao
             '**pequisar codigo
             Dim cpegcodigo As New OleDbCommand
 
-            ' Runs inside the insert's transaction, so the highest codigo is taken as the row just
-            ' added.
-            cpegcodigo.CommandText = "select top 1 codigo from formapag order by codigo desc"
+            ' Runs inside the insert's transaction and reads the codigo of the row just added.
+            cpegcodigo.CommandText = "select @@IDENTITY"
             cpegcodigo.Connection = cn
 
             Dim cgravaordem As New OleDbCommand

@@ -85,9 +85,9 @@ Public Class frmObsManutencao
             Dim cmdR As New OleDbCommand
             Dim cmdO As OleDbCommand
 
-            ' The row just inserted is taken to be the one with the highest codobs. This runs on
-            ' the same transaction, right after the insert.
-            cmdR.CommandText = "select top 1 codobs from observacoes order by codobs desc"
+            ' Reads the codobs of the row just inserted. This runs on the same transaction, right
+            ' after the insert.
+            cmdR.CommandText = "select @@IDENTITY"
             cmdR.Connection = cn
 
             cmdO = New OleDbCommand

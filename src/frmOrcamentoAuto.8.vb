@@ -197,7 +197,7 @@ Partial Public Class frmOrcamentoAuto
 
         cmdincluegrupo = New OleDbCommand
         cmdincluegrupo.Connection = cn
-        cmdincluegrupo.CommandText = "select top 1 chave from orcitens order by chave desc"
+        cmdincluegrupo.CommandText = "select @@IDENTITY"
 
         cmdanalitico = New OleDbCommand
         cmdanalitico.Connection = cn

@@ -114,7 +114,7 @@ Partial Public Class frmOrcamentoPessoas
         End If
 
         smaxorc.Connection = cn
-        smaxorc.CommandText = "select top 1 codorc from orcamento order by codorc desc"
+        smaxorc.CommandText = "select @@IDENTITY"
 
         pda.Connection = cn
         pda.CommandText = "insert into historicoarq (codorc,data,hora,tipo) values (@pcodorc,@pdata,@phora,@ptipo)"
@@ -203,7 +203,7 @@ Partial Public Class frmOrcamentoPessoas
         pli.Parameters.Add("ppl6", OleDbType.VarChar)
 
         sc_codcoberturaitem.Connection = cn
-        sc_codcoberturaitem.CommandText = "select top 1 chave from orcitens order by chave desc"
+        sc_codcoberturaitem.CommandText = "select @@IDENTITY"
         Dim wn_codcoberturaitem As Integer
 
 
@@ -307,9 +307,8 @@ Partial Public Class frmOrcamentoPessoas
             ' The history entry of type 1 is written only when a quote is created, never on an
             ' edit.
             If wl_existe = False Then
-                ' The new quote's key is taken as the highest codorc, read inside the same
-                ' transaction so the uncommitted insert above is visible. Every child row below
-                ' depends on this value.
+                ' The new quote's key is the codorc the insert above generated, read inside the
+                ' same transaction. Every child row below depends on this value.
                 wn_codorc = smaxorc.ExecuteScalar
                 pda.Parameters("pcodorc").Value = wn_codorc
                 pda.ExecuteNonQuery()
@@ -352,7 +351,7 @@ Partial Public Class frmOrcamentoPessoas
 
 
                 pli.ExecuteNonQuery()
-                ' Read right after each orcitens insert, the highest chave is this insured
+                ' Read right after each orcitens insert, the generated chave is this insured
                 ' person's key. The coverage item and observation item for the same row are linked
                 ' through it.
                 wn_codcoberturaitem = sc_codcoberturaitem.ExecuteScalar()

@@ -99,9 +99,9 @@ Partial Public Class frmOrcamentoRE
 
         cmd1 = New OleDb.OleDbCommand
         cmd1.Connection = cn
-        ' Runs after the insert inside the same transaction, so the new header row is visible. Its
-        ' highest codorc is taken as the new quote's key.
-        cmd1.CommandText = "select top 1 codorc from orcamento order by codorc desc"
+        ' Runs after the insert inside the same transaction. The codorc that insert generated is
+        ' the new quote's key.
+        cmd1.CommandText = "select @@IDENTITY"
 
         'gerar histórico
         cmd13 = New OleDb.OleDbCommand
@@ -191,7 +191,7 @@ Partial Public Class frmOrcamentoRE
         cmd16.Connection = cn
         ' Run after each orcitens insert to get that item's key. Per-item coverages and notes are
         ' linked to the item through this key.
-        cmd16.CommandText = "select top 1 chave from orcitens order by chave desc"
+        cmd16.CommandText = "select @@IDENTITY"
 
         cmd17 = New OleDb.OleDbCommand
         cmd17.Connection = cn

@@ -113,9 +113,9 @@ Partial Public Class frmOrcamentoSaude
 
         cmdcodigo = New OleDbCommand
         cmdcodigo.Connection = cn
-        ' The new quote's key is taken as the highest codorc, read inside the same transaction
-        ' right after the insert, so it relies on the new row having the largest key.
-        cmdcodigo.CommandText = "select top 1 codorc from orcamento order by codorc desc"
+        ' The new quote's key is the codorc the insert generated, read inside the same
+        ' transaction right after the insert.
+        cmdcodigo.CommandText = "select @@IDENTITY"
 
         cmdHistorico = New OleDbCommand
         cmdHistorico.Connection = cn
@@ -194,9 +194,9 @@ Partial Public Class frmOrcamentoSaude
 
         cmdCodItem = New OleDbCommand
         cmdCodItem.Connection = cn
-        ' The item key is read the same way, as the highest chave, right after each item insert
-        ' and before the next one.
-        cmdCodItem.CommandText = "select top 1 chave from orcitens order by chave desc"
+        ' The item key is read the same way, right after each item insert and before the next
+        ' one.
+        cmdCodItem.CommandText = "select @@IDENTITY"
 
         cmdItensCobertura = New OleDbCommand
         cmdItensCobertura.Connection = cn

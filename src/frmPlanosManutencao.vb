@@ -55,7 +55,7 @@ Public Class frmPlanosManutencao
         End If
         sql.Parameters("pdescricao").Value = Trim(txtPlano.Text)
 
-        Dim sqlCodigo As New OleDb.OleDbCommand("select top 1 codigo from produto order by codigo desc", cn)
+        Dim sqlCodigo As New OleDb.OleDbCommand("select @@IDENTITY", cn)
         Dim sqlOrdem As New OleDb.OleDbCommand("update produto set ordem=@pordem where codigo=@pordem", cn)
         sqlOrdem.Parameters.Add("pordem", OleDb.OleDbType.Integer)
 

@@ -1098,12 +1098,12 @@ Public Class frmPrincipal
         comandoGrava.Parameters.Add("pcoremail", OleDb.OleDbType.Integer)
         comandoGrava.Parameters.Add("ptxtinicioemail", OleDb.OleDbType.VarChar)
 
-        ' The new codorc is read back as the highest codorc right after the insert, inside the
-        ' same transaction. This relies on a new quote always getting the highest key.
+        ' The new codorc is read back as the identity the insert generated, right after the
+        ' insert, inside the same transaction.
         Dim wn_ultcodorc As Integer
         Dim comandoUltimoCodigoOrc As New OleDb.OleDbCommand
         comandoUltimoCodigoOrc.Connection = cn
-        comandoUltimoCodigoOrc.CommandText = "select top 1 codorc from orcamento order by codorc desc"
+        comandoUltimoCodigoOrc.CommandText = "select @@IDENTITY"
 
         comandoGrava2 = New OleDb.OleDbCommand
         comandoGrava2.Connection = cn
@@ -1140,7 +1140,7 @@ Public Class frmPrincipal
         comandoUltimoCodigoOrcitem.Connection = cn
         ' The same rule applies to items: this must run right after each orcitens insert and
         ' before the next one, or the child rows get the wrong coditem.
-        comandoUltimoCodigoOrcitem.CommandText = "select top 1 chave from orcitens order by chave desc"
+        comandoUltimoCodigoOrcitem.CommandText = "select @@IDENTITY"
 
         comandoGrava3 = New OleDb.OleDbCommand
         comandoGrava3.Connection = cn

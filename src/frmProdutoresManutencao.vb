@@ -52,7 +52,7 @@ Public Class frmProdutoresManutencao
         sql.Parameters("pfalarcom").Value = Trim(txtFalarCom.Text)
         sql.Parameters("pfones").Value = Trim(txtFones.Text)
 
-        Dim sqlCodigo As New OleDb.OleDbCommand("select top 1 codigo from produtores order by codigo desc", cn)
+        Dim sqlCodigo As New OleDb.OleDbCommand("select @@IDENTITY", cn)
         Dim sqlOrdem As New OleDb.OleDbCommand("update produtores set ordem=@pordem where codigo=@pordem", cn)
         sqlOrdem.Parameters.Add("pordem", OleDb.OleDbType.Integer)
 

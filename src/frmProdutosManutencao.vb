@@ -78,7 +78,7 @@ Public Class frmProdutosManutencao
             sql.Parameters("pcodigo").Value = frmCadastrodeProdutos.ds.Tables(0).Rows(frmCadastrodeProdutos.dbg.CurrentRow.Index).Item("codigo_pro")
         End If
 
-        Dim sqlCodigo As New OleDb.OleDbCommand("select top 1 codigo from produto order by codigo desc", cn)
+        Dim sqlCodigo As New OleDb.OleDbCommand("select @@IDENTITY", cn)
         Dim sqlOrdem As New OleDb.OleDbCommand("update produto set ordem=@pordem where codigo=@pordem", cn)
         sqlOrdem.Parameters.Add("pordem", OleDb.OleDbType.Integer)
 
