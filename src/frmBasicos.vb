@@ -109,7 +109,7 @@ Public Class frmBasicos
             Call cn.Close()
             carrega_grid()
         Catch ex As Exception
-            tr.Rollback()
+            If tr.Connection IsNot Nothing Then tr.Rollback()
             If cn.State = ConnectionState.Open Then cn.Close()
             Call Rotinas.mensagem_erro2(Err.Description, Err.GetException.ToString, Err.Number)
         End Try

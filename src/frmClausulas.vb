@@ -161,7 +161,7 @@ Public Class frmClausulas
             carrega_grid()
         Catch exc As Exception
             ' Rollback undoes whichever of the two deletes already ran.
-            tran.Rollback()
+            If tran.Connection IsNot Nothing Then tran.Rollback()
             If VariaveisPublicas.cn.State = ConnectionState.Open Then
                 VariaveisPublicas.cn.Close()
             End If

@@ -169,7 +169,7 @@ Public Class frmCoberturas
             carrega_grid()
 
         Catch ex As Exception
-            tr.Rollback()
+            If tr.Connection IsNot Nothing Then tr.Rollback()
             If cn.State = ConnectionState.Open Then
                 cn.Close()
             End If

@@ -164,7 +164,7 @@ Public Class frmFormas
 
         Catch ex As Exception
             ' Rollback undoes whichever delete already ran before the failure.
-            myTrans.Rollback()
+            If myTrans.Connection IsNot Nothing Then myTrans.Rollback()
             If cn.State = ConnectionState.Open Then
                 cn.Close()
             End If

@@ -64,7 +64,7 @@ Public Class frmMetodo
             carrega_grid()
             dbgSeguradoras.CurrentCell = dbgSeguradoras.Item("NOME", wn_linha)
         Catch ex As Exception
-            iTran.Rollback()
+            If iTran.Connection IsNot Nothing Then iTran.Rollback()
             If cn.State = ConnectionState.Open Then cn.Close()
             mensagem_erro2(Err.Description, Err.GetException.ToString, Err.Number)
         End Try

@@ -171,7 +171,7 @@ Public Class frmObs
             cn.Close()
             carrega_grid()
         Catch ex As Exception
-            cntransExclui.Rollback()
+            If cntransExclui.Connection IsNot Nothing Then cntransExclui.Rollback()
             If cn.State = ConnectionState.Open Then
                 cn.Close()
             End If

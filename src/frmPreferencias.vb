@@ -477,7 +477,7 @@ Partial Public Class frmPreferencias
             carrega_tabela("parametros", "parametros", "nome", dsParametros)
             cn.Close()
         Catch ex As Exception
-            gravatrans.Rollback()
+            If gravatrans.Connection IsNot Nothing Then gravatrans.Rollback()
             If cn.State = ConnectionState.Open Then cn.Close()
             mensagem_erro2(Err.Description, Err.GetException.ToString, Err.Number)
             Exit Sub

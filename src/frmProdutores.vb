@@ -136,7 +136,7 @@ Public Class frmProdutores
             carrega_grid()
 
         Catch ae As Exception
-            objtrans.Rollback()
+            If objtrans.Connection IsNot Nothing Then objtrans.Rollback()
             If cn.State = ConnectionState.Open Then
                 cn.Close()
             End If

@@ -109,7 +109,7 @@ Public Class frmRamos
             cn.Close()
             carrega_grid()
         Catch ex As Exception
-            trans.Rollback()
+            If trans.Connection IsNot Nothing Then trans.Rollback()
             If cn.State = ConnectionState.Open Then cn.Close()
             mensagem_erro2(Err.Description, Err.GetException.ToString, Err.Number)
         End Try

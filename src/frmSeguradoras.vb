@@ -230,7 +230,7 @@ Public Class frmSeguradoras
         Catch ex As Exception
             ' On failure nothing is deleted and the grid is not reloaded, so it still shows the
             ' insurer.
-            trans.Rollback()
+            If trans.Connection IsNot Nothing Then trans.Rollback()
             If cn.State = ConnectionState.Open Then
                 cn.Close()
             End If
