@@ -15,9 +15,9 @@ Public Class frmBasicosManutencao
         txtBasico.MaxLength = stBasicos.CAMPOMAXLENGHT
 
         If wc_auxoperacao = "A" Then
-            ' The row is found by the grid's current row index in frmBasicos, so grid rows must
-            ' line up with table rows.
-            dr = frmBasicos.ds.Tables(0).Rows(frmBasicos.dbg.CurrentRow.Index)
+            ' The row is found by the codigo of the grid's current row in frmBasicos, so the grid
+            ' may be sorted.
+            dr = frmBasicos.ds.Tables(0).Select("codigo = " & frmBasicos.dbg.CurrentRow.Cells("CODIGO").Value)(0)
             txtBasico.Text = CType(dr.Item("descricao"), String)
             dr = Nothing
         Else
@@ -97,7 +97,7 @@ Public Class frmBasicosManutencao
 
             cm.Parameters.Item("pdescricao").Value = txtBasico.Text
             ' This is the same row whose description was loaded, so the edit goes back to it.
-            cm.Parameters.Item("pcodigo").Value = frmBasicos.ds.Tables(0).Rows(frmBasicos.dbg.CurrentRow.Index).Item("codigo")
+            cm.Parameters.Item("pcodigo").Value = frmBasicos.dbg.CurrentRow.Cells("CODIGO").Value
             cm.Connection = cn
 
             Try
