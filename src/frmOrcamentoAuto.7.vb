@@ -45,7 +45,7 @@ Partial Public Class frmOrcamentoAuto
     End Sub
 
     Private Sub dbgPL_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbgPL.CellEndEdit
-        Dim nvalor As Single
+        Dim nvalor As Double
         With dbgPL
             If e.ColumnIndex >= 1 And e.ColumnIndex <= 6 Then
                 nvalor = numero_grid(.Item(e.ColumnIndex, e.RowIndex).Value, 999999999)
@@ -64,7 +64,7 @@ Partial Public Class frmOrcamentoAuto
     End Sub
 
     Private Sub dbgFormas_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbgFormas.CellEndEdit
-        Dim nvalor As Single
+        Dim nvalor As Double
         With dbgFormas
             ' Value columns start at index 2 here, matching the iseg + 2 layout used when
             ' calculating.

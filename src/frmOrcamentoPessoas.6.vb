@@ -744,13 +744,13 @@ Partial Public Class frmOrcamentoPessoas
 
     Private Sub dbgFormas_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbgFormas.CellEndEdit
 
-        Dim wn_valor As Single
+        Dim wn_valor As Double
         Dim dbgAux As System.Windows.Forms.DataGridView
 
         dbgAux = dbgFormas
 
         If e.ColumnIndex >= 2 And e.ColumnIndex <= 7 Then
-            wn_valor = CSng(numero_grid(dbgAux.Item(e.ColumnIndex, e.RowIndex).Value, 999999999))
+            wn_valor = CDbl(numero_grid(dbgAux.Item(e.ColumnIndex, e.RowIndex).Value, 999999999))
             dbgAux.Item(e.ColumnIndex, e.RowIndex).Value = Format(wn_valor, "###,###,##0.00")
         End If
 
