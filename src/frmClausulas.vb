@@ -172,7 +172,7 @@ Public Class frmClausulas
     End Sub
 
     Private Sub dbg_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbg.CellContentClick
-        If e.ColumnIndex = 0 Then
+        If e.ColumnIndex = 0 AndAlso e.RowIndex >= 0 Then
             Dim cmd As New OleDbCommand
             cmd.Connection = VariaveisPublicas.cn
             cmd.CommandText = "update clausulas set padraoexibe=@ppadraoexibe " & _

@@ -181,7 +181,7 @@ Public Class frmObs
     End Sub
 
     Private Sub dbg_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbg.CellContentClick
-        If e.ColumnIndex = 0 Then
+        If e.ColumnIndex = 0 AndAlso e.RowIndex >= 0 Then
 
             ' "D" means the default display is set per insurer; CancelEdit puts the checkbox back
             ' and the change must go through the Detalhar dialog.
