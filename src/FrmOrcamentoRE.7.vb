@@ -520,20 +520,23 @@ Partial Public Class frmOrcamentoRE
                 ' Opens and closes cn itself, so this must not run while cn is already open,
                 ' because Open on an open connection throws.
                 cn.Open()
-                ' wn_coluna is 1-based here: it reads dbgSel row wn_coluna - 1 and writes grid
-                ' column wn_coluna + 1.
-                For wn_coluna As Integer = 1 To dbgSel.RowCount
-                    cmdbuscapadrao.Parameters("pcodseguradora").Value = Convert.ToInt32(Val(dbgSel.Item("CODSEGSEL", wn_coluna - 1).Value))
-                    rsreader = cmdbuscapadrao.ExecuteReader
-                    If rsreader.Read Then
-                        dbgClausulas.Item(wn_coluna + 1, wn_row).Value = rsreader.GetString(0)
-                    Else
-                        ' ainda nao houve conteudo escolhido
-                        dbgClausulas.Item(wn_coluna + 1, wn_row).Value = "SIM"
-                    End If
-                    rsreader.Close()
-                Next
-                cn.Close()
+                Try
+                    ' wn_coluna is 1-based here: it reads dbgSel row wn_coluna - 1 and writes grid
+                    ' column wn_coluna + 1.
+                    For wn_coluna As Integer = 1 To dbgSel.RowCount
+                        cmdbuscapadrao.Parameters("pcodseguradora").Value = Convert.ToInt32(Val(dbgSel.Item("CODSEGSEL", wn_coluna - 1).Value))
+                        rsreader = cmdbuscapadrao.ExecuteReader
+                        If rsreader.Read Then
+                            dbgClausulas.Item(wn_coluna + 1, wn_row).Value = rsreader.GetString(0)
+                        Else
+                            ' ainda nao houve conteudo escolhido
+                            dbgClausulas.Item(wn_coluna + 1, wn_row).Value = "SIM"
+                        End If
+                        rsreader.Close()
+                    Next
+                Finally
+                    cn.Close()
+                End Try
             End If
         End If
         Return True

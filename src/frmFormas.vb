@@ -193,8 +193,11 @@ Public Class frmFormas
             cmd.Parameters("pcodigo").Value = ds.Tables(0).Rows(dbg.CurrentRow.Index)("codigo")
             ' The connection is opened only for this single update and closed right after.
             cn.Open()
-            cmd.ExecuteNonQuery()
-            cn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                cn.Close()
+            End Try
         End If
     End Sub
 

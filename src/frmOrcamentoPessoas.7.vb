@@ -57,104 +57,107 @@ Partial Public Class frmOrcamentoPessoas
 
         ' The connection is opened once so every Fill in the loop reuses it.
         cn.Open()
+        Try
 
-        For lc = 0 To dbgSel.RowCount - 1
-            ' Only insurers with parameters, instalment type "N" and a non-zero base value are
-            ' filled in. Columns for other insurers keep whatever they already showed.
-            If dbgSel.Item("TEMPARAMETRO", lc).Value = "S" And dbgSel.Item("TIPOPARCELAUSADO", lc).Value = "N" And valor(dbgSel.Item("VALORCALCULO", lc).Value) <> 0 Then
+            For lc = 0 To dbgSel.RowCount - 1
+                ' Only insurers with parameters, instalment type "N" and a non-zero base value are
+                ' filled in. Columns for other insurers keep whatever they already showed.
+                If dbgSel.Item("TEMPARAMETRO", lc).Value = "S" And dbgSel.Item("TIPOPARCELAUSADO", lc).Value = "N" And valor(dbgSel.Item("VALORCALCULO", lc).Value) <> 0 Then
 
-                lcomc.Parameters("pproduto").Value = Val(dbgSel.Item("CODPROSEL", lc).Value)
-                ' Fill appends rows to the existing table, so the previous product's interest rows
-                ' must be cleared first.
-                ldsf2.Clear()
-                ldacf2 = New OleDb.OleDbDataAdapter(lcomc)
-                ldacf2.Fill(ldsf2)
-                lflag = "Z"
-                lcic1 = 0
-                'loop geral para todas as formas de parcelas
-                For lcic1 = 0 To dsaux.Tables("formas").Rows.Count - 1
-                    ljuros = 0
-                    ' The flag is reset for every payment option. "Z" means prod_juros has no row
-                    ' for it, "N" means existe = "N", and "C" means interest applies. The first
-                    ' matching row in codigo order wins.
+                    lcomc.Parameters("pproduto").Value = Val(dbgSel.Item("CODPROSEL", lc).Value)
+                    ' Fill appends rows to the existing table, so the previous product's interest rows
+                    ' must be cleared first.
+                    ldsf2.Clear()
+                    ldacf2 = New OleDb.OleDbDataAdapter(lcomc)
+                    ldacf2.Fill(ldsf2)
                     lflag = "Z"
-                    'loop para verificação do juros
-                    For lc1 = 0 To ldsf2.Tables(0).Rows.Count - 1
-                        If ldsf2.Tables(0).Rows(lc1).Item("codformapag") = dsaux.Tables("formas").Rows(lcic1).Item("codigo") Then
-                            If ldsf2.Tables(0).Rows(lc1).Item("existe") = "N" Then
-                                lflag = "N"
-                                Exit For
-                            Else
-                                lflag = "C"
-                                If Val(dbgSel.Item("METODO", lc).Value) = 1 Then
-                                    ljuros = ldsf2.Tables(0).Rows(lc1).Item("juros")
+                    lcic1 = 0
+                    'loop geral para todas as formas de parcelas
+                    For lcic1 = 0 To dsaux.Tables("formas").Rows.Count - 1
+                        ljuros = 0
+                        ' The flag is reset for every payment option. "Z" means prod_juros has no row
+                        ' for it, "N" means existe = "N", and "C" means interest applies. The first
+                        ' matching row in codigo order wins.
+                        lflag = "Z"
+                        'loop para verificação do juros
+                        For lc1 = 0 To ldsf2.Tables(0).Rows.Count - 1
+                            If ldsf2.Tables(0).Rows(lc1).Item("codformapag") = dsaux.Tables("formas").Rows(lcic1).Item("codigo") Then
+                                If ldsf2.Tables(0).Rows(lc1).Item("existe") = "N" Then
+                                    lflag = "N"
+                                    Exit For
                                 Else
-                                    ljuros = ldsf2.Tables(0).Rows(lc1).Item("juros2")
+                                    lflag = "C"
+                                    If Val(dbgSel.Item("METODO", lc).Value) = 1 Then
+                                        ljuros = ldsf2.Tables(0).Rows(lc1).Item("juros")
+                                    Else
+                                        ljuros = ldsf2.Tables(0).Rows(lc1).Item("juros2")
+                                    End If
+                                    Exit For
                                 End If
-                                Exit For
                             End If
-                        End If
+                        Next
+
+                        Select Case lflag
+                            Case "C"
+                                If optCalcPl.Checked Then
+                                    lvalormeta = valor(dbgSel.Item("VALORCALCULO", lc).Value)
+                                Else
+                                    ' In cash mode, VALORCALCULO includes tax and VALORCA, so both are
+                                    ' removed to get the net premium. For example, 1073.80 / 1.0738 -
+                                    ' 50 = 950.
+                                    lvalormeta = valor(dbgSel.Item("VALORCALCULO", lc).Value) / lIOF - valor(dbgSel.Item("VALORCA", lc).Value)
+                                End If
+
+                                If Val(dbgSel.Item("METODO", lc).Value) = 1 Then
+                                    ' Method 1 charges interest on the net premium only, then adds
+                                    ' VALORCA and tax. With 950 at 5%, that is 997.50 + 50 = 1047.50,
+                                    ' times 1.0738 = 1124.81.
+                                    lvalormeta += lvalormeta * ljuros / 100
+
+                                    lvalormeta += valor(dbgSel.Item("VALORCA", lc).Value)
+                                    lvalormeta = lvalormeta * lIOF
+                                Else
+                                    ' The other method charges interest on net premium plus VALORCA.
+                                    ' With the same figures, (950 + 50) × 1.05 = 1050, times 1.0738 =
+                                    ' 1127.49.
+                                    lvalormeta = lvalormeta + valor(dbgSel.Item("VALORCA", lc).Value) + ((lvalormeta + dbgSel.Item("VALORCA", lc).Value) * ljuros) / 100
+                                    lvalormeta = lvalormeta * lIOF
+                                End If
+
+
+                                ' Insurer row lc maps to dbgFormas column lc + 2, and the total is
+                                ' split over the option's QTD instalments.
+                                dbgFormas.Item(lc + 2, lcic1).Value = Format(lvalormeta / dsaux.Tables("formas").Rows(lcic1).Item("QTD"), "###,###,##0.00")
+
+                            Case "Z"
+
+                                ' Options with no interest row are priced without interest, unless
+                                ' they are marked pessoas = "S", which leaves the cell blank.
+                                If dsaux.Tables("formas").Rows(lcic1).Item("pessoas") <> "S" Then
+                                    If optCalcPl.Checked Then
+                                        lvalormeta = (valor(dbgSel.Item("VALORCALCULO", lc).Value) + valor(dbgSel.Item("VALORCA", lc).Value)) * lIOF
+                                    Else
+                                        lvalormeta = valor(dbgSel.Item("VALORCALCULO", lc).Value)
+                                    End If
+                                    dbgFormas.Item(lc + 2, lcic1).Value = Format(lvalormeta / dsaux.Tables("formas").Rows(lcic1).Item("QTD"), "###,###,##0.00")
+                                Else
+                                    dbgFormas.Item(lc + 2, lcic1).Value = ""
+                                End If
+
+                            Case "N"
+                                dbgFormas.Item(lc + 2, lcic1).Value = ""
+
+                        End Select
+
                     Next
 
-                    Select Case lflag
-                        Case "C"
-                            If optCalcPl.Checked Then
-                                lvalormeta = valor(dbgSel.Item("VALORCALCULO", lc).Value)
-                            Else
-                                ' In cash mode, VALORCALCULO includes tax and VALORCA, so both are
-                                ' removed to get the net premium. For example, 1073.80 / 1.0738 -
-                                ' 50 = 950.
-                                lvalormeta = valor(dbgSel.Item("VALORCALCULO", lc).Value) / lIOF - valor(dbgSel.Item("VALORCA", lc).Value)
-                            End If
-
-                            If Val(dbgSel.Item("METODO", lc).Value) = 1 Then
-                                ' Method 1 charges interest on the net premium only, then adds
-                                ' VALORCA and tax. With 950 at 5%, that is 997.50 + 50 = 1047.50,
-                                ' times 1.0738 = 1124.81.
-                                lvalormeta += lvalormeta * ljuros / 100
-
-                                lvalormeta += valor(dbgSel.Item("VALORCA", lc).Value)
-                                lvalormeta = lvalormeta * lIOF
-                            Else
-                                ' The other method charges interest on net premium plus VALORCA.
-                                ' With the same figures, (950 + 50) × 1.05 = 1050, times 1.0738 =
-                                ' 1127.49.
-                                lvalormeta = lvalormeta + valor(dbgSel.Item("VALORCA", lc).Value) + ((lvalormeta + dbgSel.Item("VALORCA", lc).Value) * ljuros) / 100
-                                lvalormeta = lvalormeta * lIOF
-                            End If
+                End If
+            Next
 
 
-                            ' Insurer row lc maps to dbgFormas column lc + 2, and the total is
-                            ' split over the option's QTD instalments.
-                            dbgFormas.Item(lc + 2, lcic1).Value = Format(lvalormeta / dsaux.Tables("formas").Rows(lcic1).Item("QTD"), "###,###,##0.00")
-
-                        Case "Z"
-
-                            ' Options with no interest row are priced without interest, unless
-                            ' they are marked pessoas = "S", which leaves the cell blank.
-                            If dsaux.Tables("formas").Rows(lcic1).Item("pessoas") <> "S" Then
-                                If optCalcPl.Checked Then
-                                    lvalormeta = (valor(dbgSel.Item("VALORCALCULO", lc).Value) + valor(dbgSel.Item("VALORCA", lc).Value)) * lIOF
-                                Else
-                                    lvalormeta = valor(dbgSel.Item("VALORCALCULO", lc).Value)
-                                End If
-                                dbgFormas.Item(lc + 2, lcic1).Value = Format(lvalormeta / dsaux.Tables("formas").Rows(lcic1).Item("QTD"), "###,###,##0.00")
-                            Else
-                                dbgFormas.Item(lc + 2, lcic1).Value = ""
-                            End If
-
-                        Case "N"
-                            dbgFormas.Item(lc + 2, lcic1).Value = ""
-
-                    End Select
-
-                Next
-
-            End If
-        Next
-
-
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
     End Sub
 
     Private Sub cmdParcelasDiferentes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdParcelasDiferentes.Click

@@ -40,62 +40,65 @@ Partial Public Class frmOrcamentoRE
         ' One shared connection is opened here and closed only after the last loader, so every
         ' step in between runs on it.
         cn.Open()
+        Try
 
-        If wl_existe Then
-            cmdBusca = New OleDb.OleDbCommand
-            cmdBusca.Connection = cn
-            cmdBusca.CommandText = "select ramos.codigo,ramos.descricao,ramos.auto,ramos.pessoas,ramos.saude,ramos.poriof " & _
-                                   "from ramos inner join orcamento on ramos.codigo=orcamento.codramo where orcamento.codorc=@pcodorc"
-            cmdBusca.Parameters.Add("pcodorc", OleDb.OleDbType.Integer)
-            cmdBusca.Parameters.Item("pcodorc").Value = wn_codorc
-            dtr = cmdBusca.ExecuteReader()
-            ' With no matching row, stRamo keeps whatever it already held. A new quote never
-            ' reaches this query, so its line of business must already be in stRamo.
-            If dtr.Read() Then
-                ' These columns must be non-null, because GetInt32 and GetString throw on DBNull.
-                stRamo.CODIGO = dtr.GetInt32(0)
-                stRamo.DESCRICAO = dtr.GetString(1)
-                stRamo.AUTO = dtr.GetString(2)
-                stRamo.PESSOAS = dtr.GetString(3)
-                stRamo.SAUDE = dtr.GetString(4)
-                ' CSng of GetValue accepts any numeric column type, not only Single.
-                stRamo.PORIOF = CSng(dtr.GetValue(5))
+            If wl_existe Then
+                cmdBusca = New OleDb.OleDbCommand
+                cmdBusca.Connection = cn
+                cmdBusca.CommandText = "select ramos.codigo,ramos.descricao,ramos.auto,ramos.pessoas,ramos.saude,ramos.poriof " & _
+                                       "from ramos inner join orcamento on ramos.codigo=orcamento.codramo where orcamento.codorc=@pcodorc"
+                cmdBusca.Parameters.Add("pcodorc", OleDb.OleDbType.Integer)
+                cmdBusca.Parameters.Item("pcodorc").Value = wn_codorc
+                dtr = cmdBusca.ExecuteReader()
+                ' With no matching row, stRamo keeps whatever it already held. A new quote never
+                ' reaches this query, so its line of business must already be in stRamo.
+                If dtr.Read() Then
+                    ' These columns must be non-null, because GetInt32 and GetString throw on DBNull.
+                    stRamo.CODIGO = dtr.GetInt32(0)
+                    stRamo.DESCRICAO = dtr.GetString(1)
+                    stRamo.AUTO = dtr.GetString(2)
+                    stRamo.PESSOAS = dtr.GetString(3)
+                    stRamo.SAUDE = dtr.GetString(4)
+                    ' CSng of GetValue accepts any numeric column type, not only Single.
+                    stRamo.PORIOF = CSng(dtr.GetValue(5))
+                End If
+                ' Closed before the loaders below send their own commands on cn.
+                dtr.Close()
             End If
-            ' Closed before the loaders below send their own commands on cn.
-            dtr.Close()
-        End If
 
-        lblRamo.Text = stRamo.DESCRICAO
+            lblRamo.Text = stRamo.DESCRICAO
 
-        carrega_seguradoras()
-        carrega_fixos()
+            carrega_seguradoras()
+            carrega_fixos()
 
-        ' Runs after the lookups load and before an existing quote is read, so the quote fills
-        ' cleared grids.
-        limpar_campos_grids()
+            ' Runs after the lookups load and before an existing quote is read, so the quote fills
+            ' cleared grids.
+            limpar_campos_grids()
 
-        carrega_clientes()
+            carrega_clientes()
 
-        If Not wl_existe Then
-            lblCodOrc.Text = "Orçamento: NOVO - " & formatdate(Today)
-            ' A new quote is dated today.
-            wd_dataorcamento = Today
-        Else
-            carrega_orcamento()
-        End If
+            If Not wl_existe Then
+                lblCodOrc.Text = "Orçamento: NOVO - " & formatdate(Today)
+                ' A new quote is dated today.
+                wd_dataorcamento = Today
+            Else
+                carrega_orcamento()
+            End If
 
-        ' An empty folder setting hides the button for that external tool.
-        If WC_PASTAWINSEG = "" Then
-            cmdWinSeg.Visible = False
-        Else
-            cmdWinSeg.Visible = True
-        End If
-        If WC_PASTASEGFLEX = "" Then
-            cmdSegFlex.Visible = False
-        Else
-            cmdSegFlex.Visible = True
-        End If
-        cn.Close()
+            ' An empty folder setting hides the button for that external tool.
+            If WC_PASTAWINSEG = "" Then
+                cmdWinSeg.Visible = False
+            Else
+                cmdWinSeg.Visible = True
+            End If
+            If WC_PASTASEGFLEX = "" Then
+                cmdSegFlex.Visible = False
+            Else
+                cmdSegFlex.Visible = True
+            End If
+        Finally
+            cn.Close()
+        End Try
 
         wl_colunas = True
     End Sub
