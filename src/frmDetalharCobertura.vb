@@ -12,8 +12,10 @@ Public Class frmDetalharCobertura
         criar_tabela("seguradoras", ds)
         criar_tabela("detalhe", ds)
         carrega_grid()
-        ' At least one active insurer is required. With none, Item(0, 0) throws.
-        dbgSeguradoras.CurrentCell = dbgSeguradoras.Item(0, 0)
+        ' Selects the first active insurer, when there is one.
+        If dbgSeguradoras.Rows.Count > 0 Then
+            dbgSeguradoras.CurrentCell = dbgSeguradoras.Item(0, 0)
+        End If
         trava_grid(dbgSeguradoras)
 
         With frmCoberturas
@@ -57,6 +59,7 @@ Public Class frmDetalharCobertura
     End Sub
 
     Function monta_detalhe()
+        If dbgSeguradoras.CurrentRow Is Nothing Then Return False
         'montar detalhe
         Dim cmd As New OleDbCommand
         cmd.CommandText = "select * from detcobertura where codcobertura=@pcodcobertura and codseguradora=@pcodseguradora order by ordem"
