@@ -280,16 +280,31 @@ Public Class CadastrosTests
         stBasicos.CAMPOCODIGO = "codstatus"
         stBasicos.CAMPOMAXLENGHT = 15
         Dim apos_mover As String = ""
+        Dim alterado As String = ""
         abre(Global.PrisaTec.My.MyProject.Forms.frmBasicos,
-            Sub(f) apos_mover = ciclo(Of frmBasicosManutencao)(f, f.dbg, "DESCRICAO", {"AGUARDANDO", "CANCELADO"}, "DESISTIU",
+            Sub(f)
+                apos_mover = ciclo(Of frmBasicosManutencao)(f, f.dbg, "DESCRICAO", {"AGUARDANDO", "CANCELADO"}, "DESISTIU",
                        Sub(m, nome)
                            m.txtBasico.Text = nome
                            m.cmdSalvar.PerformClick()
                        End Sub,
-                       "insert into orcamento (codstatus, cliente) select codigo, 'CLIENTE' from status where descricao = 'DESISTIU'"))
+                       "insert into orcamento (codstatus, cliente) select codigo, 'CLIENTE' from status where descricao = 'DESISTIU'")
+                ' The user sorts the list by a click on its header, then edits and deletes.
+                f.dbg.Sort(f.dbg.Columns("DESCRICAO"), ComponentModel.ListSortDirection.Descending)
+                seleciona(f.dbg, "DESCRICAO", "EM ANDAMENTO")
+                mantem(Of frmBasicosManutencao)(f.cmdAlterar, Sub(m)
+                                                                  alterado = m.txtBasico.Text
+                                                                  m.txtBasico.Text = "EM ANÁLISE"
+                                                                  m.cmdSalvar.PerformClick()
+                                                              End Sub)
+                seleciona(f.dbg, "DESCRICAO", "NÃO FECHADO")
+                f.dbg.Sort(f.dbg.Columns("DESCRICAO"), ComponentModel.ListSortDirection.Descending)
+                f.cmdExcluir.PerformClick()
+            End Sub)
 
         Assert.EndsWith("|DESISTIU|AGUARDANDO", apos_mover)
-        Assert.Equal("EM ANDAMENTO|FECHADO|NÃO FECHADO|DESISTIU", lista("select descricao from status order by ordem"))
+        Assert.Equal("EM ANDAMENTO", alterado)
+        Assert.Equal("EM ANÁLISE|FECHADO|DESISTIU", lista("select descricao from status order by ordem"))
         ' A new row gets ordem = its codigo ("update ... set ordem=@pordem where codigo=@pordem", one
         ' parameter for both names): AGUARDANDO 4 and CANCELADO 5; the move swapped their ordem.
         Assert.Equal("5:4", lista("select codigo || ':' || ordem from status where descricao = 'DESISTIU'"))

@@ -242,6 +242,37 @@ Public Class OrcamentoTests
     End Sub
 
     <Fact>
+    Public Sub Orcamento_re_traz_o_contato_do_cliente_escolhido_e_guarda_os_centavos()
+        Ambiente.Inicia()
+        semeia_ramos_elementares()
+        Ambiente.Executa("insert into orcamento (codramo, cliente, fone, chktrato) values (2, 'ANA MARIA', '1111', 1), (2, 'ANA', '2222', 1)")
+        escolhe_ramo(2)
+        wn_codorc = 0
+        Dim lido As String = ""
+        Ambiente.AoAbrir(Of frmOrcamentoRE)(Sub(f)
+                                                mostra(f.txtCliente)
+                                                f.txtCliente.Text = "ANA"
+                                                seleciona(f.dbgClientes, "CLIENTE", "ANA")
+                                                GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.dbgClientes, {EventArgs.Empty})
+                                                lido = f.txtCliente.Text & "|" & f.txtFone.Text
+                                                f.txtSeguradora.Text = "ALFA"
+                                                f.cmdIncluiSeguradora.PerformClick()
+                                                mostra(f.cmdIncluiBem)
+                                                f.txtBem.Text = "CASA"
+                                                f.cmdIncluiBem.PerformClick()
+                                                mostra(f.dbgPL)
+                                                f.dbgPL(1, 0).Value = "1234567,89"
+                                                GetType(DataGridView).GetMethod("OnCellEndEdit", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.dbgPL, {New DataGridViewCellEventArgs(1, 0)})
+                                                lido &= "|" & f.dbgPL(1, 0).Value
+                                                f.Dispose()
+                                            End Sub)
+        Global.PrisaTec.My.MyProject.Forms.frmOrcamentoRE.ShowDialog()
+        sem_falhas()
+        ' ANA MARIA's quote comes first, so a lookup by the start of the name would bring her phone.
+        Assert.Equal("ANA|2222|" & dinheiro(1234567.89), lido)
+    End Sub
+
+    <Fact>
     Public Sub Orcamento_pessoas_com_grupo_segurado_salvo_e_reaberto()
         Ambiente.Inicia()
         semeia_ramos_elementares()
