@@ -400,74 +400,74 @@ Partial Module dsCorretoraCentral
         cn.Open()
         Try
 
-        wc_textoforma = cmd_texto.ExecuteScalar
+            wc_textoforma = cmd_texto.ExecuteScalar
 
-        cmd_update.ExecuteNonQuery()
+            cmd_update.ExecuteNonQuery()
 
-        If wc_tiposaida = "I" Then
-            cmd_historicoarq.ExecuteNonQuery()
-        End If
+            If wc_tiposaida = "I" Then
+                cmd_historicoarq.ExecuteNonQuery()
+            End If
 
-        dao = New OleDb.OleDbDataAdapter(wcmd_orcamento)
-        dao.Fill(dsOrcamento)
+            dao = New OleDb.OleDbDataAdapter(wcmd_orcamento)
+            dao.Fill(dsOrcamento)
 
-        dao = New OleDb.OleDbDataAdapter(wcmd_orcitensinicio)
-        dao.Fill(wds_orcitensinicio)
+            dao = New OleDb.OleDbDataAdapter(wcmd_orcitensinicio)
+            dao.Fill(wds_orcitensinicio)
 
-        '*** Carrega os itens
-        dao = New OleDb.OleDbDataAdapter(cmd_itens)
-        dao.Fill(dsAux.Tables("itens"))
+            '*** Carrega os itens
+            dao = New OleDb.OleDbDataAdapter(cmd_itens)
+            dao.Fill(dsAux.Tables("itens"))
 
-        '*** dsAux.Tables("coberturas") 
-        dao = New OleDb.OleDbDataAdapter(cmd_coberturas)
-        dao.Fill(dsAux.Tables("coberturas"))
+            '*** dsAux.Tables("coberturas") 
+            dao = New OleDb.OleDbDataAdapter(cmd_coberturas)
+            dao.Fill(dsAux.Tables("coberturas"))
 
-        '*** dsAux.CoberturasItem") 
-        dao = New OleDb.OleDbDataAdapter(cmd_coberturasitem)
-        dao.Fill(dsAux.Tables("coberturasitem"))
+            '*** dsAux.CoberturasItem") 
+            dao = New OleDb.OleDbDataAdapter(cmd_coberturasitem)
+            dao.Fill(dsAux.Tables("coberturasitem"))
 
-        '*** dsAux.Tables("franqre") 
-        dao = New OleDb.OleDbDataAdapter(cmd_franqre)
-        dao.Fill(dsAux.Tables("franqre"))
+            '*** dsAux.Tables("franqre") 
+            dao = New OleDb.OleDbDataAdapter(cmd_franqre)
+            dao.Fill(dsAux.Tables("franqre"))
 
-        '*** dsAux.Tables("clausulas") 
-        dao = New OleDb.OleDbDataAdapter(cmd_clausulas)
-        dao.Fill(dsAux.Tables("clausulas"))
+            '*** dsAux.Tables("clausulas") 
+            dao = New OleDb.OleDbDataAdapter(cmd_clausulas)
+            dao.Fill(dsAux.Tables("clausulas"))
 
-        '*** dsAux.Tables("formas") 
-        dao = New OleDb.OleDbDataAdapter(cmd_formas)
-        dao.Fill(dsAux.Tables("formas"))
+            '*** dsAux.Tables("formas") 
+            dao = New OleDb.OleDbDataAdapter(cmd_formas)
+            dao.Fill(dsAux.Tables("formas"))
 
-        '*** Carrega as Cores
-        dao = New OleDb.OleDbDataAdapter(wcmd_corel)
-        dao.Fill(dsAux.Tables("cores"))
+            '*** Carrega as Cores
+            dao = New OleDb.OleDbDataAdapter(wcmd_corel)
+            dao.Fill(dsAux.Tables("cores"))
 
-        '*** Carrega as observações
-        dao = New OleDb.OleDbDataAdapter(cmd_obs)
-        dao.Fill(dsAux.Tables("obs"))
+            '*** Carrega as observações
+            dao = New OleDb.OleDbDataAdapter(cmd_obs)
+            dao.Fill(dsAux.Tables("obs"))
 
-        '*** Carrega as observações dos itens
-        dao = New OleDb.OleDbDataAdapter(cmd_obsitem)
-        dao.Fill(dsAux.Tables("obsitem"))
+            '*** Carrega as observações dos itens
+            dao = New OleDb.OleDbDataAdapter(cmd_obsitem)
+            dao.Fill(dsAux.Tables("obsitem"))
 
-        '*** Carrega os ramos
-        dao = New OleDb.OleDbDataAdapter(cmd_ramos)
-        cmd_ramos.Parameters("pcodigo").Value = dsOrcamento.Tables(0).Rows(0).Item("codramo")
-        dao.Fill(dsAux.Tables("ramos"))
+            '*** Carrega os ramos
+            dao = New OleDb.OleDbDataAdapter(cmd_ramos)
+            cmd_ramos.Parameters("pcodigo").Value = dsOrcamento.Tables(0).Rows(0).Item("codramo")
+            dao.Fill(dsAux.Tables("ramos"))
 
-        '*** Carrega os produtores
-        dao = New OleDb.OleDbDataAdapter(cmd_produtores)
-        cmd_produtores.Parameters("pcodigo").Value = dsOrcamento.Tables(0).Rows(0).Item("codprodutor")
-        dao.Fill(dsAux.Tables("produtores"))
+            '*** Carrega os produtores
+            dao = New OleDb.OleDbDataAdapter(cmd_produtores)
+            cmd_produtores.Parameters("pcodigo").Value = dsOrcamento.Tables(0).Rows(0).Item("codprodutor")
+            dao.Fill(dsAux.Tables("produtores"))
 
-        '*** Carrega os bonus
-        dao = New OleDb.OleDbDataAdapter(cmd_apoiobonus)
-        dao.Fill(dsAux.Tables("bonus"))
+            '*** Carrega os bonus
+            dao = New OleDb.OleDbDataAdapter(cmd_apoiobonus)
+            dao.Fill(dsAux.Tables("bonus"))
 
-        '*** Carrega os controle
-        dao = New OleDb.OleDbDataAdapter(cmd_controle)
-        dao.Fill(dsAux.Tables("controle"))
-        wc_registro = dsAux.Tables("controle").Rows(0).Item("registro")
+            '*** Carrega os controle
+            dao = New OleDb.OleDbDataAdapter(cmd_controle)
+            dao.Fill(dsAux.Tables("controle"))
+            wc_registro = dsAux.Tables("controle").Rows(0).Item("registro")
 
         Finally
             cn.Close()

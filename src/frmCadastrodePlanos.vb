@@ -51,39 +51,39 @@ Public Class frmCadastrodePlanos
 
         Try
 
-        ' Only the first code is kept if several branches have saude='S'; with none, Nothing
-        ' converts to 0.
-        wn_ramoCadastroPlanos = wc_sql2.ExecuteScalar
+            ' Only the first code is kept if several branches have saude='S'; with none, Nothing
+            ' converts to 0.
+            wn_ramoCadastroPlanos = wc_sql2.ExecuteScalar
 
-        wr_da.Fill(ds)
+            wr_da.Fill(ds)
 
-        dbg.Rows.Clear()
-        Dim wn_indice As Integer
-        For wn_indice = 0 To ds.Tables(0).Rows.Count - 1
-            dbg.Rows.Add()
+            dbg.Rows.Clear()
+            Dim wn_indice As Integer
+            For wn_indice = 0 To ds.Tables(0).Rows.Count - 1
+                dbg.Rows.Add()
 
-            With ds.Tables(0).Rows(wn_indice)
-                dbg("SEGURADORA", wn_indice).Value = .Item("descricao_seg")
-                dbg("PLANO", wn_indice).Value = .Item("descricao_pro")
+                With ds.Tables(0).Rows(wn_indice)
+                    dbg("SEGURADORA", wn_indice).Value = .Item("descricao_seg")
+                    dbg("PLANO", wn_indice).Value = .Item("descricao_pro")
 
-                ' verifico se tem tabela de preco cadastrada
-                wc_sql3.Parameters("pcodproduto").Value = .Item("codigo_pro")
-                wr_verifica = wc_sql3.ExecuteReader
-                If wr_verifica.Read Then
-                    dbg("TABELA", wn_indice).Value = "SIM"
-                Else
-                    dbg("TABELA", wn_indice).Value = "-"
-                End If
-                ' The reader is closed before the next plan reuses the same command and
-                ' connection.
-                wr_verifica.Close()
+                    ' verifico se tem tabela de preco cadastrada
+                    wc_sql3.Parameters("pcodproduto").Value = .Item("codigo_pro")
+                    wr_verifica = wc_sql3.ExecuteReader
+                    If wr_verifica.Read Then
+                        dbg("TABELA", wn_indice).Value = "SIM"
+                    Else
+                        dbg("TABELA", wn_indice).Value = "-"
+                    End If
+                    ' The reader is closed before the next plan reuses the same command and
+                    ' connection.
+                    wr_verifica.Close()
 
-                dbg("codigo", wn_indice).Value = .Item("codigo_pro")
-                dbg("ordem", wn_indice).Value = .Item("ordem_pro")
+                    dbg("codigo", wn_indice).Value = .Item("codigo_pro")
+                    dbg("ordem", wn_indice).Value = .Item("ordem_pro")
 
-            End With
+                End With
 
-        Next
+            Next
 
         Finally
             If wr_verifica IsNot Nothing AndAlso Not wr_verifica.IsClosed Then wr_verifica.Close()

@@ -46,35 +46,35 @@ Public Class frmCadastrodeProdutos
         cn.Open()
         Try
 
-        da.Fill(ds)
+            da.Fill(ds)
 
-        Dim rowEscolhas As DataRow
+            Dim rowEscolhas As DataRow
 
-        dbg.Rows.Clear()
-        ' Grid row A always mirrors ds.Tables(0) row A. The other handlers map
-        ' dbg.CurrentRow.Index back into the DataSet, so the grid must never be sorted or filtered
-        ' independently.
-        For A As Integer = 0 To ds.Tables(0).Rows.Count - 1
-            dbg.Rows.Add()
-            rowEscolhas = ds.Tables(0).Rows(A)
+            dbg.Rows.Clear()
+            ' Grid row A always mirrors ds.Tables(0) row A. The other handlers map
+            ' dbg.CurrentRow.Index back into the DataSet, so the grid must never be sorted or filtered
+            ' independently.
+            For A As Integer = 0 To ds.Tables(0).Rows.Count - 1
+                dbg.Rows.Add()
+                rowEscolhas = ds.Tables(0).Rows(A)
 
-            dbg.Item("SEGURADORA", A).Value = rowEscolhas.Item("descricao_seg")
-            dbg.Item("PRODUTO", A).Value = rowEscolhas.Item("descricao_pro")
-            cm_01.Parameters("pcodproduto").Value = rowEscolhas.Item("codigo_pro")
-            ' Only the value 1 shows "SIM". Anything else shows "NÃO".
-            If rowEscolhas.Item("exibirnomeproduto") = 1 Then dbg.Item("EXIBIRNOMEPRODUTO", A).Value = "SIM" Else dbg.Item("EXIBIRNOMEPRODUTO", A).Value = "NÃO"
-            ' One existence query runs per product row. The reader must be closed before the next
-            ' ExecuteReader on the same connection.
-            dr = cm_01.ExecuteReader
-            If dr.Read Then
-                dbg.Item("PARAMETRIZADO", A).Value = "SIM"
-            Else
-                dbg.Item("PARAMETRIZADO", A).Value = "-"
-            End If
-            dr.Close()
+                dbg.Item("SEGURADORA", A).Value = rowEscolhas.Item("descricao_seg")
+                dbg.Item("PRODUTO", A).Value = rowEscolhas.Item("descricao_pro")
+                cm_01.Parameters("pcodproduto").Value = rowEscolhas.Item("codigo_pro")
+                ' Only the value 1 shows "SIM". Anything else shows "NÃO".
+                If rowEscolhas.Item("exibirnomeproduto") = 1 Then dbg.Item("EXIBIRNOMEPRODUTO", A).Value = "SIM" Else dbg.Item("EXIBIRNOMEPRODUTO", A).Value = "NÃO"
+                ' One existence query runs per product row. The reader must be closed before the next
+                ' ExecuteReader on the same connection.
+                dr = cm_01.ExecuteReader
+                If dr.Read Then
+                    dbg.Item("PARAMETRIZADO", A).Value = "SIM"
+                Else
+                    dbg.Item("PARAMETRIZADO", A).Value = "-"
+                End If
+                dr.Close()
 
-            rowEscolhas = Nothing
-        Next
+                rowEscolhas = Nothing
+            Next
         Finally
             If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
             If cn.State = ConnectionState.Open Then cn.Close()

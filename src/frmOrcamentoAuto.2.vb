@@ -32,64 +32,64 @@ Partial Public Class frmOrcamentoAuto
         End Try
 
         Try
-        If wl_existe Then
-            Dim adoramo As New OleDb.OleDbCommand
-            adoramo.Connection = cn
-            ' GetString is used for columns 1 to 4 below, so those columns must not be NULL for
-            ' the quote's line of business.
-            adoramo.CommandText = "select ramos.codigo,ramos.descricao,ramos.auto,ramos.pessoas,ramos.saude,ramos.poriof from ramos inner join orcamento on ramos.codigo=orcamento.codramo where orcamento.codorc=@pcodorc"
-            adoramo.Parameters.Add("pcodorc", OleDb.OleDbType.Integer)
-            adoramo.Parameters("pcodorc").Value = wn_codorc
-            Dim rsRamo As OleDb.OleDbDataReader = adoramo.ExecuteReader
-            If rsRamo.Read Then
-                stRamo.CODIGO = rsRamo.GetInt32(0)
-                stRamo.DESCRICAO = rsRamo.GetString(1)
-                stRamo.AUTO = rsRamo.GetString(2)
-                stRamo.PESSOAS = rsRamo.GetString(3)
-                stRamo.SAUDE = rsRamo.GetString(4)
-                stRamo.PORIOF = rsRamo.GetValue(5)
+            If wl_existe Then
+                Dim adoramo As New OleDb.OleDbCommand
+                adoramo.Connection = cn
+                ' GetString is used for columns 1 to 4 below, so those columns must not be NULL for
+                ' the quote's line of business.
+                adoramo.CommandText = "select ramos.codigo,ramos.descricao,ramos.auto,ramos.pessoas,ramos.saude,ramos.poriof from ramos inner join orcamento on ramos.codigo=orcamento.codramo where orcamento.codorc=@pcodorc"
+                adoramo.Parameters.Add("pcodorc", OleDb.OleDbType.Integer)
+                adoramo.Parameters("pcodorc").Value = wn_codorc
+                Dim rsRamo As OleDb.OleDbDataReader = adoramo.ExecuteReader
+                If rsRamo.Read Then
+                    stRamo.CODIGO = rsRamo.GetInt32(0)
+                    stRamo.DESCRICAO = rsRamo.GetString(1)
+                    stRamo.AUTO = rsRamo.GetString(2)
+                    stRamo.PESSOAS = rsRamo.GetString(3)
+                    stRamo.SAUDE = rsRamo.GetString(4)
+                    stRamo.PORIOF = rsRamo.GetValue(5)
+                End If
+                rsRamo.Close()
             End If
-            rsRamo.Close()
-        End If
 
-        ' For a new quote stRamo is not read here, so the label shows whatever stRamo already
-        ' holds.
-        lblRamo.Text = stRamo.DESCRICAO
+            ' For a new quote stRamo is not read here, so the label shows whatever stRamo already
+            ' holds.
+            lblRamo.Text = stRamo.DESCRICAO
 
-        'carga inicial
+            'carga inicial
 
-        carrega_seguradoras()
-        ' carrega_fixos runs before limpar_campos_grids because setting SelectedIndex to 0 on an
-        ' empty combo throws ArgumentOutOfRangeException.
-        carrega_fixos()
-        limpar_campos_grids()
-        carrega_clientes()
+            carrega_seguradoras()
+            ' carrega_fixos runs before limpar_campos_grids because setting SelectedIndex to 0 on an
+            ' empty combo throws ArgumentOutOfRangeException.
+            carrega_fixos()
+            limpar_campos_grids()
+            carrega_clientes()
 
-        If wl_existe = False Then
+            If wl_existe = False Then
 
-            lblCodOrc.Text = "Orçamento: NOVO - " & Rotinas.formatdate(Today)
-            wd_dataorcamento = Today
+                lblCodOrc.Text = "Orçamento: NOVO - " & Rotinas.formatdate(Today)
+                wd_dataorcamento = Today
 
-        Else
+            Else
 
-            ' Loading runs after the reset, so values read from the quote replace the cleared
-            ' defaults.
-            carrega_orcamento()
+                ' Loading runs after the reset, so values read from the quote replace the cleared
+                ' defaults.
+                carrega_orcamento()
 
-        End If
+            End If
 
-        ' Each button is shown only when its folder setting is not empty.
-        If wc_pastawinseg = "" Then
-            cmdWinSeg.Visible = False
-        Else
-            cmdWinSeg.Visible = True
-        End If
+            ' Each button is shown only when its folder setting is not empty.
+            If wc_pastawinseg = "" Then
+                cmdWinSeg.Visible = False
+            Else
+                cmdWinSeg.Visible = True
+            End If
 
-        If wc_pastasegflex = "" Then
-            cmdSegFlex.Visible = False
-        Else
-            cmdSegFlex.Visible = True
-        End If
+            If wc_pastasegflex = "" Then
+                cmdSegFlex.Visible = False
+            Else
+                cmdSegFlex.Visible = True
+            End If
 
         Finally
             cn.Close()

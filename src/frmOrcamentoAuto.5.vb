@@ -281,35 +281,35 @@ Partial Public Class frmOrcamentoAuto
 
                         Next
 
-                    'Coloca os valores de retorno do calculo de PL do seguro
-                    Select Case j
+                        'Coloca os valores de retorno do calculo de PL do seguro
+                        Select Case j
 
-                        Case Val(txtCalcSeg1.Text)
-                            calValSeg1.Value = vlr_pl
-                            dbgSel("VALORCALCULO", j).Value = calValSeg1.Value
+                            Case Val(txtCalcSeg1.Text)
+                                calValSeg1.Value = vlr_pl
+                                dbgSel("VALORCALCULO", j).Value = calValSeg1.Value
 
 
-                        Case Val(txtCalcSeg2.Text)
-                            calValSeg2.Value = vlr_pl
-                            dbgSel("VALORCALCULO", j).Value = calValSeg2.Value
+                            Case Val(txtCalcSeg2.Text)
+                                calValSeg2.Value = vlr_pl
+                                dbgSel("VALORCALCULO", j).Value = calValSeg2.Value
 
-                        Case Val(txtCalcSeg3.Text)
-                            calValSeg3.Value = vlr_pl
-                            dbgSel("VALORCALCULO", j).Value = calValSeg3.Value
+                            Case Val(txtCalcSeg3.Text)
+                                calValSeg3.Value = vlr_pl
+                                dbgSel("VALORCALCULO", j).Value = calValSeg3.Value
 
-                        Case Val(txtCalcSeg4.Text)
-                            calValSeg4.Value = vlr_pl
-                            dbgSel("VALORCALCULO", j).Value = calValSeg4.Value
+                            Case Val(txtCalcSeg4.Text)
+                                calValSeg4.Value = vlr_pl
+                                dbgSel("VALORCALCULO", j).Value = calValSeg4.Value
 
-                        Case Val(txtCalcSeg5.Text)
-                            calValSeg5.Value = vlr_pl
-                            dbgSel("VALORCALCULO", j).Value = calValSeg5.Value
+                            Case Val(txtCalcSeg5.Text)
+                                calValSeg5.Value = vlr_pl
+                                dbgSel("VALORCALCULO", j).Value = calValSeg5.Value
 
-                        Case Val(txtCalcSeg6.Text)
-                            calValSeg6.Value = vlr_pl
-                            dbgSel("VALORCALCULO", j).Value = calValSeg6.Value
+                            Case Val(txtCalcSeg6.Text)
+                                calValSeg6.Value = vlr_pl
+                                dbgSel("VALORCALCULO", j).Value = calValSeg6.Value
 
-                    End Select
+                        End Select
 
                     End If
 

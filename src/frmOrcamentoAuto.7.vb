@@ -121,85 +121,85 @@ Partial Public Class frmOrcamentoAuto
         Try
 
 
-        For iseg = 0 To dbgSel.RowCount - 1
-            ' Only insurers with parameters, the "N" instalment type and a non-zero value are
-            ' recalculated; other columns keep their previous contents.
-            If dbgSel.Item("TEMPARAMETRO", iseg).Value = "S" And dbgSel.Item("TIPOPARCELAUSADO", iseg).Value = "N" And valor(dbgSel.Item("VALORCALCULO", iseg).Value) <> 0 Then
-                cmd.Parameters("pproduto").Value = Val(dbgSel.Item("CODPROSEL", iseg).Value)
-                ' Cleared before each Fill; otherwise the rates of the previous insurer's product
-                ' would pile up in the same table.
-                ds_juros.Clear()
-                cp_juros = New OleDbDataAdapter(cmd)
-                cp_juros.Fill(ds_juros)
+            For iseg = 0 To dbgSel.RowCount - 1
+                ' Only insurers with parameters, the "N" instalment type and a non-zero value are
+                ' recalculated; other columns keep their previous contents.
+                If dbgSel.Item("TEMPARAMETRO", iseg).Value = "S" And dbgSel.Item("TIPOPARCELAUSADO", iseg).Value = "N" And valor(dbgSel.Item("VALORCALCULO", iseg).Value) <> 0 Then
+                    cmd.Parameters("pproduto").Value = Val(dbgSel.Item("CODPROSEL", iseg).Value)
+                    ' Cleared before each Fill; otherwise the rates of the previous insurer's product
+                    ' would pile up in the same table.
+                    ds_juros.Clear()
+                    cp_juros = New OleDbDataAdapter(cmd)
+                    cp_juros.Fill(ds_juros)
 
 
-                ' "Z" means the product has no rate row for this payment method, so it is priced
-                ' with no interest; "N" blanks the cell, "C" applies the stored rate.
-                wd_formapag = "Z"
-                iparc = 0
-                For icont = 0 To dsaux.Tables("formas").Rows.Count - 1
-                    'para cada parcela da primeira via
-                    nvllinha = 0
+                    ' "Z" means the product has no rate row for this payment method, so it is priced
+                    ' with no interest; "N" blanks the cell, "C" applies the stored rate.
                     wd_formapag = "Z"
-                    For jcont = 0 To ds_juros.Tables(0).Rows.Count - 1
-                        ' Rates come ordered by codigo and the first match wins because of Exit
-                        ' For.
-                        If ds_juros.Tables(0).Rows(jcont).Item("codformapag") = dsaux.Tables("formas").Rows(icont).Item("codigo") Then
-                            If ds_juros.Tables(0).Rows(jcont).Item("existe") = "N" Then
-                                wd_formapag = "N"
-                            Else
-                                wd_formapag = "C"
-                                If Val(dbgSel.Item("METODO", iseg).Value) = 1 Then
-                                    nvllinha = ds_juros.Tables(0).Rows(jcont).Item("juros")
+                    iparc = 0
+                    For icont = 0 To dsaux.Tables("formas").Rows.Count - 1
+                        'para cada parcela da primeira via
+                        nvllinha = 0
+                        wd_formapag = "Z"
+                        For jcont = 0 To ds_juros.Tables(0).Rows.Count - 1
+                            ' Rates come ordered by codigo and the first match wins because of Exit
+                            ' For.
+                            If ds_juros.Tables(0).Rows(jcont).Item("codformapag") = dsaux.Tables("formas").Rows(icont).Item("codigo") Then
+                                If ds_juros.Tables(0).Rows(jcont).Item("existe") = "N" Then
+                                    wd_formapag = "N"
                                 Else
-                                    nvllinha = ds_juros.Tables(0).Rows(jcont).Item("juros2")
+                                    wd_formapag = "C"
+                                    If Val(dbgSel.Item("METODO", iseg).Value) = 1 Then
+                                        nvllinha = ds_juros.Tables(0).Rows(jcont).Item("juros")
+                                    Else
+                                        nvllinha = ds_juros.Tables(0).Rows(jcont).Item("juros2")
+                                    End If
                                 End If
+                                Exit For
                             End If
-                            Exit For
-                        End If
+                        Next
+                        Select Case wd_formapag
+                            Case "C"
+
+                                If optCalcPl.Checked = True Then
+                                    nValorLinha = valor(dbgSel.Item("VALORCALCULO", iseg).Value)
+                                Else
+                                    ' In cash-price mode the tax and VALORCA are stripped off first to
+                                    ' get back to the net premium.
+                                    nValorLinha = (valor(dbgSel.Item("VALORCALCULO", iseg).Value) / n_iof) - valor(dbgSel.Item("VALORCA", iseg).Value)
+                                End If
+
+                                ' Method 1 charges interest on the net premium only, e.g. net 1000,
+                                ' rate 5, VALORCA 50, PORIOF 7.38: (1050 + 50) × 1.0738 = 1181.18, or
+                                ' 295.30 each over 4 instalments. The other method also charges
+                                ' interest on VALORCA.
+                                If Val(dbgSel.Item("METODO", iseg).Value) = 1 Then
+                                    nValorLinha = nValorLinha + (nValorLinha * nvllinha) / 100
+                                    nValorLinha = nValorLinha + valor(dbgSel.Item("VALORCA", iseg).Value)
+                                    nValorLinha = nValorLinha * n_iof
+                                Else
+                                    nValorLinha = nValorLinha + valor(dbgSel.Item("VALORCA", iseg).Value) + ((nValorLinha + valor(dbgSel.Item("VALORCA", iseg).Value)) * nvllinha) / 100
+                                    nValorLinha = nValorLinha * n_iof
+                                End If
+                                ' Insurer iseg is shown in column iseg + 2; iparc always equals icont,
+                                ' so row icont of "formas" matches grid row icont.
+                                dbgFormas.Item(iseg + 2, iparc).Value = Format(nValorLinha / dsaux.Tables("formas").Rows(iparc).Item("QTD"), "###,###,##0.00")
+                            Case "Z"
+                                If optCalcPl.Checked = True Then
+                                    ' With no interest the net premium only needs VALORCA and the tax
+                                    ' added; a cash price is already final.
+                                    nValorLinha = ((valor(dbgSel.Item("VALORCALCULO", iseg).Value) + valor(dbgSel.Item("VALORCA", iseg).Value))) * n_iof
+                                Else
+                                    nValorLinha = valor(dbgSel.Item("VALORCALCULO", iseg).Value)
+                                End If
+                                dbgFormas.Item(iseg + 2, iparc).Value = Format(nValorLinha / dsaux.Tables("formas").Rows(iparc).Item("QTD"), "###,###,##0.00")
+                            Case "N"
+                                dbgFormas.Item(iseg + 2, iparc).Value = ""
+                        End Select
+                        iparc = iparc + 1
                     Next
-                    Select Case wd_formapag
-                        Case "C"
-
-                            If optCalcPl.Checked = True Then
-                                nValorLinha = valor(dbgSel.Item("VALORCALCULO", iseg).Value)
-                            Else
-                                ' In cash-price mode the tax and VALORCA are stripped off first to
-                                ' get back to the net premium.
-                                nValorLinha = (valor(dbgSel.Item("VALORCALCULO", iseg).Value) / n_iof) - valor(dbgSel.Item("VALORCA", iseg).Value)
-                            End If
-
-                            ' Method 1 charges interest on the net premium only, e.g. net 1000,
-                            ' rate 5, VALORCA 50, PORIOF 7.38: (1050 + 50) × 1.0738 = 1181.18, or
-                            ' 295.30 each over 4 instalments. The other method also charges
-                            ' interest on VALORCA.
-                            If Val(dbgSel.Item("METODO", iseg).Value) = 1 Then
-                                nValorLinha = nValorLinha + (nValorLinha * nvllinha) / 100
-                                nValorLinha = nValorLinha + valor(dbgSel.Item("VALORCA", iseg).Value)
-                                nValorLinha = nValorLinha * n_iof
-                            Else
-                                nValorLinha = nValorLinha + valor(dbgSel.Item("VALORCA", iseg).Value) + ((nValorLinha + valor(dbgSel.Item("VALORCA", iseg).Value)) * nvllinha) / 100
-                                nValorLinha = nValorLinha * n_iof
-                            End If
-                            ' Insurer iseg is shown in column iseg + 2; iparc always equals icont,
-                            ' so row icont of "formas" matches grid row icont.
-                            dbgFormas.Item(iseg + 2, iparc).Value = Format(nValorLinha / dsaux.Tables("formas").Rows(iparc).Item("QTD"), "###,###,##0.00")
-                        Case "Z"
-                            If optCalcPl.Checked = True Then
-                                ' With no interest the net premium only needs VALORCA and the tax
-                                ' added; a cash price is already final.
-                                nValorLinha = ((valor(dbgSel.Item("VALORCALCULO", iseg).Value) + valor(dbgSel.Item("VALORCA", iseg).Value))) * n_iof
-                            Else
-                                nValorLinha = valor(dbgSel.Item("VALORCALCULO", iseg).Value)
-                            End If
-                            dbgFormas.Item(iseg + 2, iparc).Value = Format(nValorLinha / dsaux.Tables("formas").Rows(iparc).Item("QTD"), "###,###,##0.00")
-                        Case "N"
-                            dbgFormas.Item(iseg + 2, iparc).Value = ""
-                    End Select
-                    iparc = iparc + 1
-                Next
-            End If
-        Next
+                End If
+            Next
         Finally
             cn.Close()
         End Try

@@ -30,63 +30,63 @@ Partial Public Class frmOrcamentoPessoas
         cn.Open()
         Try
 
-        If wl_existe Then
-            Dim wcmd As New OleDb.OleDbCommand
-            wcmd.Connection = cn
-            ' The insurance line is read from the saved quote. If no row is found, stRamo keeps
-            ' whatever values it had before.
-            wcmd.CommandText = "select ramos.codigo,ramos.descricao,ramos.auto,ramos.pessoas,ramos.saude,ramos.poriof from ramos inner join orcamento on ramos.codigo=orcamento.codramo where orcamento.codorc=@pcodorc"
-            wcmd.Parameters.Add("pcodorc", OleDb.OleDbType.Integer)
-            wcmd.Parameters("pcodorc").Value = wn_codorc
-            Dim wdr As OleDb.OleDbDataReader = wcmd.ExecuteReader
-            Try
-            If wdr.Read = True Then
-                stRamo.CODIGO = wdr.GetInt32(0)
-                stRamo.DESCRICAO = wdr.GetString(1)
-                ' auto, pessoas and saude must hold text; GetString throws if a column is DBNull.
-                stRamo.AUTO = wdr.GetString(2)
-                stRamo.PESSOAS = wdr.GetString(3)
-                stRamo.SAUDE = wdr.GetString(4)
-                stRamo.PORIOF = CSng(wdr.GetValue(5))
+            If wl_existe Then
+                Dim wcmd As New OleDb.OleDbCommand
+                wcmd.Connection = cn
+                ' The insurance line is read from the saved quote. If no row is found, stRamo keeps
+                ' whatever values it had before.
+                wcmd.CommandText = "select ramos.codigo,ramos.descricao,ramos.auto,ramos.pessoas,ramos.saude,ramos.poriof from ramos inner join orcamento on ramos.codigo=orcamento.codramo where orcamento.codorc=@pcodorc"
+                wcmd.Parameters.Add("pcodorc", OleDb.OleDbType.Integer)
+                wcmd.Parameters("pcodorc").Value = wn_codorc
+                Dim wdr As OleDb.OleDbDataReader = wcmd.ExecuteReader
+                Try
+                If wdr.Read = True Then
+                    stRamo.CODIGO = wdr.GetInt32(0)
+                    stRamo.DESCRICAO = wdr.GetString(1)
+                    ' auto, pessoas and saude must hold text; GetString throws if a column is DBNull.
+                    stRamo.AUTO = wdr.GetString(2)
+                    stRamo.PESSOAS = wdr.GetString(3)
+                    stRamo.SAUDE = wdr.GetString(4)
+                    stRamo.PORIOF = CSng(wdr.GetValue(5))
+                End If
+                Finally
+
+                ' The reader must be closed before the loaders run other commands on cn, because a
+                ' connection with an open reader can't execute other commands.
+                wdr.Close()
+                End Try
             End If
-            Finally
 
-            ' The reader must be closed before the loaders run other commands on cn, because a
-            ' connection with an open reader can't execute other commands.
-            wdr.Close()
-            End Try
-        End If
+            ' For a new quote nothing here sets stRamo, so it must already hold the line before the
+            ' form loads.
+            lblRamo.Text = stRamo.DESCRICAO
 
-        ' For a new quote nothing here sets stRamo, so it must already hold the line before the
-        ' form loads.
-        lblRamo.Text = stRamo.DESCRICAO
+            ' Lists are loaded and grids cleared before carrega_orcamento, so a saved quote's values
+            ' are applied last.
+            carrega_seguradoras()
+            carrega_fixos()
+            limpar_campos_grids()
+            carrega_clientes()
 
-        ' Lists are loaded and grids cleared before carrega_orcamento, so a saved quote's values
-        ' are applied last.
-        carrega_seguradoras()
-        carrega_fixos()
-        limpar_campos_grids()
-        carrega_clientes()
+            If wl_existe = False Then
+                lblCodOrc.Text = "Orçamento: NOVO - " & Rotinas.formatdate(Today)
+                wd_dataorcamento = Today
+            Else
+                carrega_orcamento()
+            End If
 
-        If wl_existe = False Then
-            lblCodOrc.Text = "Orçamento: NOVO - " & Rotinas.formatdate(Today)
-            wd_dataorcamento = Today
-        Else
-            carrega_orcamento()
-        End If
+            ' In VB, Nothing = "" is True, so a folder that was never set also hides the button.
+            If wc_pastawinseg = "" Then
+                cmdWinSeg.Visible = False
+            Else
+                cmdWinSeg.Visible = True
+            End If
 
-        ' In VB, Nothing = "" is True, so a folder that was never set also hides the button.
-        If wc_pastawinseg = "" Then
-            cmdWinSeg.Visible = False
-        Else
-            cmdWinSeg.Visible = True
-        End If
-
-        If wc_pastasegflex = "" Then
-            cmdSegFlex.Visible = False
-        Else
-            cmdSegFlex.Visible = True
-        End If
+            If wc_pastasegflex = "" Then
+                cmdSegFlex.Visible = False
+            Else
+                cmdSegFlex.Visible = True
+            End If
 
         Finally
         cn.Close()

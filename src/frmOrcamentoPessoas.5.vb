@@ -195,29 +195,29 @@ Partial Public Class frmOrcamentoPessoas
                                         ' give the insurer in row 0 a total of 200.
                                         wn_tot = wn_tot + valor(dbgPL.Item(a + 1, x).Value)
                                     Next
-                                ' txtCalcSegN holds the dbgSel row index shown in value field N,
-                                ' so this puts the total in whichever field shows row a. Only the
-                                ' first matching Case runs. Val of an empty box is 0.
-                                Select Case a
-                                    Case Val(txtCalcSeg1.Text)
-                                        calValSeg1.Value = wn_tot
-                                        dbgSel.Item("VALORCALCULO", a).Value = calValSeg1.Value
-                                    Case Val(txtCalcSeg2.Text)
-                                        calValSeg2.Value = wn_tot
-                                        dbgSel.Item("VALORCALCULO", a).Value = calValSeg2.Value
-                                    Case Val(txtCalcSeg3.Text)
-                                        calValSeg3.Value = wn_tot
-                                        dbgSel.Item("VALORCALCULO", a).Value = calValSeg3.Value
-                                    Case Val(txtCalcSeg4.Text)
-                                        calValSeg4.Value = wn_tot
-                                        dbgSel.Item("VALORCALCULO", a).Value = calValSeg4.Value
-                                    Case Val(txtCalcSeg5.Text)
-                                        calValSeg5.Value = wn_tot
-                                        dbgSel.Item("VALORCALCULO", a).Value = calValSeg5.Value
-                                    Case Val(txtCalcSeg6.Text)
-                                        calValSeg6.Value = wn_tot
-                                        dbgSel.Item("VALORCALCULO", a).Value = calValSeg6.Value
-                                End Select
+                                    ' txtCalcSegN holds the dbgSel row index shown in value field N,
+                                    ' so this puts the total in whichever field shows row a. Only the
+                                    ' first matching Case runs. Val of an empty box is 0.
+                                    Select Case a
+                                        Case Val(txtCalcSeg1.Text)
+                                            calValSeg1.Value = wn_tot
+                                            dbgSel.Item("VALORCALCULO", a).Value = calValSeg1.Value
+                                        Case Val(txtCalcSeg2.Text)
+                                            calValSeg2.Value = wn_tot
+                                            dbgSel.Item("VALORCALCULO", a).Value = calValSeg2.Value
+                                        Case Val(txtCalcSeg3.Text)
+                                            calValSeg3.Value = wn_tot
+                                            dbgSel.Item("VALORCALCULO", a).Value = calValSeg3.Value
+                                        Case Val(txtCalcSeg4.Text)
+                                            calValSeg4.Value = wn_tot
+                                            dbgSel.Item("VALORCALCULO", a).Value = calValSeg4.Value
+                                        Case Val(txtCalcSeg5.Text)
+                                            calValSeg5.Value = wn_tot
+                                            dbgSel.Item("VALORCALCULO", a).Value = calValSeg5.Value
+                                        Case Val(txtCalcSeg6.Text)
+                                            calValSeg6.Value = wn_tot
+                                            dbgSel.Item("VALORCALCULO", a).Value = calValSeg6.Value
+                                    End Select
                                 End If
                             Next
                         End If

@@ -606,18 +606,18 @@ Partial Public Class frmOrcamentoPessoas
                 ' open already.
                 cn.Open()
                 Try
-                ' wn_col2 runs 1-based over dbgSel rows. Row wn_col2 - 1 fills grid column wn_col2
-                ' + 1, so the first insurer goes to column 2.
-                For wn_col2 = 1 To dbgSel.RowCount
-                    wc_comando.Parameters.Item("pcodseguradora").Value = CInt(Val(dbgSel.Item("CODSEGSEL", wn_col2 - 1).Value))
-                    wc_dataread = wc_comando.ExecuteReader()
-                    If wc_dataread.Read Then
-                        dbgClausulas.Item(wn_col2 + 1, wn_row).Value = wc_dataread.GetString(0)
-                    Else
-                        dbgClausulas.Item(wn_col2 + 1, wn_row).Value = "SIM"
-                    End If
-                    wc_dataread.Close()
-                Next
+                    ' wn_col2 runs 1-based over dbgSel rows. Row wn_col2 - 1 fills grid column wn_col2
+                    ' + 1, so the first insurer goes to column 2.
+                    For wn_col2 = 1 To dbgSel.RowCount
+                        wc_comando.Parameters.Item("pcodseguradora").Value = CInt(Val(dbgSel.Item("CODSEGSEL", wn_col2 - 1).Value))
+                        wc_dataread = wc_comando.ExecuteReader()
+                        If wc_dataread.Read Then
+                            dbgClausulas.Item(wn_col2 + 1, wn_row).Value = wc_dataread.GetString(0)
+                        Else
+                            dbgClausulas.Item(wn_col2 + 1, wn_row).Value = "SIM"
+                        End If
+                        wc_dataread.Close()
+                    Next
                 Finally
                     If wc_dataread IsNot Nothing AndAlso Not wc_dataread.IsClosed Then
                         wc_dataread.Close()

@@ -203,29 +203,29 @@ Partial Public Class frmOrcamentoRE
                             For l_CtMe = 0 To dbgPL.RowCount - 1
                                 l_CValor = l_CValor + valor(dbgPL.Item(l_x + 1, l_CtMe).Value)
                             Next l_CtMe
-                        ' Cases are tried in order, so if two txtCalcSeg boxes hold the same index
-                        ' only the first gets the value. Val of an empty box is 0, which matches
-                        ' row 0.
-                        Select Case l_x
-                            Case Val(txtCalcSeg1.Text)
-                                calValSeg1.Value = l_CValor
-                                dbgSel.Item("VALORCALCULO", l_x).Value = calValSeg1.Value
-                            Case Val(txtCalcSeg2.Text)
-                                calValSeg2.Value = l_CValor
-                                dbgSel.Item("VALORCALCULO", l_x).Value = calValSeg2.Value
-                            Case Val(txtCalcSeg3.Text)
-                                calValSeg3.Value = l_CValor
-                                dbgSel.Item("VALORCALCULO", l_x).Value = calValSeg3.Value
-                            Case Val(txtCalcSeg4.Text)
-                                calValSeg4.Value = l_CValor
-                                dbgSel.Item("VALORCALCULO", l_x).Value = calValSeg4.Value
-                            Case Val(txtCalcSeg5.Text)
-                                calValSeg5.Value = l_CValor
-                                dbgSel.Item("VALORCALCULO", l_x).Value = calValSeg5.Value
-                            Case Val(txtCalcSeg6.Text)
-                                calValSeg6.Value = l_CValor
-                                dbgSel.Item("VALORCALCULO", l_x).Value = calValSeg6.Value
-                        End Select
+                            ' Cases are tried in order, so if two txtCalcSeg boxes hold the same index
+                            ' only the first gets the value. Val of an empty box is 0, which matches
+                            ' row 0.
+                            Select Case l_x
+                                Case Val(txtCalcSeg1.Text)
+                                    calValSeg1.Value = l_CValor
+                                    dbgSel.Item("VALORCALCULO", l_x).Value = calValSeg1.Value
+                                Case Val(txtCalcSeg2.Text)
+                                    calValSeg2.Value = l_CValor
+                                    dbgSel.Item("VALORCALCULO", l_x).Value = calValSeg2.Value
+                                Case Val(txtCalcSeg3.Text)
+                                    calValSeg3.Value = l_CValor
+                                    dbgSel.Item("VALORCALCULO", l_x).Value = calValSeg3.Value
+                                Case Val(txtCalcSeg4.Text)
+                                    calValSeg4.Value = l_CValor
+                                    dbgSel.Item("VALORCALCULO", l_x).Value = calValSeg4.Value
+                                Case Val(txtCalcSeg5.Text)
+                                    calValSeg5.Value = l_CValor
+                                    dbgSel.Item("VALORCALCULO", l_x).Value = calValSeg5.Value
+                                Case Val(txtCalcSeg6.Text)
+                                    calValSeg6.Value = l_CValor
+                                    dbgSel.Item("VALORCALCULO", l_x).Value = calValSeg6.Value
+                            End Select
                         End If
                     Next l_x
                 End If

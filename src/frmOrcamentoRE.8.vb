@@ -48,111 +48,111 @@ Partial Public Class frmOrcamentoRE
         ' The connection is opened once and shared by every insurer query.
         cn.Open()
         Try
-        For i = 0 To dbgSel.RowCount - 1
-            ' Only insurers with parameters, standard instalments and a nonzero value are priced.
-            ' The other columns keep their current contents.
-            If dbgSel.Item("TEMPARAMETRO", i).Value = "S" _
-                And dbgSel.Item("TIPOPARCELAUSADO", i).Value = "N" And _
-                valor(dbgSel.Item("VALORCALCULO", i).Value) <> 0 Then
-                ' executa comando para montar datset do produto para achar juros
-                cmd.Parameters("pproduto").Value = Val(dbgSel.Item("CODPROSEL", i).Value)
-                ' Cleared so that rates from the previous insurer cannot match this one's options.
-                ds.Clear()
-                da = New OleDbDataAdapter(cmd)
-                da.Fill(ds)
+            For i = 0 To dbgSel.RowCount - 1
+                ' Only insurers with parameters, standard instalments and a nonzero value are priced.
+                ' The other columns keep their current contents.
+                If dbgSel.Item("TEMPARAMETRO", i).Value = "S" _
+                    And dbgSel.Item("TIPOPARCELAUSADO", i).Value = "N" And _
+                    valor(dbgSel.Item("VALORCALCULO", i).Value) <> 0 Then
+                    ' executa comando para montar datset do produto para achar juros
+                    cmd.Parameters("pproduto").Value = Val(dbgSel.Item("CODPROSEL", i).Value)
+                    ' Cleared so that rates from the previous insurer cannot match this one's options.
+                    ds.Clear()
+                    da = New OleDbDataAdapter(cmd)
+                    da.Fill(ds)
 
 
-                wc_seg_parc = "Z"
-                k = 0
-                For m = 0 To dsaux.Tables("formas").Rows.Count - 1
-                    vlprjuros = 0
-                    ' Reset for every option. With no matching prod_juros row, the option is
-                    ' priced as interest-free for this insurer.
                     wc_seg_parc = "Z"
+                    k = 0
+                    For m = 0 To dsaux.Tables("formas").Rows.Count - 1
+                        vlprjuros = 0
+                        ' Reset for every option. With no matching prod_juros row, the option is
+                        ' priced as interest-free for this insurer.
+                        wc_seg_parc = "Z"
 
-                    For j = 0 To ds.Tables(0).Rows.Count - 1
-                        If ds.Tables(0).Rows(j)("codformapag") = dsaux.Tables("formas").Rows(m)("codigo") Then
+                        For j = 0 To ds.Tables(0).Rows.Count - 1
+                            If ds.Tables(0).Rows(j)("codformapag") = dsaux.Tables("formas").Rows(m)("codigo") Then
 
 
-                            If ds.Tables(0).Rows(j)("existe") = "N" Then
+                                If ds.Tables(0).Rows(j)("existe") = "N" Then
 
-                                wc_seg_parc = "N"
-                                ' formas nao existe para seguradora
-                                Exit For
-                            Else
-                                wc_seg_parc = "C"
-                                If Val(dbgSel.Item("METODO", i).Value) = 1 Then
-                                    vlprjuros = ds.Tables(0).Rows(j)("juros")
+                                    wc_seg_parc = "N"
+                                    ' formas nao existe para seguradora
+                                    Exit For
                                 Else
-                                    vlprjuros = ds.Tables(0).Rows(j)("juros2")
+                                    wc_seg_parc = "C"
+                                    If Val(dbgSel.Item("METODO", i).Value) = 1 Then
+                                        vlprjuros = ds.Tables(0).Rows(j)("juros")
+                                    Else
+                                        vlprjuros = ds.Tables(0).Rows(j)("juros2")
+                                    End If
+
+                                    Exit For
+
+                                End If
+                            End If
+
+                        Next
+
+                        Select Case wc_seg_parc
+
+                            Case "C"  ' forma de pagto c/ juros
+                                If optCalcPl.Checked Then ' se for calculo baseado em premio liq soma QP
+                                    wv_vlformapag = valor(dbgSel.Item("VALORCALCULO", i).Value)
+                                Else
+                                    ' The entered value here already includes tax and VALORCA, so the
+                                    ' tax is divided out and VALORCA is subtracted to reach the base
+                                    ' that interest applies to.
+                                    wv_vlformapag = (valor(dbgSel.Item("VALORCALCULO", i).Value) / fator) - _
+                                    valor(dbgSel.Item("VALORCA", i).Value)
+                                End If
+                                If Val(dbgSel.Item("METODO", i).Value) = 1 Then
+                                    ' With net 1000, VALORCA 100, 5% interest and factor 1.0738, this
+                                    ' method gives (1050 + 100) * 1.0738 = 1234.87.
+                                    wv_vlformapag = wv_vlformapag + ((wv_vlformapag * vlprjuros) / 100)  ' calcula simples
+                                    wv_vlformapag = wv_vlformapag + (valor(dbgSel.Item("VALORCA", i).Value))  ' soma qp depois do juros
+                                    wv_vlformapag = wv_vlformapag * fator
+                                Else
+                                    ' Here interest is also charged on VALORCA, so the same inputs
+                                    ' give (1100 + 55) * 1.0738 = 1240.24.
+                                    wv_vlformapag = (wv_vlformapag + _
+                                    (valor(dbgSel.Item("VALORCA", i).Value))) + (((
+                                    wv_vlformapag + valor(dbgSel.Item("VALORCA", i).Value)) * vlprjuros) / 100)  ' calcula price
+                                    wv_vlformapag = wv_vlformapag * fator
+                                End If
+                                ' Insurer row i of dbgSel fills column i+2 of dbgFormas, and k always
+                                ' equals m, so row k is payment option m. The total is split into QTD
+                                ' instalments.
+                                dbgFormas.Item(i + 2, k).Value = Format(wv_vlformapag / dsaux.Tables("formas").Rows(k)("QTD"), "###,###,##0.00")
+
+                            Case "Z"  '  forma de pagto pode ser usada por todas as seguradoras (ou a 1a)
+                                If optCalcPl.Checked Then
+                                    ' In net premium mode VALORCA and tax are added. Otherwise the
+                                    ' entered value is already the full amount and is only split.
+                                    wv_vlformapag = (valor(dbgSel.Item("VALORCALCULO", i).Value) + _
+                                                valor(dbgSel.Item("VALORCA", i).Value)) _
+                                                * fator
+                                Else
+                                    wv_vlformapag = (valor(dbgSel.Item("VALORCALCULO", i).Value))
                                 End If
 
-                                Exit For
+                                dbgFormas.Item(i + 2, k).Value = _
+                                    Format(wv_vlformapag / dsaux.Tables("formas").Rows(k)("QTD"), "###,###,##0.00")
 
-                            End If
-                        End If
 
+                            Case "N"
+                                ' The insurer does not offer this option, so the cell is left blank.
+                                dbgFormas.Item(i + 2, k).Value = ""
+
+
+                        End Select
+
+                        k = k + 1
                     Next
 
-                    Select Case wc_seg_parc
+                End If
 
-                        Case "C"  ' forma de pagto c/ juros
-                            If optCalcPl.Checked Then ' se for calculo baseado em premio liq soma QP
-                                wv_vlformapag = valor(dbgSel.Item("VALORCALCULO", i).Value)
-                            Else
-                                ' The entered value here already includes tax and VALORCA, so the
-                                ' tax is divided out and VALORCA is subtracted to reach the base
-                                ' that interest applies to.
-                                wv_vlformapag = (valor(dbgSel.Item("VALORCALCULO", i).Value) / fator) - _
-                                valor(dbgSel.Item("VALORCA", i).Value)
-                            End If
-                            If Val(dbgSel.Item("METODO", i).Value) = 1 Then
-                                ' With net 1000, VALORCA 100, 5% interest and factor 1.0738, this
-                                ' method gives (1050 + 100) * 1.0738 = 1234.87.
-                                wv_vlformapag = wv_vlformapag + ((wv_vlformapag * vlprjuros) / 100)  ' calcula simples
-                                wv_vlformapag = wv_vlformapag + (valor(dbgSel.Item("VALORCA", i).Value))  ' soma qp depois do juros
-                                wv_vlformapag = wv_vlformapag * fator
-                            Else
-                                ' Here interest is also charged on VALORCA, so the same inputs
-                                ' give (1100 + 55) * 1.0738 = 1240.24.
-                                wv_vlformapag = (wv_vlformapag + _
-                                (valor(dbgSel.Item("VALORCA", i).Value))) + (((
-                                wv_vlformapag + valor(dbgSel.Item("VALORCA", i).Value)) * vlprjuros) / 100)  ' calcula price
-                                wv_vlformapag = wv_vlformapag * fator
-                            End If
-                            ' Insurer row i of dbgSel fills column i+2 of dbgFormas, and k always
-                            ' equals m, so row k is payment option m. The total is split into QTD
-                            ' instalments.
-                            dbgFormas.Item(i + 2, k).Value = Format(wv_vlformapag / dsaux.Tables("formas").Rows(k)("QTD"), "###,###,##0.00")
-
-                        Case "Z"  '  forma de pagto pode ser usada por todas as seguradoras (ou a 1a)
-                            If optCalcPl.Checked Then
-                                ' In net premium mode VALORCA and tax are added. Otherwise the
-                                ' entered value is already the full amount and is only split.
-                                wv_vlformapag = (valor(dbgSel.Item("VALORCALCULO", i).Value) + _
-                                            valor(dbgSel.Item("VALORCA", i).Value)) _
-                                            * fator
-                            Else
-                                wv_vlformapag = (valor(dbgSel.Item("VALORCALCULO", i).Value))
-                            End If
-
-                            dbgFormas.Item(i + 2, k).Value = _
-                                Format(wv_vlformapag / dsaux.Tables("formas").Rows(k)("QTD"), "###,###,##0.00")
-
-
-                        Case "N"
-                            ' The insurer does not offer this option, so the cell is left blank.
-                            dbgFormas.Item(i + 2, k).Value = ""
-
-
-                    End Select
-
-                    k = k + 1
-                Next
-
-            End If
-
-        Next
+            Next
         Finally
         cn.Close()
         End Try

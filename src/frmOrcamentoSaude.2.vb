@@ -32,53 +32,53 @@ Partial Public Class frmOrcamentoSaude
         ' the export-button checks.
         cn.Open()
         Try
-        If wl_existe Then
-            cm_update = New OleDbCommand
-            cm_update.Connection = cn
-            ' OleDb binds parameters by position, not by name, so any parameter added here must
-            ' follow the order its placeholder appears in the SQL.
-            cm_update.CommandText = "select ramos.codigo,ramos.descricao,ramos.auto,ramos.pessoas,ramos.saude,ramos.poriof from ramos inner join orcamento on ramos.codigo=orcamento.codramo where orcamento.codorc=@pcodorc"
-            cm_update.Parameters.Add("pcodorc", OleDbType.Integer)
-            cm_update.Parameters("pcodorc").Value = wn_codorc
-            dr_resultoriof = cm_update.ExecuteReader()
-            ' If the quote has no matching ramo row, stRamo keeps whatever values it already held,
-            ' and the label below shows those.
-            If dr_resultoriof.Read Then
-                ' Ordinals follow the select list, so reordering the columns in the query breaks
-                ' these reads. GetString throws on a null column.
-                stRamo.CODIGO = dr_resultoriof.GetInt32(0)
-                stRamo.DESCRICAO = dr_resultoriof.GetString(1)
-                stRamo.AUTO = dr_resultoriof.GetString(2)
-                stRamo.PESSOAS = dr_resultoriof.GetString(3)
-                stRamo.SAUDE = dr_resultoriof.GetString(4)
-                stRamo.PORIOF = CSng(dr_resultoriof.GetValue(5))
+            If wl_existe Then
+                cm_update = New OleDbCommand
+                cm_update.Connection = cn
+                ' OleDb binds parameters by position, not by name, so any parameter added here must
+                ' follow the order its placeholder appears in the SQL.
+                cm_update.CommandText = "select ramos.codigo,ramos.descricao,ramos.auto,ramos.pessoas,ramos.saude,ramos.poriof from ramos inner join orcamento on ramos.codigo=orcamento.codramo where orcamento.codorc=@pcodorc"
+                cm_update.Parameters.Add("pcodorc", OleDbType.Integer)
+                cm_update.Parameters("pcodorc").Value = wn_codorc
+                dr_resultoriof = cm_update.ExecuteReader()
+                ' If the quote has no matching ramo row, stRamo keeps whatever values it already held,
+                ' and the label below shows those.
+                If dr_resultoriof.Read Then
+                    ' Ordinals follow the select list, so reordering the columns in the query breaks
+                    ' these reads. GetString throws on a null column.
+                    stRamo.CODIGO = dr_resultoriof.GetInt32(0)
+                    stRamo.DESCRICAO = dr_resultoriof.GetString(1)
+                    stRamo.AUTO = dr_resultoriof.GetString(2)
+                    stRamo.PESSOAS = dr_resultoriof.GetString(3)
+                    stRamo.SAUDE = dr_resultoriof.GetString(4)
+                    stRamo.PORIOF = CSng(dr_resultoriof.GetValue(5))
+                End If
+                dr_resultoriof.Close()
             End If
-            dr_resultoriof.Close()
-        End If
-        ' For a new quote nothing in this method sets stRamo, so the label shows whatever it held
-        ' when the form opened.
-        Me.lblRamo.Text = stRamo.DESCRICAO
-        carrega_seguradoras()
-        carrega_fixos()
-        limpar_campos_grids()
-        carrega_clientes()
-        If Not wl_existe Then
-            Me.lblCodOrc.Text = "Orçamento: NOVO - " & formatdate(Today)
-            wd_dataorcamento = Today
-        Else
-            carrega_orcamento()
-        End If
-        ' An empty folder setting hides the export button, and any non-empty value shows it.
-        If wc_pastawinseg = "" Then
-            Me.cmdWinSeg.Visible = False
-        Else
-            Me.cmdWinSeg.Visible = True
-        End If
-        If wc_pastasegflex = "" Then
-            Me.cmdSegFlex.Visible = False
-        Else
-            Me.cmdSegFlex.Visible = True
-        End If
+            ' For a new quote nothing in this method sets stRamo, so the label shows whatever it held
+            ' when the form opened.
+            Me.lblRamo.Text = stRamo.DESCRICAO
+            carrega_seguradoras()
+            carrega_fixos()
+            limpar_campos_grids()
+            carrega_clientes()
+            If Not wl_existe Then
+                Me.lblCodOrc.Text = "Orçamento: NOVO - " & formatdate(Today)
+                wd_dataorcamento = Today
+            Else
+                carrega_orcamento()
+            End If
+            ' An empty folder setting hides the export button, and any non-empty value shows it.
+            If wc_pastawinseg = "" Then
+                Me.cmdWinSeg.Visible = False
+            Else
+                Me.cmdWinSeg.Visible = True
+            End If
+            If wc_pastasegflex = "" Then
+                Me.cmdSegFlex.Visible = False
+            Else
+                Me.cmdSegFlex.Visible = True
+            End If
         Finally
             If dr_resultoriof IsNot Nothing AndAlso Not dr_resultoriof.IsClosed Then dr_resultoriof.Close()
             cn.Close()

@@ -60,18 +60,18 @@ Partial Public Class frmOrcamentoSaude
             ' ExecuteReader on the same connection.
             cn.Open()
             Try
-            For j As Integer = 1 To dbgSel.RowCount
-                cmdexiste.Parameters.Item("pcodseguradora").Value = CInt(Val(dbgSel.Item("CODSEGSEL", j - 1).Value))
-                Dim rrr As OleDbDataReader = cmdexiste.ExecuteReader
-                If rrr.Read Then
-                    ' Insurer row j-1 in dbgSel maps to clause column j+1. The first insurer is
-                    ' column 2, so columns 2 to 7 hold at most six insurers.
-                    dbgClausulas.Item(j + 1, wn_row).Value = rrr.GetString(0)
-                Else
-                    dbgClausulas.Item(j + 1, wn_row).Value = "SIM"
-                End If
-                rrr.Close()
-            Next j
+                For j As Integer = 1 To dbgSel.RowCount
+                    cmdexiste.Parameters.Item("pcodseguradora").Value = CInt(Val(dbgSel.Item("CODSEGSEL", j - 1).Value))
+                    Dim rrr As OleDbDataReader = cmdexiste.ExecuteReader
+                    If rrr.Read Then
+                        ' Insurer row j-1 in dbgSel maps to clause column j+1. The first insurer is
+                        ' column 2, so columns 2 to 7 hold at most six insurers.
+                        dbgClausulas.Item(j + 1, wn_row).Value = rrr.GetString(0)
+                    Else
+                        dbgClausulas.Item(j + 1, wn_row).Value = "SIM"
+                    End If
+                    rrr.Close()
+                Next j
             Finally
                 cn.Close()
             End Try

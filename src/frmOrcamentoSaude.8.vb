@@ -251,33 +251,33 @@ Partial Public Class frmOrcamentoSaude
         cn.Open()
         Try
 
-        For j = 0 To dbgSel.RowCount - 1
-            ' Only insurers flagged "S" get table prices. The others keep whatever values were
-            ' typed.
-            If dbgSel("TEMPARAMETRO", j).Value = "S" Then
-                For i = 0 To dbgFormas.RowCount - 1
-                    ' Rows whose age is not numeric are skipped and keep their values.
-                    If IsNumeric(dbgFormas("IDADESEGURADO", i).Value) Then
+            For j = 0 To dbgSel.RowCount - 1
+                ' Only insurers flagged "S" get table prices. The others keep whatever values were
+                ' typed.
+                If dbgSel("TEMPARAMETRO", j).Value = "S" Then
+                    For i = 0 To dbgFormas.RowCount - 1
+                        ' Rows whose age is not numeric are skipped and keep their values.
+                        If IsNumeric(dbgFormas("IDADESEGURADO", i).Value) Then
 
-                        cmm.Parameters.Item("pcodproduto").Value = dbgSel("CODPROSEL", j).Value
-                        cmm.Parameters.Item("pidade").Value = Val(dbgFormas("IDADESEGURADO", i).Value)
+                            cmm.Parameters.Item("pcodproduto").Value = dbgSel("CODPROSEL", j).Value
+                            cmm.Parameters.Item("pidade").Value = Val(dbgFormas("IDADESEGURADO", i).Value)
 
-                        ' Each reader is closed before the next ExecuteReader, because an ADO.NET
-                        ' connection allows only one open reader at a time.
-                        rs = cmm.ExecuteReader()
+                            ' Each reader is closed before the next ExecuteReader, because an ADO.NET
+                            ' connection allows only one open reader at a time.
+                            rs = cmm.ExecuteReader()
 
-                        If rs.Read Then
-                            ' Insurer row j in dbgSel writes to price column j + 2 of dbgFormas.
-                            ' The insurer order in dbgSel must therefore stay aligned with the
-                            ' price columns. Format uses the current culture, so 1234.5 shows as
-                            ' "1.234,50" under Brazilian settings.
-                            dbgFormas(j + 2, i).Value = Format(rs.GetValue(0), "###,###,##0.00")
+                            If rs.Read Then
+                                ' Insurer row j in dbgSel writes to price column j + 2 of dbgFormas.
+                                ' The insurer order in dbgSel must therefore stay aligned with the
+                                ' price columns. Format uses the current culture, so 1234.5 shows as
+                                ' "1.234,50" under Brazilian settings.
+                                dbgFormas(j + 2, i).Value = Format(rs.GetValue(0), "###,###,##0.00")
+                            End If
+                            rs.Close()
                         End If
-                        rs.Close()
-                    End If
-                Next
-            End If
-        Next
+                    Next
+                End If
+            Next
 
         Finally
             If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()

@@ -1270,66 +1270,66 @@ Public Class frmPrincipal
         comandoGrava10.Transaction = transacao
 
         Try
-        '******************************  lê dados
-        adapterGrava = New OleDb.OleDbDataAdapter(comandoleituraorc)
-        adapterGrava.Fill(dsGrava.Tables("orcamento"))
+            '******************************  lê dados
+            adapterGrava = New OleDb.OleDbDataAdapter(comandoleituraorc)
+            adapterGrava.Fill(dsGrava.Tables("orcamento"))
 
-        adapterGrava = New OleDb.OleDbDataAdapter(comandoleituraClausulas)
-        adapterGrava.Fill(dsGrava.Tables("orcclausulas"))
+            adapterGrava = New OleDb.OleDbDataAdapter(comandoleituraClausulas)
+            adapterGrava.Fill(dsGrava.Tables("orcclausulas"))
 
-        adapterGrava = New OleDb.OleDbDataAdapter(comandoleituraCoberturas)
-        adapterGrava.Fill(dsGrava.Tables("orccoberturas"))
+            adapterGrava = New OleDb.OleDbDataAdapter(comandoleituraCoberturas)
+            adapterGrava.Fill(dsGrava.Tables("orccoberturas"))
 
-        adapterGrava = New OleDb.OleDbDataAdapter(comandoleituraFranquias)
-        adapterGrava.Fill(dsGrava.Tables("orcfranqre"))
+            adapterGrava = New OleDb.OleDbDataAdapter(comandoleituraFranquias)
+            adapterGrava.Fill(dsGrava.Tables("orcfranqre"))
 
-        adapterGrava = New OleDb.OleDbDataAdapter(comandoleituraUnidadeSeguros)
-        adapterGrava.Fill(dsGrava.Tables("orcitens"))
+            adapterGrava = New OleDb.OleDbDataAdapter(comandoleituraUnidadeSeguros)
+            adapterGrava.Fill(dsGrava.Tables("orcitens"))
 
-        adapterGrava = New OleDb.OleDbDataAdapter(comandoleituraObs)
-        adapterGrava.Fill(dsGrava.Tables("orcobs"))
+            adapterGrava = New OleDb.OleDbDataAdapter(comandoleituraObs)
+            adapterGrava.Fill(dsGrava.Tables("orcobs"))
 
-        ' With per-item installments the quote-wide read is skipped. Those rows are read item by
-        ' item below.
-        If Not wl_parcelasfixas Then
-            adapterGrava = New OleDb.OleDbDataAdapter(comandoleituraPagtos)
-            adapterGrava.Fill(dsGrava.Tables("orcpagto"))
-        End If
+            ' With per-item installments the quote-wide read is skipped. Those rows are read item by
+            ' item below.
+            If Not wl_parcelasfixas Then
+                adapterGrava = New OleDb.OleDbDataAdapter(comandoleituraPagtos)
+                adapterGrava.Fill(dsGrava.Tables("orcpagto"))
+            End If
 
-        adapterGrava = New OleDb.OleDbDataAdapter(comandoleiturapremios)
-        adapterGrava.Fill(dsGrava.Tables("premios"))
+            adapterGrava = New OleDb.OleDbDataAdapter(comandoleiturapremios)
+            adapterGrava.Fill(dsGrava.Tables("premios"))
 
-        ' ************ grava_dados
-        Dim rowOrcamento As DataRow = dsGrava.Tables("orcamento").Rows(0)
-        ' Precondition: the source quote still exists, since Rows(0) of its read is used for every
-        ' column.
-        comandoGrava.Parameters("pdataorc").Value = Today
-        comandoGrava.Parameters("pcodramo").Value = rowOrcamento("codramo")
-        comandoGrava.Parameters("pcodprodutor").Value = rowOrcamento("codprodutor")
-        comandoGrava.Parameters("pcodcanal").Value = rowOrcamento("codcanal")
-        comandoGrava.Parameters("pcodstatus").Value = rowOrcamento("codstatus")
-        comandoGrava.Parameters("ppessoa").Value = rowOrcamento("pessoa")
-        comandoGrava.Parameters("pcliente").Value = rowOrcamento("cliente")
-        comandoGrava.Parameters("presponsavel").Value = rowOrcamento("responsavel")
-        comandoGrava.Parameters("pdepto").Value = rowOrcamento("depto")
-        comandoGrava.Parameters("pchktrato").Value = rowOrcamento("chktrato")
-        comandoGrava.Parameters("pcodtrato").Value = rowOrcamento("codtrato")
-        comandoGrava.Parameters("pfone").Value = rowOrcamento("fone")
-        comandoGrava.Parameters("pfax").Value = rowOrcamento("fax")
-        comandoGrava.Parameters("pemail").Value = rowOrcamento("email")
-        comandoGrava.Parameters("pobs").Value = rowOrcamento("obs")
-        comandoGrava.Parameters("pexibefranquia").Value = rowOrcamento("exibefranquia")
-        comandoGrava.Parameters("pexibepremios").Value = rowOrcamento("exibepremios")
-        comandoGrava.Parameters("pvencimento").Value = rowOrcamento("vencimento")
-        comandoGrava.Parameters("pseguronovo").Value = rowOrcamento("seguronovo")
-        comandoGrava.Parameters("pobsfinal").Value = rowOrcamento("obsfinal")
-        comandoGrava.Parameters("ptipocobertura").Value = rowOrcamento("tipocobertura")
-        comandoGrava.Parameters("precomendar").Value = rowOrcamento("recomendar")
-        comandoGrava.Parameters("pcorimp").Value = rowOrcamento("corimp")
-        comandoGrava.Parameters("pcoremail").Value = rowOrcamento("coremail")
-        comandoGrava.Parameters("ptxtinicioemail").Value = rowOrcamento("txtinicioemail")
-        ' The source row is no longer needed once the parameter values are set.
-        rowOrcamento = Nothing
+            ' ************ grava_dados
+            Dim rowOrcamento As DataRow = dsGrava.Tables("orcamento").Rows(0)
+            ' Precondition: the source quote still exists, since Rows(0) of its read is used for every
+            ' column.
+            comandoGrava.Parameters("pdataorc").Value = Today
+            comandoGrava.Parameters("pcodramo").Value = rowOrcamento("codramo")
+            comandoGrava.Parameters("pcodprodutor").Value = rowOrcamento("codprodutor")
+            comandoGrava.Parameters("pcodcanal").Value = rowOrcamento("codcanal")
+            comandoGrava.Parameters("pcodstatus").Value = rowOrcamento("codstatus")
+            comandoGrava.Parameters("ppessoa").Value = rowOrcamento("pessoa")
+            comandoGrava.Parameters("pcliente").Value = rowOrcamento("cliente")
+            comandoGrava.Parameters("presponsavel").Value = rowOrcamento("responsavel")
+            comandoGrava.Parameters("pdepto").Value = rowOrcamento("depto")
+            comandoGrava.Parameters("pchktrato").Value = rowOrcamento("chktrato")
+            comandoGrava.Parameters("pcodtrato").Value = rowOrcamento("codtrato")
+            comandoGrava.Parameters("pfone").Value = rowOrcamento("fone")
+            comandoGrava.Parameters("pfax").Value = rowOrcamento("fax")
+            comandoGrava.Parameters("pemail").Value = rowOrcamento("email")
+            comandoGrava.Parameters("pobs").Value = rowOrcamento("obs")
+            comandoGrava.Parameters("pexibefranquia").Value = rowOrcamento("exibefranquia")
+            comandoGrava.Parameters("pexibepremios").Value = rowOrcamento("exibepremios")
+            comandoGrava.Parameters("pvencimento").Value = rowOrcamento("vencimento")
+            comandoGrava.Parameters("pseguronovo").Value = rowOrcamento("seguronovo")
+            comandoGrava.Parameters("pobsfinal").Value = rowOrcamento("obsfinal")
+            comandoGrava.Parameters("ptipocobertura").Value = rowOrcamento("tipocobertura")
+            comandoGrava.Parameters("precomendar").Value = rowOrcamento("recomendar")
+            comandoGrava.Parameters("pcorimp").Value = rowOrcamento("corimp")
+            comandoGrava.Parameters("pcoremail").Value = rowOrcamento("coremail")
+            comandoGrava.Parameters("ptxtinicioemail").Value = rowOrcamento("txtinicioemail")
+            ' The source row is no longer needed once the parameter values are set.
+            rowOrcamento = Nothing
 
             'gravar
             comandoGrava.ExecuteNonQuery()

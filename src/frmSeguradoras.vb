@@ -143,16 +143,16 @@ Public Class frmSeguradoras
         cn.Open()
 
         Try
-        With cmdverifica.ExecuteReader
-            ' One row is enough to block deletion; the connection is closed on both branches.
-            If .Read = True Then
-                Call mensagem("Esta seguradora está sendo utilizada em um ou mais orçamentos. Para excluir a seguradora você primeiramente deverá excluir todos os orçamentos que utilizam a mesma.")
-                cn.Close()
-                Exit Sub
-            Else
-                cn.Close()
-            End If
-        End With
+            With cmdverifica.ExecuteReader
+                ' One row is enough to block deletion; the connection is closed on both branches.
+                If .Read = True Then
+                    Call mensagem("Esta seguradora está sendo utilizada em um ou mais orçamentos. Para excluir a seguradora você primeiramente deverá excluir todos os orçamentos que utilizam a mesma.")
+                    cn.Close()
+                    Exit Sub
+                Else
+                    cn.Close()
+                End If
+            End With
         Finally
             cn.Close()
         End Try
