@@ -29,7 +29,7 @@ Public Class frmBasicosManutencao
     Private Sub cmdSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSalvar.Click
         Dim cm As New OleDbCommand
         Dim cm_auxiliar As OleDbCommand
-        Dim cm_maxcodigo As OleDbCommand
+        Dim cm_novocodigo As OleDbCommand
         Dim tran As OleDbTransaction
 
         ' Only an empty box is rejected; spaces alone still pass.
@@ -44,9 +44,9 @@ Public Class frmBasicosManutencao
             cm.Parameters.Add("pdescricao", OleDbType.VarChar)
             cm.Parameters.Item("pdescricao").Value = txtBasico.Text
 
-            cm_maxcodigo = New OleDbCommand
-            cm_maxcodigo.CommandText = "select @@IDENTITY"
-            cm_maxcodigo.Connection = cn
+            cm_novocodigo = New OleDbCommand
+            cm_novocodigo.CommandText = "select @@IDENTITY"
+            cm_novocodigo.Connection = cn
 
             cm_auxiliar = New OleDbCommand
             cm_auxiliar.Connection = cn
@@ -67,15 +67,15 @@ Public Class frmBasicosManutencao
             End Try
 
             cm.Transaction = tran
-            cm_maxcodigo.Transaction = tran
+            cm_novocodigo.Transaction = tran
             cm_auxiliar.Transaction = tran
             Try
                 cm.ExecuteNonQuery()
                 ' The new row's codigo is the identity this connection's insert just generated, read
                 ' inside the same transaction. Its ordem is then set to that code, e.g. a
                 ' new code of 12 gets ordem 12.
-                Dim maxcodigo As Integer = CInt(cm_maxcodigo.ExecuteScalar)
-                cm_auxiliar.Parameters.Item("pordem").Value = maxcodigo
+                Dim novocodigo As Integer = CInt(cm_novocodigo.ExecuteScalar)
+                cm_auxiliar.Parameters.Item("pordem").Value = novocodigo
                 cm_auxiliar.ExecuteNonQuery()
                 tran.Commit()
                 cn.Close()

@@ -6,7 +6,7 @@ Partial Public Class frmOrcamentoAuto
     Private Sub cmdSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSalvar.Click
 
         '--- cria comando insert-update 
-        Dim cmd, cmdanalitico, cmditens, cmdincluegrupo, cmdmaxchave As OleDbCommand
+        Dim cmd, cmdanalitico, cmditens, cmdincluegrupo, cmdnovachave As OleDbCommand
         Dim cmditemcobertura, cmdclausulas, cmdformas As OleDbCommand
         Dim cmdpremio As OleDbCommand, cmdobs, cmdobsitem As OleDbCommand
 
@@ -100,11 +100,11 @@ Partial Public Class frmOrcamentoAuto
             cmd.Parameters("pcodorc").Value = wn_codorc
         End If
 
-        cmdmaxchave = New OleDbCommand
-        cmdmaxchave.Connection = cn
+        cmdnovachave = New OleDbCommand
+        cmdnovachave.Connection = cn
         ' After an insert, the new quote's key is taken as the identity last generated on this
         ' connection. It is read inside the same transaction, right after the insert.
-        cmdmaxchave.CommandText = "select @@IDENTITY"
+        cmdnovachave.CommandText = "select @@IDENTITY"
 
         Dim cmdhistorico As OleDbCommand
         cmdhistorico = New OleDbCommand
@@ -266,7 +266,7 @@ Partial Public Class frmOrcamentoAuto
         cn.Open()
         Dim trans As OleDbTransaction = cn.BeginTransaction
         cmd.Transaction = trans
-        cmdmaxchave.Transaction = trans
+        cmdnovachave.Transaction = trans
         cmdhistorico.Transaction = trans
         cmddelitens.Transaction = trans
         cmddelcobertura.Transaction = trans
@@ -291,7 +291,7 @@ Partial Public Class frmOrcamentoAuto
             ' it.
             cmd.ExecuteNonQuery()
             If wl_existe = False Then
-                wn_codorc = cmdmaxchave.ExecuteScalar
+                wn_codorc = cmdnovachave.ExecuteScalar
                 cmdhistorico.Parameters("pcodorc").Value = wn_codorc
                 cmdhistorico.ExecuteNonQuery()
 

@@ -12,7 +12,7 @@ Partial Public Class frmOrcamentoPessoas
 
         Dim pcf As New OleDbCommand
         Dim sc_codcoberturaitem As New OleDbCommand
-        Dim smaxorc As New OleDbCommand
+        Dim snovoorc As New OleDbCommand
         Dim ppr As New OleDbCommand
         Dim pfr As New OleDbCommand
         Dim pcl As New OleDbCommand
@@ -113,8 +113,8 @@ Partial Public Class frmOrcamentoPessoas
             pcm.Parameters("pcodorc").Value = wn_codorc
         End If
 
-        smaxorc.Connection = cn
-        smaxorc.CommandText = "select @@IDENTITY"
+        snovoorc.Connection = cn
+        snovoorc.CommandText = "select @@IDENTITY"
 
         pda.Connection = cn
         pda.CommandText = "insert into historicoarq (codorc,data,hora,tipo) values (@pcodorc,@pdata,@phora,@ptipo)"
@@ -278,7 +278,7 @@ Partial Public Class frmOrcamentoPessoas
         ' Every command must carry the pending transaction, or OleDb refuses to execute it on this
         ' connection. A new command added to the save needs the same line.
         pcm.Transaction = pt
-        smaxorc.Transaction = pt
+        snovoorc.Transaction = pt
         pda.Transaction = pt
         pip.Transaction = pt
         pdc.Transaction = pt
@@ -309,7 +309,7 @@ Partial Public Class frmOrcamentoPessoas
             If wl_existe = False Then
                 ' The new quote's key is the codorc the insert above generated, read inside the
                 ' same transaction. Every child row below depends on this value.
-                wn_codorc = smaxorc.ExecuteScalar
+                wn_codorc = snovoorc.ExecuteScalar
                 pda.Parameters("pcodorc").Value = wn_codorc
                 pda.ExecuteNonQuery()
             Else ' DELETA PARA GRAVAR SE FOR UMA ALTERAÇÃO
