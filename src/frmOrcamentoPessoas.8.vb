@@ -69,7 +69,7 @@ Partial Public Class frmOrcamentoPessoas
 
         pcm.Parameters("pchktrato").Value = IIf(chkTrato.Checked = True, 1, 0)
         ' When chkTrato is checked, 0 is stored as the code and the combo is not read.
-        pcm.Parameters("pcodtrato").Value = If(chkTrato.Checked = True, CObj(0), dsaux.Tables("trato").Rows(cmbTrato.SelectedIndex)("codigo"))
+        pcm.Parameters("pcodtrato").Value = If(chkTrato.Checked = True, 0, dsaux.Tables("trato").Rows(cmbTrato.SelectedIndex)("codigo"))
 
 
         pcm.Parameters("pfone").Value = Trim(txtFone.Text)
