@@ -1,4 +1,0 @@
-Partial Class rptAuto
-    Inherits DevExpress.XtraReports.UI.XtraReport
-
-End Class
