@@ -1,5 +1,5 @@
 ''' <summary>
-''' The Access database as the program reaches it (issue 4): the program's own routines run their
+''' The Access database as the program reaches it: the program's own routines run their
 ''' Jet SQL unchanged on the shipped databases through the OleDb stand-in over SQLite: TOP, a bare
 ''' parameter joined with + in LIKE, dates and numbers read back with Jet's types, a transaction
 ''' rolled back after a failure. The parameter named twice is checked in CadastrosTests' basic

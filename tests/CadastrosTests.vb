@@ -1,5 +1,5 @@
 ''' <summary>
-''' Registers tab (issue 11, jobs J34-J45): each register through its list form and its
+''' Registers tab: each register through its list form and its
 ''' maintenance dialog, as the program opens them: two rows included, one altered, one moved up,
 ''' one deleted, and the delete of a row still in use refused with its message.
 ''' </summary>

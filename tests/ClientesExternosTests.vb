@@ -1,5 +1,5 @@
 ''' <summary>
-''' Client import from WinSeg and SegFlex/ConecSeg (issue 14), through the quote forms' buttons.
+''' Client import from WinSeg and SegFlex/ConecSeg, through the quote forms' buttons.
 ''' The other programs' databases are the stand-ins of stubs/, built beside the test assembly.
 ''' </summary>
 Public Class ClientesExternosTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Print, e-mail and HTML file of a saved auto quote with two insurers (issue 9), from the main
+''' Print, e-mail and HTML file of a saved auto quote with two insurers, from the main
 ''' window's Imprimir and Enviar por Email, through frmCentraldeImpressao, frmCentraldeEmail and
 ''' frmEnvioEmail.
 ''' </summary>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Start of the program (issue 5): entry checks, login, database upgrade and switching user,
+''' Start of the program: entry checks, login, database upgrade and switching user,
 ''' through frmLogin's own routines.
 ''' </summary>
 Public Class InicioTests

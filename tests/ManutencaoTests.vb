@@ -1,5 +1,5 @@
 ''' <summary>
-''' Manutenção tab (issue 13): cleanup and its password, backup and restore, compaction, the
+''' Manutenção tab: cleanup and its password, backup and restore, compaction, the
 ''' WinSeg and SegFlex links, remote support, the release password and disconnecting a station,
 ''' each started from frmPrincipal's list as the user clicks it.
 ''' </summary>

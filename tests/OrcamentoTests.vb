@@ -1,5 +1,5 @@
 ''' <summary>
-''' Quotes (issues 7 and 8): auto, RE, Pessoas and Saúde quote forms driven through their own
+''' Quotes: auto, RE, Pessoas and Saúde quote forms driven through their own
 ''' handlers, with the dialogs they open (vehicle catalogue, clause options, different
 ''' installments, total and average) answered through Ambiente.AoAbrir.
 ''' </summary>

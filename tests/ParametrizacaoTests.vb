@@ -1,5 +1,5 @@
 ''' <summary>
-''' Parametrizações/Relatórios tab (issue 12, jobs J46-J51): health plans and their price table,
+''' Parametrizações/Relatórios tab: health plans and their price table,
 ''' the interest wizard, products and their configuration, the calculation method, statistics and
 ''' the quote report, through the forms the program opens.
 ''' </summary>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Preferences (issue 10): frmPreferencias opened from the main window, filled, saved and opened
+''' Preferences: frmPreferencias opened from the main window, filled, saved and opened
 ''' again; the broker's name it saves is what Novo Orçamento asks for.
 ''' </summary>
 Public Class PreferenciasTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Main window (issue 6): the quote grid and the actions of the toolbar and of the Orçamento tab,
+''' Main window: the quote grid and the actions of the toolbar and of the Orçamento tab,
 ''' through frmPrincipal's own handlers.
 ''' </summary>
 Public Class PrincipalTests
