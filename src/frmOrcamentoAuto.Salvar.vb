@@ -54,11 +54,7 @@ Partial Public Class frmOrcamentoAuto
         cmd.Parameters("pdepto").Value = Trim(txtDepartamento.Text)
         cmd.Parameters("pchktrato").Value = IIf(chkTrato.Checked = True, 1, 0)
         ' When chkTrato is checked, codtrato is stored as 0 and cmbTrato is not read.
-        If chkTrato.Checked = True Then
-            cmd.Parameters("pcodtrato").Value = 0
-        Else
-            cmd.Parameters("pcodtrato").Value = dsaux.Tables("trato").Rows(cmbTrato.SelectedIndex).Item("codigo")
-        End If
+        cmd.Parameters("pcodtrato").Value = If(chkTrato.Checked = True, 0, dsaux.Tables("trato").Rows(cmbTrato.SelectedIndex).Item("codigo"))
         cmd.Parameters("pfone").Value = Trim(txtFone.Text)
         cmd.Parameters("pfax").Value = Trim(txtFAX.Text)
         cmd.Parameters("pemail").Value = Trim(txtEmail.Text)
