@@ -517,8 +517,6 @@ Public Class frmCentraldeEmail
         For Each vista As AlternateView In mail.AlternateViews
             vista.Dispose()
         Next
-        mail.Attachments.Clear()
-        mail.AlternateViews.Clear()
     End Sub
 
     ''' <summary>
