@@ -422,12 +422,12 @@ Public Class frmCentraldeEmail
                     Select Case True
                         Case optProvedor1.Checked
                             smtp.Host = "smtp.mailhost.example"
-                            smtp.Credentials = New Net.NetworkCredential("demo@mailhost.example", "<SMTP_PASSWORD>")
+                            smtp.Credentials = New Net.NetworkCredential("demo@mailhost.example", My.Settings.SenhaProvedor1)
                             smtp.Port = 587
                             smtp.EnableSsl = False
                         Case optProvedor3.Checked
                             smtp.Host = "smtp.gmail.com"
-                            smtp.Credentials = New Net.NetworkCredential("envio.demo@mail.example", "<GMAIL_PASSWORD>")
+                            smtp.Credentials = New Net.NetworkCredential("envio.demo@mail.example", My.Settings.SenhaProvedor2)
                             smtp.Port = 587
                             smtp.EnableSsl = True
                     End Select
@@ -436,12 +436,12 @@ Public Class frmCentraldeEmail
                         Select Case LCase(.Item("esmtp"))
                             Case "101"
                                 smtp.Host = "smtp.mailhost.example"
-                                smtp.Credentials = New Net.NetworkCredential("demo@mailhost.example", "<SMTP_PASSWORD>")
+                                smtp.Credentials = New Net.NetworkCredential("demo@mailhost.example", My.Settings.SenhaProvedor1)
                                 smtp.Port = 587
                                 smtp.EnableSsl = False
                             Case "102"
                                 smtp.Host = "smtp.gmail.com"
-                                smtp.Credentials = New Net.NetworkCredential("envio.demo@mail.example", "<GMAIL_PASSWORD>")
+                                smtp.Credentials = New Net.NetworkCredential("envio.demo@mail.example", My.Settings.SenhaProvedor2)
                                 smtp.Port = 587
                                 smtp.EnableSsl = True
                             Case Else
